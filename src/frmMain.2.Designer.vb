@@ -1,0 +1,61 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tipMain As System.Windows.Forms.ToolTip
+    Friend WithEvents TsmiEnd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TsmiSearch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TsmiTabelle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TsmiBerechnen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TsmiGWDeutsch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TsmiAWerte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Tmr As System.Windows.Forms.Timer
+    Friend WithEvents TsmiHelfen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TsmiInformation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TsmiAbschirmberechnung As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MsMenu As System.Windows.Forms.MenuStrip
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem16 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TsMenu As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents TslblTime As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TslblDate As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents TslblComputer As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents TslblIp As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents PnlTabelle As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents pnlMLUhr As System.Windows.Forms.Panel
+    Friend WithEvents PnlLayout1 As System.Windows.Forms.Panel
+    Friend WithEvents UltraPanel1 As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents PnlLayout2 As System.Windows.Forms.Panel
+    Friend WithEvents grdMasse As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents grdElemente As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents PnlLayout6 As System.Windows.Forms.Panel
+    Friend WithEvents PnlLayout3 As System.Windows.Forms.Panel
+    Friend WithEvents PnlLayout4 As System.Windows.Forms.Panel
+    Friend WithEvents PnlZerfall As System.Windows.Forms.Panel
+    Friend WithEvents picZerfall As System.Windows.Forms.PictureBox
+    Friend WithEvents lblCopyright As System.Windows.Forms.Label
+    Friend WithEvents grdAlpha As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents grdGamma As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents grdBeta As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents grdData As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents lblTest As System.Windows.Forms.Label
+    Friend WithEvents tsmiDictionary As System.Windows.Forms.ToolStripMenuItem
+
+End Class
