@@ -1,0 +1,3 @@
+Public Class clsBFSODL
+    Public Event Progress(lPercent As Integer)
+End Class

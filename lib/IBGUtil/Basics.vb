@@ -1,0 +1,2 @@
+Public Module Basics
+End Module

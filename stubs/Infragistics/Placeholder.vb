@@ -1,0 +1,2 @@
+Namespace Infragistics.Win
+End Namespace
