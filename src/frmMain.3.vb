@@ -712,7 +712,7 @@ Partial Public Class frmMain
 
         dReturn = 0
         ' Text is read late-bound, so any control with a text property works.
-        sTemp = Trim(oTextBox.text)
+        sTemp = Strings.Trim(oTextBox.text)
         ' Both comma and dot become Setting.DecChar, so "1,5" and "1.5" read the same. A value
         ' like "1.234,5" gets two decimal characters.
         sTemp = Strings.Replace(sTemp, ",", Setting.DecChar)

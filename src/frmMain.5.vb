@@ -433,6 +433,64 @@ Partial Public Class frmMain
     End Sub
 
 
+    ''' <summary>
+    ''' Fills the limit rows of one group for the shown nuclide and the picked form (Art): rows
+    ''' 202-215 from SSV19, 252-260 from CH-STSV17Num and 292-293 from IAEA19. Each entry of aCol
+    ''' names the table column of the next row; an empty entry is the sub-header 206.
+    ''' </summary>
+    Public Sub ShowDataNucSpecific(ByVal sGroup As String, ByVal sArt As String)
+        Dim dtGW As DataTable
+        Dim dtNuc As DataTable
+        Dim sNucCol As String = "1"
+        Dim sArtCol As String = "1v"
+        Dim lFirst As Integer
+        Dim aCol() As String
+        Dim oGW As DataRow = Nothing
+
+        Select Case sGroup
+            Case cDataDeutsch
+                dtGW = dtGWDeutsch : dtNuc = dtNucDeutsch : lFirst = 201
+                aCol = {"2", "3", "4", "5", "", "6", "7", "8", "9", "10", "11", "12", "13", "14"}
+            Case cDataSchweiz
+                dtGW = dtGWSchweiz : dtNuc = dtNucSchweiz : lFirst = 251
+                aCol = {"9", "10", "11", "12", "4", "5", "6", "7", "8"}
+            Case cDataTransport
+                dtGW = dtGWIAEA : dtNuc = dtNucTransport : lFirst = 291
+                sNucCol = "Nuklid" : sArtCol = "Art"
+                aCol = {"A1", "A2"}
+            Case Else
+                Exit Sub
+        End Select
+
+        If dtGW Is Nothing Or dtNuc Is Nothing Then Exit Sub
+        If dtNuc.Rows.Count < 1 Then Exit Sub
+
+        ' The drop-down table holds the rows of the nuclide shown, so its first row names it.
+        For Each oRow As DataRow In dtGW.Rows
+            If oRow(sNucCol).ToString = dtNuc.Rows(0)("Nuklid").ToString And CNull2Str(oRow(sArtCol)) = sArt Then
+                oGW = oRow
+                Exit For
+            End If
+        Next
+        If oGW Is Nothing Then Exit Sub
+
+        For Each dr As DataRow In dtDaten.Rows
+            Dim lIndex As Integer = Convert.ToInt32(dr(1)) - lFirst
+            If lIndex = 0 Then
+                dr(3) = sArt
+            ElseIf lIndex > 0 And lIndex <= aCol.Length Then
+                If aCol(lIndex - 1) <> "" Then
+                    If IsNumeric(oGW(aCol(lIndex - 1))) Then
+                        dr(3) = Format(CNull2Double(oGW(aCol(lIndex - 1))), "0.0E+00")
+                    Else
+                        dr(3) = CNull2Str(oGW(aCol(lIndex - 1)))
+                    End If
+                End If
+            End If
+        Next
+    End Sub
+
+
     Private Sub ShowDaughterDetail(ByVal oRowMother As DataRow, ByVal bFirst As Boolean)
         Dim dVal As Double = 0
         Dim sFmt As String
@@ -471,6 +529,44 @@ Partial Public Class frmMain
 
         oRowMother(4) = Format(dVal, sFmt) & "% " & oRow("Zerfall").ToString
 
+    End Sub
+
+#End Region
+
+#Region "   Grid-Ereignisse"
+
+    ''' <summary>
+    ''' The group rows show their name without the ordering letter, which is how DataGridInitialize
+    ''' and GetDataExpanded compare them with the cData constants.
+    ''' </summary>
+    Private Sub grdData_InitializeLayout(ByVal sender As Object, ByVal e As InitializeLayoutEventArgs) Handles grdData.InitializeLayout
+        For Each oRow As UltraGridRow In e.Layout.Rows
+            If oRow.IsGroupByRow Then oRow.Description = Mid(CType(oRow, UltraGridGroupByRow).Value.ToString, 2)
+        Next
+        For Each oDropDown As UltraDropDown In {cmbNucDeutsch, cmbNucSchweiz, cmbNucTransport}
+            oDropDown.ValueMember = "Art"
+            oDropDown.DisplayMember = "Art"
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The "Form / Verbindung" rows pick the Art of their limit table; row 206 is a sub-header.
+    ''' </summary>
+    Private Sub grdData_InitializeRow(ByVal sender As Object, ByVal e As InitializeRowEventArgs) Handles grdData.InitializeRow
+        Select Case Convert.ToInt32(e.Row.Cells("ID").Value)
+            Case 201 : e.Row.Cells("Wert").ValueList = cmbNucDeutsch
+            Case 251 : e.Row.Cells("Wert").ValueList = cmbNucSchweiz
+            Case 291 : e.Row.Cells("Wert").ValueList = cmbNucTransport
+            Case 206 : e.Row.Appearance.FontData.Bold = DefaultableBoolean.True
+        End Select
+    End Sub
+
+    Private Sub grdData_AfterCellUpdate(ByVal sender As Object, ByVal e As CellEventArgs) Handles grdData.AfterCellUpdate
+        Select Case Convert.ToInt32(e.Cell.Row.Cells("ID").Value)
+            Case 201 : ShowDataNucSpecific(cDataDeutsch, e.Cell.Value.ToString)
+            Case 251 : ShowDataNucSpecific(cDataSchweiz, e.Cell.Value.ToString)
+            Case 291 : ShowDataNucSpecific(cDataTransport, e.Cell.Value.ToString)
+        End Select
     End Sub
 
 #End Region

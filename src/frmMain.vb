@@ -24,4 +24,95 @@ Partial Public Class frmMain
     'Wird vom Windows Form-Designer benötigt.
     Private components As System.ComponentModel.IContainer
 
+#Region "Events"
+
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        AppStart()
+        ResizeForm(Me, 1317, 801)
+        ' The stored window place is taken back only when one was saved.
+        With My.Settings
+            If .lScreenWidth > 0 Then
+                Me.SetBounds(.lScreenLeft, .lScreenTop, .lScreenWidth, .lScreenHeight)
+            End If
+        End With
+    End Sub
+
+    Private Sub frmMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        If CheckIsOldKey() Then Registrieren(True)
+        DatabaseDowngradeVektor()
+    End Sub
+
+    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        e.Cancel = Not AppClose()
+    End Sub
+
+    Private Sub TsmiEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TsmiEnd.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Tmr_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tmr.Tick
+        TslblTime.Text = Format(Now, "HH:mm:ss")
+        TslblDate.Text = Format(Now, "dd.MM.yyyy")
+    End Sub
+
+    Private Sub txtSuche_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSuche.KeyDown
+        If e.KeyCode = Keys.Enter Then NewNuclideSearch()
+    End Sub
+
+    Private Sub txtSuche_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSuche.Enter
+        txtSuche.SelectAll()
+    End Sub
+
+    ''' <summary>
+    ''' Typing another name than the one shown resets the colours and the shown nuclide as ClearData
+    ''' does, so the next search shows the data again.
+    ''' </summary>
+    Private Sub txtSuche_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSuche.ValueChanged
+        If bFormLoad Then Exit Sub
+        If txtSuche.Text = CStr(txtSuche.Tag) Then Exit Sub
+        sNuclideShowed = ""
+        With txtSuche.Appearance
+            .BackColor = Color.White
+            .ForeColor = Color.Black
+        End With
+    End Sub
+
+    Private Sub cmbFavoriten_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbFavoriten.SelectionChanged
+        If cmbFavoriten.SelectedItem Is Nothing Then Exit Sub
+        txtSuche.Text = cmbFavoriten.Text
+        NewNuclideSearch()
+    End Sub
+
+    Private Sub picFavAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picFavAdd.Click
+        If sNuclideShowed = "" Then Exit Sub
+        If GetRowIndex(dtFavs, "Nuklid", sNuclideShowed) >= 0 Then Exit Sub
+        FavComboAddRow(sNuclideShowed)
+        FavSave()
+    End Sub
+
+    Private Sub picFavRemove_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picFavRemove.Click
+        Dim lIndex As Integer = GetRowIndex(dtFavs, "Nuklid", sNuclideShowed)
+        If lIndex < 0 Then Exit Sub
+        dtFavs.Rows.RemoveAt(lIndex)
+        FavSave()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the favourites and their x-backup, which AppStart takes back when the file is missing.
+    ''' </summary>
+    Private Sub FavSave()
+        dtFavs.WriteXml(sFavXML)
+        dtFavs.WriteXml(Setting.AppData & "xSISyFav.xml")
+    End Sub
+
+    Private Sub grdElemente_AfterSelectChange(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.AfterSelectChangeEventArgs) Handles grdElemente.AfterSelectChange
+        ReadMass()
+    End Sub
+
+    Private Sub grdMasse_AfterSelectChange(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.AfterSelectChangeEventArgs) Handles grdMasse.AfterSelectChange
+        ShowData()
+    End Sub
+
+#End Region
+
 End Class

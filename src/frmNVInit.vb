@@ -247,7 +247,7 @@ Public Class frmNVInit
 
         If grdNuklid.Selected.Rows.Count <> 1 Then Exit Sub
         sValue = grdNuklid.Selected.Rows(0).Cells("Nuklid").Value.ToString
-        sArt = Left(LCase(grdNuklid.Selected.Rows(0).Cells("Art1").Value.ToString), 1)
+        sArt = Strings.Left(LCase(grdNuklid.Selected.Rows(0).Cells("Art1").Value.ToString), 1)
         iRow = frmMain.GetRowIndexGrid(grdVektor, "Nuklid", sValue)
         If iRow > -1 Then
             grdVektor.Rows(iRow).Activate()

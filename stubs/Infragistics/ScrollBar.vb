@@ -1,0 +1,148 @@
+' Stand-in for Infragistics.Win.UltraWinScrollBar (the Infragistics WinForms scroll bar). Written
+' from how the program's files use it: the forms use it as a pair of arrow buttons whose Scroll
+' event (SmallDecrement / SmallIncrement) steps a value and whose MouseUp recalculates.
+Imports System.ComponentModel
+Imports System.Drawing
+Imports System.Windows.Forms
+
+Namespace Infragistics.Win.UltraWinScrollBar
+
+    ''' <summary>Range and behaviour settings of the scroll bar.</summary>
+    Public Class ScrollBarInfo
+        Public Property Enabled As Boolean = True
+        Public Property Minimum As Integer = 0
+        Public Property Maximum As Integer = 100
+        Public Property SmallChange As Integer = 1
+        Public Property LargeChange As Integer = 10
+        Public Property Value As Integer
+        Public Property Orientation As Orientation = Orientation.Horizontal
+        Public Property ScrollTipsEnabled As Boolean
+        Public Property SetFocusOnClick As Boolean
+    End Class
+
+    ''' <summary>
+    ''' Scroll bar drawn as its two arrow buttons (the thumb track is left out). A press on the top /
+    ''' left arrow raises Scroll with SmallDecrement, on the bottom / right arrow with SmallIncrement,
+    ''' and repeats while the button is held.
+    ''' </summary>
+    Public Class UltraScrollBar
+        Inherits Control
+        Implements ISupportInitialize
+
+        Private oInfo As New ScrollBarInfo
+        Private WithEvents tmrRepeat As New Timer
+        Private eHeld As ScrollEventType = ScrollEventType.EndScroll
+
+        Public Event Scroll As ScrollEventHandler
+        Public Event ValueChanged As EventHandler
+
+        Public Sub New()
+            SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
+        End Sub
+
+        Public ReadOnly Property ScrollBarInfo As ScrollBarInfo
+            Get
+                Return oInfo
+            End Get
+        End Property
+        Public Property NonAutoSize As Size
+        Public Property Minimum As Integer
+            Get
+                Return oInfo.Minimum
+            End Get
+            Set(ByVal value As Integer)
+                oInfo.Minimum = value
+            End Set
+        End Property
+        Public Property Maximum As Integer
+            Get
+                Return oInfo.Maximum
+            End Get
+            Set(ByVal value As Integer)
+                oInfo.Maximum = value
+            End Set
+        End Property
+        Public Property SmallChange As Integer
+            Get
+                Return oInfo.SmallChange
+            End Get
+            Set(ByVal value As Integer)
+                oInfo.SmallChange = value
+            End Set
+        End Property
+        Public Property LargeChange As Integer
+            Get
+                Return oInfo.LargeChange
+            End Get
+            Set(ByVal value As Integer)
+                oInfo.LargeChange = value
+            End Set
+        End Property
+        Public Property Value As Integer
+            Get
+                Return oInfo.Value
+            End Get
+            Set(ByVal value As Integer)
+                If value = oInfo.Value Then Exit Property
+                oInfo.Value = value
+                RaiseEvent ValueChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
+
+        Private Function FirstButton() As Rectangle
+            If oInfo.Orientation = Orientation.Vertical Then Return New Rectangle(0, 0, Width, Height \ 2)
+            Return New Rectangle(0, 0, Width \ 2, Height)
+        End Function
+        Private Function SecondButton() As Rectangle
+            If oInfo.Orientation = Orientation.Vertical Then Return New Rectangle(0, Height \ 2, Width, Height - Height \ 2)
+            Return New Rectangle(Width \ 2, 0, Width - Width \ 2, Height)
+        End Function
+
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            Dim bVertical As Boolean = (oInfo.Orientation = Orientation.Vertical)
+            Dim eState1 As ButtonState = If(eHeld = ScrollEventType.SmallDecrement, ButtonState.Pushed, ButtonState.Normal)
+            Dim eState2 As ButtonState = If(eHeld = ScrollEventType.SmallIncrement, ButtonState.Pushed, ButtonState.Normal)
+            If Not (Enabled AndAlso oInfo.Enabled) Then eState1 = ButtonState.Inactive : eState2 = ButtonState.Inactive
+            ControlPaint.DrawScrollButton(e.Graphics, FirstButton, If(bVertical, ScrollButton.Up, ScrollButton.Left), eState1)
+            ControlPaint.DrawScrollButton(e.Graphics, SecondButton, If(bVertical, ScrollButton.Down, ScrollButton.Right), eState2)
+        End Sub
+
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            MyBase.OnMouseDown(e)
+            If e.Button <> MouseButtons.Left OrElse Not oInfo.Enabled Then Exit Sub
+            If oInfo.SetFocusOnClick Then Focus()
+            eHeld = If(FirstButton.Contains(e.Location), ScrollEventType.SmallDecrement, ScrollEventType.SmallIncrement)
+            Invalidate()
+            StepValue()
+            tmrRepeat.Interval = 400
+            tmrRepeat.Start()
+        End Sub
+        Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
+            tmrRepeat.Stop()
+            eHeld = ScrollEventType.EndScroll
+            Invalidate()
+            MyBase.OnMouseUp(e)
+        End Sub
+        Private Sub tmrRepeat_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrRepeat.Tick
+            tmrRepeat.Interval = 80
+            StepValue()
+        End Sub
+
+        ''' <summary>One arrow step: the value moves by SmallChange within its range, then Scroll is raised.</summary>
+        Private Sub StepValue()
+            Dim lOld As Integer = oInfo.Value
+            Dim lTop As Integer = Math.Max(oInfo.Minimum, oInfo.Maximum - oInfo.LargeChange + 1)
+            Dim lNew As Integer = lOld + If(eHeld = ScrollEventType.SmallDecrement, -oInfo.SmallChange, oInfo.SmallChange)
+            lNew = Math.Min(Math.Max(lNew, oInfo.Minimum), lTop)
+            Dim oArgs As New ScrollEventArgs(eHeld, lOld, lNew, If(oInfo.Orientation = Orientation.Vertical, ScrollOrientation.VerticalScroll, ScrollOrientation.HorizontalScroll))
+            RaiseEvent Scroll(Me, oArgs)
+            Value = oArgs.NewValue
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+End Namespace

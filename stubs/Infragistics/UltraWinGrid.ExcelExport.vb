@@ -1,0 +1,119 @@
+' Stand-in for Infragistics.Win.UltraWinGrid.ExcelExport and Infragistics.Documents.Excel (Infragistics
+' Excel export): writes the grid's shown columns and its rows to a real .xls or .xlsx through NPOI.
+Imports System.ComponentModel
+Imports System.IO
+Imports System.Text.RegularExpressions
+Imports NPOI.HSSF.UserModel
+Imports NPOI.SS.UserModel
+Imports NPOI.XSSF.UserModel
+
+Namespace Infragistics.Documents.Excel
+    Public Enum WorkbookFormat
+        Excel97To2003 = 0
+        Excel2007 = 1
+    End Enum
+End Namespace
+
+Namespace Infragistics.Win.UltraWinGrid.ExcelExport
+
+    ''' <summary>Raised for each data cell before it is written; Value may be changed, Cancel skips the cell.</summary>
+    Public Class CellExportingEventArgs
+        Inherits EventArgs
+        Public Sub New(ByVal oRow As UltraGridRow, ByVal oColumn As UltraGridColumn, ByVal oValue As Object)
+            GridRow = oRow
+            GridColumn = oColumn
+            Value = oValue
+        End Sub
+        Public ReadOnly Property GridRow As UltraGridRow
+        Public ReadOnly Property GridColumn As UltraGridColumn
+        Public Property Value As Object
+        Public Property Cancel As Boolean
+    End Class
+
+    Public Class UltraGridExcelExporter
+        Inherits Component
+
+        Public Event CellExporting(ByVal sender As Object, ByVal e As CellExportingEventArgs)
+
+        Public Sub New()
+        End Sub
+        Public Sub New(ByVal oContainer As IContainer)
+            oContainer.Add(Me)
+        End Sub
+
+        ''' <summary>One sheet: the column captions, then the rows as shown (group rows as a line with their text).</summary>
+        Public Sub Export(ByVal oGrid As UltraGrid, ByVal sFileName As String, ByVal eFormat As Infragistics.Documents.Excel.WorkbookFormat)
+            Dim oBook As IWorkbook
+            If eFormat = Infragistics.Documents.Excel.WorkbookFormat.Excel2007 Then
+                oBook = New XSSFWorkbook()
+            Else
+                oBook = New HSSFWorkbook()
+            End If
+            Dim oSheet As ISheet = oBook.CreateSheet("Tabelle1")
+            Dim oBold As ICellStyle = oBook.CreateCellStyle()
+            Dim oFont As IFont = oBook.CreateFont()
+            oFont.IsBold = True
+            oBold.SetFont(oFont)
+            oBold.WrapText = True
+            Dim aCols As List(Of UltraGridColumn) = oGrid.GetVisibleColumns()
+            Dim dicStyles As New Dictionary(Of String, ICellStyle)
+
+            Dim oHead As IRow = oSheet.CreateRow(0)
+            For i As Integer = 0 To aCols.Count - 1
+                Dim oCell As ICell = oHead.CreateCell(i)
+                oCell.SetCellValue(aCols(i).Header.Caption.Replace(vbCr, ""))
+                oCell.CellStyle = oBold
+                oSheet.SetColumnWidth(i, Math.Min(255, Math.Max(8, aCols(i).Width \ 7)) * 256)
+            Next
+            Dim lLine As Integer = 1
+            WriteRows(oBook, oSheet, oGrid.Rows, aCols, oBold, dicStyles, lLine)
+
+            Using oStream As New FileStream(sFileName, FileMode.Create, FileAccess.Write)
+                oBook.Write(oStream)
+            End Using
+            oBook.Close()
+        End Sub
+
+        Private Sub WriteRows(ByVal oBook As IWorkbook, ByVal oSheet As ISheet, ByVal oRows As RowsCollection, ByVal aCols As List(Of UltraGridColumn),
+                              ByVal oBold As ICellStyle, ByVal dicStyles As Dictionary(Of String, ICellStyle), ByRef lLine As Integer)
+            For Each oRow As UltraGridRow In oRows
+                Dim oLine As IRow = oSheet.CreateRow(lLine)
+                lLine += 1
+                If oRow.IsGroupByRow Then
+                    Dim oCell As ICell = oLine.CreateCell(0)
+                    oCell.SetCellValue(oRow.Description)
+                    oCell.CellStyle = oBold
+                    WriteRows(oBook, oSheet, CType(oRow, UltraGridGroupByRow).Rows, aCols, oBold, dicStyles, lLine)
+                    Continue For
+                End If
+                For i As Integer = 0 To aCols.Count - 1
+                    Dim oValue As Object = oRow.GetCellValue(aCols(i))
+                    Dim e As New CellExportingEventArgs(oRow, aCols(i), oValue)
+                    RaiseEvent CellExporting(Me, e)
+                    If e.Cancel OrElse e.Value Is Nothing OrElse IsDBNull(e.Value) Then Continue For
+                    Dim oCell As ICell = oLine.CreateCell(i)
+                    If TypeOf e.Value Is String OrElse TypeOf e.Value Is Boolean OrElse TypeOf e.Value Is Date OrElse Not IsNumeric(e.Value) Then
+                        ' Unchanged values are written as the grid shows them (value-list text, format).
+                        oCell.SetCellValue(If(e.Value Is oValue, oRow.oGrid.GetCellText(oRow, aCols(i)), Convert.ToString(e.Value)))
+                    Else
+                        oCell.SetCellValue(CDbl(e.Value))
+                        If aCols(i).Format <> "" Then oCell.CellStyle = GetNumberStyle(oBook, aCols(i).Format, dicStyles)
+                    End If
+                Next
+            Next
+        End Sub
+
+        ''' <summary>The column's .NET number format as an Excel format ("0.000E00" becomes "0.000E+00").</summary>
+        Private Shared Function GetNumberStyle(ByVal oBook As IWorkbook, ByVal sFormat As String, ByVal dicStyles As Dictionary(Of String, ICellStyle)) As ICellStyle
+            Dim sExcel As String = Regex.Replace(sFormat, "E[-+]?(?=[0#])", "E+")
+            Dim oStyle As ICellStyle = Nothing
+            If Not dicStyles.TryGetValue(sExcel, oStyle) Then
+                oStyle = oBook.CreateCellStyle()
+                oStyle.DataFormat = oBook.CreateDataFormat().GetFormat(sExcel)
+                dicStyles.Add(sExcel, oStyle)
+            End If
+            Return oStyle
+        End Function
+    End Class
+
+End Namespace
