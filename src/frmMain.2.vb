@@ -608,7 +608,7 @@ Partial Public Class frmMain
             lLine = Convert.ToInt32(dr(1))
 
             Select Case lLine
-                Case 201, 291 ' Zerfallsprozesse
+                Case 108, 109 ' Zerfallsprozesse
                     dr(4) = ""
                 Case 304
                     dr(2) = "Dichte"

@@ -129,6 +129,7 @@ Partial Public Class frmMain
 
         ' The licence file is re-read even after a failed registration, so the state matches the
         ' file.
+        oLicense.LookupOnline = AddressOf GetIDsOnline
         oLicense.RegisterLicense(bClearOldKey)
 
         If oLicense.ErrorMsg <> "" Then

@@ -50,6 +50,60 @@ Partial Public Class frmMain
         Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' The search keeps one instance, so a second opening shows the last search; the other dialogs
+    ''' start anew each time.
+    ''' </summary>
+    Private Sub TsmiSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TsmiSearch.Click
+        frmSearch.ShowDialog(Me)
+    End Sub
+
+    Private Sub TsmiForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TsmiAWerte.Click, TsmiGWDeutsch.Click, TsmiGWSchweiz.Click, tsmiDictionary.Click, TsmiInformation.Click, TsmiZerfallsberechnung.Click, TsmiNuklidvektor.Click, TsmiTransportberechnung.Click, TsmiAbschirmberechnung.Click, tsmiDosisLuftHaut.Click
+        Dim oForm As Form = Nothing
+
+        Select Case CType(sender, ToolStripItem).Name
+            Case "TsmiAWerte" : oForm = New frmIAEA
+            Case "TsmiGWDeutsch" : oForm = New frmSSVDeutsch
+            Case "TsmiGWSchweiz" : oForm = New frmSSVSchweiz
+            Case "tsmiDictionary" : oForm = New frmDictionary
+            Case "TsmiInformation" : oForm = New frmAbout
+            Case "TsmiZerfallsberechnung" : oForm = New frmZerfall
+            Case "TsmiNuklidvektor" : oForm = New frmNVCalc
+            Case "TsmiTransportberechnung" : oForm = New frmTransportrechner
+            Case "TsmiAbschirmberechnung" : oForm = New frmAbschirmrechner
+            Case "tsmiDosisLuftHaut" : oForm = New frmAbschirmrechner2
+        End Select
+
+        oForm.ShowDialog(Me)
+        oForm.Dispose()
+    End Sub
+
+    Private Sub TsmiUranberechnung_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TsmiUranberechnung.Click
+        ShowComingSoon()
+    End Sub
+
+    Private Sub tsmiRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiRegister.Click
+        Registrieren()
+    End Sub
+
+    Private Sub TsmiUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TsmiUpdate.Click
+        Check4Update(False)
+    End Sub
+
+    Private Sub tsmiHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiHelp.Click
+        Dim sMsg As String = "Nuklid suchen: Namen wie Co-60 oder Tc-99m eingeben und Enter drücken," & vbCrLf &
+                             "oder links Element und Masse wählen." & vbCrLf & vbCrLf &
+                             "Menü Suchen: Nuklide nach Alpha-, Beta- oder Gammaenergie." & vbCrLf &
+                             "Menü Tabelle: Grenzwerte Deutschland, Schweiz, Transport und Wörterbuch." & vbCrLf &
+                             "Menü Berechnen: Zerfall, Nuklidvektor, Abschirmung, Dosis und Transport." & vbCrLf & vbCrLf &
+                             "Rechtsklick auf eine Tabelle des Hauptfensters speichert sie als Excel-Datei."
+        MessageBoxEx.Show(sMsg, Setting.AppName & " - Hilfe", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub lblTest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblTest.Click
+        MessageBoxEx.Show("Testmodus" & vbCrLf & "Daten: " & Setting.AppData, Setting.AppName)
+    End Sub
+
     Private Sub Tmr_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tmr.Tick
         TslblTime.Text = Format(Now, "HH:mm:ss")
         TslblDate.Text = Format(Now, "dd.MM.yyyy")

@@ -1,0 +1,82 @@
+Imports System.Reflection
+Imports System.Threading
+Imports System.Windows.Forms
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program's forms on one UI thread with its message loop, as the program does, and
+''' answers the message boxes they show with eAnswer, keeping their texts in lstMessages.
+''' </summary>
+Public Module UiHarness
+
+    Public lstMessages As New List(Of String)
+    Public eAnswer As DialogResult = DialogResult.OK
+    Private oInvoker As Control
+
+    Public ReadOnly Property frmMain As SISyII.frmMain
+        Get
+            Return Global.SISyII.My.MyProject.Forms.frmMain
+        End Get
+    End Property
+
+    ''' <summary>Runs oAction on the UI thread; its exception is thrown here.</summary>
+    Public Sub UI(ByVal oAction As Action)
+        Dim oError As Exception = Nothing
+        If oInvoker Is Nothing Then StartUiThread()
+        oInvoker.Invoke(Sub()
+                            Try
+                                oAction()
+                            Catch ex As Exception
+                                oError = ex
+                            End Try
+                        End Sub)
+        If oError IsNot Nothing Then Throw New TargetInvocationException(oError)
+    End Sub
+
+    ''' <summary>Shows the main window once, as the program starts it.</summary>
+    Public Sub StartProgram()
+        UI(Sub()
+               If Not frmMain.Visible Then frmMain.Show()
+               Application.DoEvents()
+           End Sub)
+    End Sub
+
+    ''' <summary>Raises a control's event the way the control does, through its On... method.</summary>
+    Public Sub Raise(ByVal oControl As Object, ByVal sEvent As String, ByVal e As EventArgs)
+        oControl.GetType().GetMethod("On" & sEvent, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public,
+                                     Nothing, {e.GetType()}, Nothing).Invoke(oControl, {e})
+    End Sub
+
+    ''' <summary>Calls a form's private method, e.g. a handler that no control raises here.</summary>
+    Public Function CallPrivate(ByVal oObject As Object, ByVal sName As String, ParamArray aArgs() As Object) As Object
+        Return oObject.GetType().GetMethod(sName, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(oObject, aArgs)
+    End Function
+
+    Private Sub StartUiThread()
+        Dim oReady As New ManualResetEvent(False)
+        Dim oThread As New Thread(Sub()
+                                      oInvoker = New Control
+                                      oInvoker.CreateControl()
+                                      Dim oTimer As New System.Windows.Forms.Timer With {.Interval = 200}
+                                      AddHandler oTimer.Tick, AddressOf AnswerMessageBoxes
+                                      oTimer.Start()
+                                      oReady.Set()
+                                      Application.Run()
+                                  End Sub)
+        oThread.SetApartmentState(ApartmentState.STA)
+        oThread.IsBackground = True
+        oThread.Start()
+        oReady.WaitOne()
+    End Sub
+
+    Private Sub AnswerMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
+        For Each oForm As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If oForm.GetType().Name = "MessageBoxForm" AndAlso oForm.Visible Then
+                lstMessages.Add(CStr(oForm.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(oForm)))
+                oForm.DialogResult = eAnswer
+            End If
+        Next
+    End Sub
+
+End Module
