@@ -12,6 +12,8 @@ Public Module UiHarness
 
     Public lstMessages As New List(Of String)
     Public eAnswer As DialogResult = DialogResult.OK
+    ''' <summary>The text typed into an InputBox, which is then confirmed.</summary>
+    Public sInput As String = ""
     Private oInvoker As Control
 
     Public ReadOnly Property frmMain As SISyII.frmMain
@@ -75,6 +77,9 @@ Public Module UiHarness
             If oForm.GetType().Name = "MessageBoxForm" AndAlso oForm.Visible Then
                 lstMessages.Add(CStr(oForm.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(oForm)))
                 oForm.DialogResult = eAnswer
+            ElseIf oForm.GetType() Is GetType(Form) AndAlso oForm.AcceptButton IsNot Nothing AndAlso oForm.Visible Then
+                oForm.Controls.OfType(Of TextBox)().First().Text = sInput
+                oForm.AcceptButton.PerformClick()
             End If
         Next
     End Sub
