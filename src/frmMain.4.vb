@@ -671,4 +671,33 @@ Partial Public Class frmMain
 
     End Sub
 
+#Region "Zerfallsgrafik Maus"
+
+    ''' <summary>
+    ''' Merkt das Nuklid im Kästchen unter dem Mauszeiger, wie PaintDecayChart die Kästchen legt
+    ''' (Spalte NZahl ab lNMin, Zeile PZahl abwärts ab lPMax); das blasse Kästchen ist das Nuklid
+    ''' ohne Meta. Außerhalb der Kästchen bleibt sMouseOverNuc leer.
+    ''' </summary>
+    Private Sub picZerfall_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picZerfall.MouseUp
+        Dim MyRowCol As DataRow()
+
+        sMouseOverNuc = ""
+        If rDecayBoxSize <= 0 Then Exit Sub
+        Dim lN As Integer = lNMin + CInt(Math.Floor(e.X / rDecayBoxSize))
+        Dim lP As Integer = lPMax - CInt(Math.Floor(e.Y / rDecayBoxSize))
+        If lN > lNMax Or lP < lPMin Then Exit Sub
+        MyRowCol = dtNuklide.Select("Meta = False and NZahl = " & lN.ToString & " and PZahl = " & lP.ToString)
+        If MyRowCol.Count = 0 Then MyRowCol = dtNuklide.Select("NZahl = " & lN.ToString & " and PZahl = " & lP.ToString)
+        If MyRowCol.Count > 0 Then sMouseOverNuc = MyRowCol(0).Item("Name").ToString
+    End Sub
+
+    ''' <summary>Zeigt das Nuklid des doppelt angeklickten Kästchens, wie eine Suche im Suchfeld.</summary>
+    Private Sub picZerfall_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles picZerfall.DoubleClick
+        If sMouseOverNuc = "" Then Exit Sub
+        txtSuche.Text = sMouseOverNuc
+        NewNuclideSearch()
+    End Sub
+
+#End Region
+
 End Class

@@ -77,7 +77,7 @@ Partial Public Class frmZerfall
 				If rActStart < rActEnd Then sError = "Beginn-Aktivität < Ende-Aktivität"
 			Else
 				If Not IsDate(dteEnde.Text) Or Not IsDate(timEnde.Text) Then sError = "Ungültiges Ende"
-				If rActStart > rActEnd Then sError = "Beginn-Aktivität > Ende-Aktivität"
+				If rActStart < rActEnd Then sError = "Beginn-Aktivität < Ende-Aktivität"
 			End If
 			' Each check overwrites sError, so only the last failing one is shown; the zero checks
 			' come last and also keep the logarithm below away from zero.

@@ -140,8 +140,17 @@ Partial Public Class frmZerfall
 
     End Sub
 
+    ''' <summary>
+    ''' Sperrt die Felder, die die gewählte Berechnung ausgibt: bei Aktivität die Aktivität am
+    ''' anderen Ende, bei Zeitpunkt Datum und Uhrzeit am anderen Ende.
+    ''' </summary>
     Private Sub SetValues()
-
+        GetValues()
+        Dim bTime As Boolean = (optCalcMode.CheckedIndex = 1)
+        txtAktBeginn.ReadOnly = Not bTime And Not bForward
+        txtAktEnde.ReadOnly = Not bTime And bForward
+        dteBeginn.ReadOnly = bTime And Not bForward : timBeginn.ReadOnly = dteBeginn.ReadOnly
+        dteEnde.ReadOnly = bTime And bForward : timEnde.ReadOnly = dteEnde.ReadOnly
     End Sub
 
 
