@@ -122,12 +122,12 @@ Public Class frmNVCalc
             dAnteil = 0.0
             dAktTest = 0.0
             ' On the total-activity path dr(3) is scratch space. It first holds each nuclide's
-            ' decay factor from vector to measurement date, then that factor divided by the sum of
-            ' all factors. It is overwritten with the real measurement share further down.
+            ' vector share times its decay factor from vector to measurement date, then that
+            ' product divided by the sum of all products (the measurement share).
             For Each dr As DataRow In dtInventar.Rows
                 sNuc = Trim(CStr(dr(0)))
                 dHWZ = CDbl(dr(8))
-                dr(3) = CalcZerfallsfaktor(NuklDate, MeaDate, dHWZ, 0.0)
+                dr(3) = dr(1) * CalcZerfallsfaktor(NuklDate, MeaDate, dHWZ, 0.0)
                 dAnteil = dAnteil + dr(3)
             Next
             For Each dr As DataRow In dtInventar.Rows
@@ -536,7 +536,7 @@ Public Class frmNVCalc
 
     Private Sub dteZiel_AfterExitEditMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles dteZiel.AfterExitEditMode
 
-        Me.grdInventar.DisplayLayout.Bands(0).Columns(2). _
+        Me.grdInventar.DisplayLayout.Bands(0).Columns(5). _
              Header.Caption = "Anteil " & Format(Me.dteZiel.Value, "dd.MM.yyyy").ToString
 
     End Sub

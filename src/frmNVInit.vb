@@ -273,7 +273,7 @@ Public Class frmNVInit
         sValue = grdVektor.ActiveRow.Cells("Nuklid").Value.ToString
         iRow = frmMain.GetRowIndexGrid(grdVektor, "Nuklid", sValue)
         If iRow > -1 Then
-            dtVektor.Rows.RemoveAt(iRow)
+            dtVektor.Rows.Remove(grdVektor.Rows(iRow).ListObject.Row)
             CalcSum()
         End If
 

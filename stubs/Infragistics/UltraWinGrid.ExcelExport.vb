@@ -1,5 +1,5 @@
 ' Stand-in for Infragistics.Win.UltraWinGrid.ExcelExport and Infragistics.Documents.Excel (Infragistics
-' Excel export): writes the grid's shown columns and its rows to a real .xls or .xlsx through NPOI.
+' Excel export): writes the grid's shown columns, its rows and summaries to a real .xls or .xlsx through NPOI.
 Imports System.ComponentModel
 Imports System.IO
 Imports System.Text.RegularExpressions
@@ -67,6 +67,17 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
             Next
             Dim lLine As Integer = 1
             WriteRows(oBook, oSheet, oGrid.Rows, aCols, oBold, dicStyles, lLine)
+            ' The summaries (footer) follow as one line, each under its position column.
+            Dim oBand As UltraGridBand = oGrid.DisplayLayout.Bands(0)
+            For Each oSum As SummarySettings In oBand.Summaries
+                Dim oSource As UltraGridColumn = oBand.Columns.Find(oSum.SourceColumnKey)
+                Dim lIdx As Integer = aCols.FindIndex(Function(c) String.Equals(c.Key, oSum.SummaryPositionColumnKey, StringComparison.OrdinalIgnoreCase))
+                If oSource Is Nothing OrElse lIdx < 0 Then Continue For
+                Dim oFoot As IRow = If(oSheet.GetRow(lLine), oSheet.CreateRow(lLine))
+                Dim oCell As ICell = oFoot.CreateCell(lIdx)
+                oCell.SetCellValue(oSum.Calculate(oGrid.Rows.Cast(Of UltraGridRow).Where(Function(r) Not r.IsGroupByRow).Select(Function(r) r.GetCellValue(oSource))))
+                If aCols(lIdx).Format <> "" Then oCell.CellStyle = GetNumberStyle(oBook, aCols(lIdx).Format, dicStyles)
+            Next
 
             Using oStream As New FileStream(sFileName, FileMode.Create, FileAccess.Write)
                 oBook.Write(oStream)

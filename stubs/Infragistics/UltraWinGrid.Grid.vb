@@ -247,6 +247,11 @@ Namespace Infragistics.Win.UltraWinGrid
                 Case ListChangedType.PropertyDescriptorAdded, ListChangedType.PropertyDescriptorDeleted, ListChangedType.PropertyDescriptorChanged
                     SyncColumns()
                     bDirty = True
+                Case ListChangedType.ItemDeleted
+                    ' A removed row ends the editing of its cell, once the removal is complete.
+                    If oEditCell IsNot Nothing AndAlso IsHandleCreated Then BeginInvoke(New MethodInvoker(Sub() If oEditCell IsNot Nothing AndAlso
+                        (oEditCell.Row.oDataRow.RowState And (DataRowState.Deleted Or DataRowState.Detached)) <> 0 Then ExitEdit(False)))
+                    bDirty = True
                 Case Else
                     bDirty = True
             End Select
