@@ -572,4 +572,38 @@ Partial Public Class frmMain
 
 #End Region
 
+#Region "   Excel-Export der Tabellen"
+
+    ''' <summary>
+    ''' A right click saves that grid as shown to an Excel file chosen in the save dialog.
+    ''' </summary>
+    Private Sub grdAlphaBetaGammaData_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grdAlpha.MouseUp, grdBeta.MouseUp, grdGamma.MouseUp, grdData.MouseUp
+
+        Dim oGrid As UltraGrid = CType(sender, UltraGrid)
+        Dim oDlg As SaveFileDialog
+        Dim oUEEX As UltraWinGrid.ExcelExport.UltraGridExcelExporter
+
+        If e.Button <> Windows.Forms.MouseButtons.Right Then Exit Sub
+        If oGrid.Rows.Count < 1 Then Exit Sub
+
+        oDlg = New SaveFileDialog()
+        oDlg.Filter = "Excel97To2003 (*.xls)|*.xls|Excel2007To... (*.xlsx)|*.xlsx"
+        oDlg.InitialDirectory = My.Settings.sXLSPath
+        oDlg.FileName = sNuclideShowed & " " & Mid(oGrid.Name, 4)
+
+        If oDlg.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+            Cursor = Cursors.WaitCursor
+            oUEEX = New UltraWinGrid.ExcelExport.UltraGridExcelExporter
+            Select Case oDlg.FilterIndex
+                Case 1 : oUEEX.Export(oGrid, oDlg.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel97To2003)
+                Case 2 : oUEEX.Export(oGrid, oDlg.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)
+            End Select
+
+            My.Settings.sXLSPath = AddBackslash(System.IO.Path.GetDirectoryName(oDlg.FileName))
+            Cursor = Cursors.Default
+        End If
+    End Sub
+
+#End Region
+
 End Class

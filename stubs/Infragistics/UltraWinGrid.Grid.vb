@@ -518,7 +518,8 @@ Namespace Infragistics.Win.UltraWinGrid
             For Each oCol As UltraGridColumn In GetVisibleColumns()
                 lLines = Math.Max(lLines, oCol.Header.Caption.Split(ControlChars.Lf).Length)
             Next
-            Return lLines * Font.Height + 6
+            ' The drawn line is higher than Font.Height under Mono; a last line that doesn't fit isn't drawn.
+            Return lLines * TextRenderer.MeasureText("X", Font).Height + 6
         End Function
         Private Function FooterHeight() As Integer
             Return If(DisplayLayout.Bands(0).Summaries.Count > 0, RowHeight, 0)

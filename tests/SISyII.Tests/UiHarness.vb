@@ -12,6 +12,8 @@ Public Module UiHarness
 
     Public lstMessages As New List(Of String)
     Public eAnswer As DialogResult = DialogResult.OK
+    ''' <summary>The next save dialog gets this file name (its extension picks the file type) and is confirmed.</summary>
+    Public sSaveFile As String = ""
     ''' <summary>The text typed into an InputBox, which is then confirmed.</summary>
     Public sInput As String = ""
     Private oInvoker As Control
@@ -62,6 +64,7 @@ Public Module UiHarness
                                       oInvoker.CreateControl()
                                       Dim oTimer As New System.Windows.Forms.Timer With {.Interval = 200}
                                       AddHandler oTimer.Tick, AddressOf AnswerMessageBoxes
+                                      AddHandler oTimer.Tick, AddressOf AnswerSaveDialogs
                                       oTimer.Start()
                                       oReady.Set()
                                       Application.Run()
@@ -81,6 +84,22 @@ Public Module UiHarness
                 oForm.Controls.OfType(Of TextBox)().First().Text = sInput
                 oForm.AcceptButton.PerformClick()
             End If
+        Next
+    End Sub
+
+    ''' <summary>Mono's file dialog is a DialogForm whose owner field holds the SaveFileDialog.</summary>
+    Private Sub AnswerSaveDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        Const eFlags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+        For Each oForm As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If sSaveFile = "" OrElse oForm.GetType().Name <> "DialogForm" OrElse Not oForm.Visible Then Continue For
+            Dim oDlg As SaveFileDialog = TryCast(oForm.GetType().GetField("owner", eFlags).GetValue(oForm), SaveFileDialog)
+            If oDlg Is Nothing Then Continue For
+            Dim aFilter() As String = oDlg.Filter.Split("|"c)
+            Dim lType As Integer = Array.IndexOf(aFilter, "*" & IO.Path.GetExtension(sSaveFile))
+            If lType > 0 Then CType(GetType(FileDialog).GetField("fileTypeComboBox", eFlags).GetValue(oDlg), ComboBox).SelectedIndex = lType \ 2
+            CType(GetType(FileDialog).GetField("fileNameComboBox", eFlags).GetValue(oDlg), ComboBox).Text = sSaveFile
+            sSaveFile = ""
+            CType(GetType(FileDialog).GetField("openSaveButton", eFlags).GetValue(oDlg), Button).PerformClick()
         Next
     End Sub
 
