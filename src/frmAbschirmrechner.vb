@@ -146,9 +146,9 @@ Public Class frmAbschirmrechner
         If iCount < 1 Then Return 0
         drRow = dtAufbau.Rows(iCount - 1)
         rBLw1 = CDbl(drRow("myd"))
-        ' The row before may belong to a lower energy or lie at or above rMyD; then there is no
+        ' The row before may belong to a lower energy or lie above rMyD; then there is no
         ' bracket and 0 is returned.
-        If rBLw1 >= rMyD Then Return 0
+        If rBLw1 > rMyD Then Return 0
         rBL1 = CDbl(drRow("B"))
 
         If rBLw1 = rBLw2 Then

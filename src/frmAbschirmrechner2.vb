@@ -650,6 +650,7 @@ Public Class frmAbschirmrechner2
             Me.txtAbstand.Text = .rShieldDistance.ToString
             Me.txtAkt.Text = FormatSci(.rShieldActivity, "0.0E+00")
             Me.txtDicke.Text = .rShieldThickness.ToString
+            Me.txtDauer.Text = .lShieldDuration.ToString
         End With
 
         'Werte normieren
@@ -748,7 +749,7 @@ Public Class frmAbschirmrechner2
         End Try
         CalcDL()
     End Sub
-    Private Sub txtAkt_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAkt.KeyDown
+    Private Sub txtAkt_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAkt.KeyDown, txtAbstand.KeyDown
         If e.KeyCode = Keys.Enter Then
             CalcDL()
         End If
@@ -757,7 +758,7 @@ Public Class frmAbschirmrechner2
         CheckTextBoxNumericInput(Me.txtAkt, "0.0E-00", e)
 
     End Sub
-    Private Sub txtAkt_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAkt.Leave
+    Private Sub txtAkt_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAkt.Leave, txtAbstand.Leave
         CalcDL()
     End Sub
     Private Sub txtDauer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtDauer.KeyDown

@@ -295,7 +295,7 @@ Public Class frmTransportrechner
 
         aRow = Me.RowSelectGrid()
         If aRow = -1 Then Exit Sub
-        dtTGrid.Rows.RemoveAt(aRow)
+        dtTGrid.Rows.Remove(grdTransport.Rows(aRow).ListObject.Row)
         cmbNuklid.ValueList.ValueListItems(cmbNuklid.SelectedIndex).CheckState = CheckState.Unchecked
         CalcClear()
     End Sub
