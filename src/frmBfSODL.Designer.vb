@@ -50,6 +50,7 @@ Partial Class frmBfSODL
         '
         'dgvData
         '
+        Me.dgvData.AllowUserToAddRows = False
         Me.dgvData.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)

@@ -18,7 +18,7 @@ Public Class frmBfSODL
 
         ' Requests only the latest hourly readings as JSON, the format clsBFSJSON is deserialized
         ' from.
-        sUrl = "https://www.imis.bfs.de/ogc/opendata/ows?service=WFS&version=1.1.0&request=GetFeature&typeName=opendata:odlinfo_odl_1h_latest&outputFormat=application/json"
+        sUrl = My.Settings.sBfSODLURL & "?service=WFS&version=1.1.0&request=GetFeature&typeName=opendata:odlinfo_odl_1h_latest&outputFormat=application/json"
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -107,7 +107,7 @@ Public Class frmBfSODL
                     ' would make it ambiguous.
                     oRow("Geprüft") = "X"
                 End If
-                oRow("Breite/Länge") = l.geometry.coordinates(0).ToString & " / " & l.geometry.coordinates(1).ToString
+                oRow("Breite/Länge") = l.geometry.coordinates(1).ToString & " / " & l.geometry.coordinates(0).ToString
                 oRow("Höhe ü. NN") = l.properties.height_above_sea.ToString
                 oRow("Messgröße") = l.properties.nuclide.ToString
                 oRow("Messdauer") = l.properties.duration.ToString
@@ -116,6 +116,8 @@ Public Class frmBfSODL
             Next
 
             dgvData.DataSource = oTblData
+            ' Mono sizes AllCells columns only as they are added, not for the rows bound with them.
+            dgvData.AutoResizeColumns()
             If oTblData.Rows.Count > 0 Then
                 ' Column index 1 is "Ort", the same value btnOrtSave stores, so the saved location
                 ' is matched against station names; if that returns False, the first row is
@@ -233,7 +235,7 @@ Public Class frmBfSODL
 
         ' The file sits in the application data folder under a fixed name, so each download
         ' replaces the previous copy.
-        sFile = AddBackslash(LCase(Setting.AppData)) & "BfSODLData.txt"
+        sFile = AddBackslash(Setting.AppData) & "BfSODLData.txt"
         lblFile.Text = "Lokale Datei: " & sFile
 
         InitGrid()

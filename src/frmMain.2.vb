@@ -476,6 +476,52 @@ Partial Public Class frmMain
         Dim DLMax As Date
         Dim DLTime As Date
 
+        s = AddBackslash(Setting.AppData) & "BfSODLData.txt"
+        sBfSError = ""
+
+        ' Geladen wird nur auf Wunsch oder ohne gespeicherte Datei; misslingt der Download, bleibt die
+        ' zuletzt gespeicherte Datei und wird angezeigt.
+        If bRefresh Or Not File.Exists(s) Then
+            Try
+                Me.Cursor = Cursors.WaitCursor
+                BfSODLDownloadJSON()
+            Catch ex As Exception
+                sBfSError = ex.Message
+            Finally
+                Me.Cursor = Cursors.Default
+            End Try
+            If sBfSError <> "" Then MessageBoxEx.Show(Me, sBfSError, "Fehler Datendownload BfS ODL")
+        End If
+        If Not File.Exists(s) Then Exit Sub
+
+        tsprgODL.Value = 0
+        tsprgODL.Visible = True
+        Try
+            dt = cODL.ReadODLData(s)
+            bLDR = dt.Rows.Count > 0
+        Catch ex As Exception
+            MessageBoxEx.Show(Me, ex.Message, "Fehler Datenanzeige BfS ODL")
+        Finally
+            tsprgODL.Visible = False
+        End Try
+        If Not bLDR Then Exit Sub
+
+        DLTime = File.GetLastWriteTime(s)
+        DLMin = dt.Compute("Min(Messende)", "")
+        DLMax = dt.Compute("Max(Messende)", "")
+        tslblODLTime.ToolTipText = "Download " & Format(DLTime, "dd.MM.yy HH:mm") & vbNewLine &
+            "Messende " & Format(DLMin, "dd.MM.yy HH:mm") & " bis " & Format(DLMax, "dd.MM.yy HH:mm")
+
+        ' The combo lists the rows themselves, so AppClose reads the picked station from its "Ort".
+        ' A fresh download keeps the station picked in the strip, otherwise "Mein Ort" is shown.
+        With tscmbODLCity.ComboBox
+            s = If(bRefresh And .SelectedIndex >= 0, .Text, My.Settings.sBfSODLOrt)
+            .DisplayMember = "Ort"
+            .DataSource = dt
+            .SelectedIndex = .FindStringExact(s)
+            If .SelectedIndex < 0 Then .SelectedIndex = 0
+        End With
+
     End Sub
 
     ''' <summary>
@@ -488,9 +534,9 @@ Partial Public Class frmMain
         Dim sFile As String = ""
         Dim URL As String = ""
         Dim bfsTmp As New TextBox
-        sFile = AddBackslash(LCase(Setting.AppData)) & "BfSODLData.txt"
+        sFile = AddBackslash(Setting.AppData) & "BfSODLData.txt"
         ' This is a WFS GetFeature request for the latest hourly dose-rate readings as JSON.
-        URL = "https://www.imis.bfs.de/ogc/opendata/ows?service=WFS&version=1.1.0&request=GetFeature&typeName=opendata:odlinfo_odl_1h_latest&outputFormat=application/json"
+        URL = My.Settings.sBfSODLURL & "?service=WFS&version=1.1.0&request=GetFeature&typeName=opendata:odlinfo_odl_1h_latest&outputFormat=application/json"
         'GET JSON
         Dim request As Net.HttpWebRequest = Net.HttpWebRequest.Create(URL)
         Dim response As Net.HttpWebResponse = request.GetResponse()
@@ -625,6 +671,44 @@ Partial Public Class frmMain
 
         Me.Refresh()
 
+    End Sub
+
+#End Region
+
+#Region "BfS ODL"
+
+    ''' <summary>Die vier Elemente der ODL-Leiste folgen dem Menüpunkt.</summary>
+    Private Sub tsmiBfSODL_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiBfSODL.CheckedChanged
+        tslblODLTime.Visible = tsmiBfSODL.Checked
+        tslblODL.Visible = tsmiBfSODL.Checked
+        tscmbODLCity.Visible = tsmiBfSODL.Checked
+        tsbtnODLDownload.Visible = tsmiBfSODL.Checked
+    End Sub
+
+    ''' <summary>
+    ''' Einschalten zeigt zuerst die Messstellen (Mein Ort festlegen), danach füllt die gespeicherte
+    ''' Datei die Leiste.
+    ''' </summary>
+    Private Sub tsmiBfSODL_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiBfSODL.Click
+        tsmiBfSODL.Checked = Not tsmiBfSODL.Checked
+        If Not tsmiBfSODL.Checked Then Exit Sub
+
+        Dim oForm As New frmBfSODL
+        oForm.ShowDialog(Me)
+        oForm.Dispose()
+        BfSODLDownload()
+    End Sub
+
+    Private Sub tsbtnODLDownload_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbtnODLDownload.Click
+        BfSODLDownload(True)
+    End Sub
+
+    Private Sub tscmbODLCity_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tscmbODLCity.SelectedIndexChanged
+        Dim drv As DataRowView = TryCast(tscmbODLCity.SelectedItem, DataRowView)
+        If drv Is Nothing Then Exit Sub
+
+        tslblODL.Text = If(IsDBNull(drv("Wert")), "---", Format(drv("Wert"), "0.000")) & " " & drv("Einheit").ToString
+        tslblODLTime.Text = Format(drv("Messende"), "dd.MM.yy HH:mm")
     End Sub
 
 #End Region

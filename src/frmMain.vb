@@ -40,6 +40,11 @@ Partial Public Class frmMain
     Private Sub frmMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         If CheckIsOldKey() Then Registrieren(True)
         DatabaseDowngradeVektor()
+        ' The strip comes back as it was saved; the "noodl" argument has set the setting False.
+        If My.Settings.bDownloadBfSODL Then
+            tsmiBfSODL.Checked = True
+            BfSODLDownload()
+        End If
     End Sub
 
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

@@ -12,7 +12,7 @@ Public Class clsBFSODL
 
     ''' <summary>
     ''' Liest die gespeicherte GeoJSON-Datei in eine Tabelle, eine Zeile je Messstelle, nach Ort
-    ''' sortiert: Ort, PLZ, Wert (µSv/h, DBNull ohne Messwert), Einheit, Messende.
+    ''' sortiert: Ort, Wert (DBNull ohne Messwert), Einheit, Messende.
     ''' </summary>
     Public Function ReadODLData(ByVal sFile As String) As DataTable
         Dim dtODL As New DataTable
@@ -20,7 +20,6 @@ Public Class clsBFSODL
         Dim i As Integer = 0
 
         dtODL.Columns.Add("Ort", GetType(String))
-        dtODL.Columns.Add("PLZ", GetType(String))
         dtODL.Columns.Add("Wert", GetType(Double))
         dtODL.Columns.Add("Einheit", GetType(String))
         dtODL.Columns.Add("Messende", GetType(Date))
@@ -28,7 +27,7 @@ Public Class clsBFSODL
         RaiseEvent Progress(0)
         For Each oFeature As clsBFSJSONFeature In oJSON.features
             With oFeature.properties
-                dtODL.Rows.Add(.name, .plz, If(.value.HasValue, CObj(.value.Value), DBNull.Value), .unit,
+                dtODL.Rows.Add(.name, If(.value.HasValue, CObj(.value.Value), DBNull.Value), .unit,
                                If(.end_measure.HasValue, CObj(.end_measure.Value), DBNull.Value))
             End With
             i += 1
