@@ -19,17 +19,12 @@ Imports ISeries = Infragistics.UltraChart.Data.Series.ISeries
 Namespace Infragistics.UltraChart.Shared.Styles
 
     Public Enum ChartType
-        ColumnChart = 0
-        BarChart = 1
-        AreaChart = 2
         LineChart = 3
         ScatterChart = 4
     End Enum
 
     Public Enum PaintElementType
         None = 0
-        SolidFill = 1
-        Gradient = 2
     End Enum
 
     Public Enum AxisLabelLayoutBehaviors
@@ -40,29 +35,18 @@ Namespace Infragistics.UltraChart.Shared.Styles
     Public Enum TextOrientation
         Horizontal = 0
         VerticalLeftFacing = 1
-        VerticalRightFacing = 2
     End Enum
 
     Public Enum LineDrawStyle
-        Solid = 0
-        Dash = 1
         Dot = 2
     End Enum
 
     Public Enum AxisRangeType
-        Automatic = 0
         Custom = 1
     End Enum
 
     Public Enum AxisIntervalType
-        Ticks = 0
-        Seconds = 1
-        Minutes = 2
-        Hours = 3
         Days = 4
-        Weeks = 5
-        Months = 6
-        Years = 7
     End Enum
 
     Public Enum AxisTickStyle
@@ -77,26 +61,20 @@ Namespace Infragistics.UltraChart.Shared.Styles
     End Enum
 
     Public Enum ColorModels
-        LinearRange = 0
         RangeColors = 1
     End Enum
 
     Public Enum NullHandling
-        Zero = 0
         DontPlot = 1
     End Enum
 
     Public Enum SymbolIcon
         None = 0
-        Square = 1
         BoxEmpty = 2
     End Enum
 
     Public Enum AxisItemLabelFormat
-        None = 0
-        ItemLabel = 1
         DataValue = 2
-        Custom = 3
     End Enum
 
 End Namespace
@@ -104,7 +82,6 @@ End Namespace
 Namespace Infragistics.UltraChart.Data.Series
 
     Public Interface ISeries
-        Property Label As String
     End Interface
 
 End Namespace
@@ -170,7 +147,6 @@ Namespace Infragistics.UltraChart.Resources.Appearance
 
     Public Class LineChartAppearance
         Public Property NullHandling As Styles.NullHandling
-        Public Property Thickness As Integer = 2
     End Class
 
     Public Class LineAppearance
@@ -187,16 +163,6 @@ Namespace Infragistics.UltraChart.Resources.Appearance
         Public ReadOnly Property ChartAreas As New List(Of ChartArea)
     End Class
 
-    Public Class XYDataPoint
-        Public Sub New(ByVal rX As Double, ByVal rY As Double, ByVal sLabel As String, ByVal bEmpty As Boolean)
-            ValueX = rX : ValueY = rY : Label = sLabel : Empty = bEmpty
-        End Sub
-        Public Property ValueX As Double
-        Public Property ValueY As Double
-        Public Property Label As String
-        Public Property Empty As Boolean
-    End Class
-
     ''' <summary>Where an XY series reads its points: two columns of a DataTable.</summary>
     Public Class XYSeriesData
         Public Property DataSource As Object
@@ -208,10 +174,9 @@ Namespace Infragistics.UltraChart.Resources.Appearance
         Implements ISeries
 
         Friend oOwner As Control
+        Friend ReadOnly Points As New List(Of (X As Double, Y As Double))
 
-        Public Property Label As String = "" Implements ISeries.Label
         Public ReadOnly Property PEs As New List(Of PaintElement)
-        Public ReadOnly Property Points As New List(Of XYDataPoint)
         Public ReadOnly Property Data As New XYSeriesData
 
         ''' <summary>Reads the points from Data.DataSource; rows with an empty X or Y are not plotted.</summary>
@@ -224,7 +189,7 @@ Namespace Infragistics.UltraChart.Resources.Appearance
                     If drv Is Nothing Then Continue For
                     Dim oX As Object = drv(Data.ValueXColumn), oY As Object = drv(Data.ValueYColumn)
                     If IsDBNull(oX) OrElse IsDBNull(oY) Then Continue For
-                    Points.Add(New XYDataPoint(Convert.ToDouble(oX), Convert.ToDouble(oY), "", False))
+                    Points.Add((Convert.ToDouble(oX), Convert.ToDouble(oY)))
                 Next
             End If
             If oOwner IsNot Nothing Then oOwner.Invalidate()
@@ -346,8 +311,7 @@ Namespace Infragistics.Win.UltraWinChart
 
     ''' <summary>XY chart: the bound series as polylines inside the axis ranges (see the file comment).</summary>
     Public Class UltraChart
-        Inherits Control
-        Implements ISupportInitialize
+        Inherits InitializableControl
 
         Private Shared ReadOnly aPalette() As Color = {Color.Blue, Color.Red, Color.Green, Color.DarkOrange, Color.Purple, Color.Brown, Color.Teal, Color.Magenta}
         Private oSeries As ChartLook.SeriesCollection
@@ -399,8 +363,8 @@ Namespace Infragistics.Win.UltraWinChart
                 For Each oSer As ISeries In oSeries
                     Dim xy As ChartLook.XYSeries = TryCast(oSer, ChartLook.XYSeries)
                     If xy Is Nothing Then Continue For
-                    For Each p As ChartLook.XYDataPoint In xy.Points
-                        Dim r As Double = If(bX, p.ValueX, p.ValueY)
+                    For Each p In xy.Points
+                        Dim r As Double = If(bX, p.X, p.Y)
                         If Not s.Fits(r) Then Continue For
                         s.rMin = Math.Min(s.rMin, r) : s.rMax = Math.Max(s.rMax, r)
                     Next
@@ -465,7 +429,6 @@ Namespace Infragistics.Win.UltraWinChart
         Private Shared Sub DrawLine(ByVal g As Graphics, ByVal oLines As ChartLook.GridLinesAppearance, ByVal p1 As PointF, ByVal p2 As PointF)
             Using oPen As New Pen(Color.FromArgb(oLines.AlphaLevel, oLines.Color))
                 If oLines.DrawStyle = Styles.LineDrawStyle.Dot Then oPen.DashStyle = DashStyle.Dot
-                If oLines.DrawStyle = Styles.LineDrawStyle.Dash Then oPen.DashStyle = DashStyle.Dash
                 g.DrawLine(oPen, p1, p2)
             End Using
         End Sub
@@ -501,7 +464,7 @@ Namespace Infragistics.Win.UltraWinChart
             Dim lBottom As Integer = If(TitleBottom.Visible, TitleBottom.Extent, 0)
             Dim rPlot As Rectangle = Rectangle.FromLTRB(Math.Max(oY.Extent, 20) + 5, 20, Width - Padding.Right - 10, Height - Math.Max(oX.Extent, 20) - lBottom)
             If rPlot.Width < 10 OrElse rPlot.Height < 10 Then Exit Sub
-            Dim cBack As Color = If(Not Axis.BackColor.IsEmpty, Axis.BackColor, If(Axis.PE.Fill.IsEmpty, Color.White, Axis.PE.Fill))
+            Dim cBack As Color = ColorOr(Axis.BackColor, ColorOr(Axis.PE.Fill, Color.White))
             Using oBrush As New SolidBrush(cBack)
                 g.FillRectangle(oBrush, rPlot)
             End Using
@@ -543,7 +506,7 @@ Namespace Infragistics.Win.UltraWinChart
 
             ' The series
             Dim bScatter As Boolean = (ChartType = Styles.ChartType.ScatterChart)
-            Dim lThickness As Integer = If(bScatter, ScatterChart.LineAppearance.Thickness, LineChart.Thickness)
+            Dim lThickness As Integer = If(bScatter, ScatterChart.LineAppearance.Thickness, 2)
             Dim lIndex As Integer = 0
             g.SetClip(Rectangle.Inflate(rPlot, 2, 2))
             g.SmoothingMode = SmoothingMode.AntiAlias
@@ -553,8 +516,8 @@ Namespace Infragistics.Win.UltraWinChart
                 Dim cLine As Color = If(xy.PEs.Count > 0 AndAlso Not xy.PEs(0).Fill.IsEmpty, xy.PEs(0).Fill, aPalette(lIndex Mod aPalette.Length))
                 lIndex += 1
                 Dim aPoints As New List(Of PointF)
-                For Each p As ChartLook.XYDataPoint In xy.Points
-                    If sX.Fits(p.ValueX) AndAlso sY.Fits(p.ValueY) Then aPoints.Add(New PointF(sX.Map(p.ValueX), sY.Map(p.ValueY)))
+                For Each p In xy.Points
+                    If sX.Fits(p.X) AndAlso sY.Fits(p.Y) Then aPoints.Add(New PointF(sX.Map(p.X), sY.Map(p.Y)))
                 Next
                 Using oPen As New Pen(cLine, lThickness)
                     If aPoints.Count > 1 AndAlso (Not bScatter OrElse ScatterChart.ConnectWithLines) Then g.DrawLines(oPen, aPoints.ToArray)
@@ -567,11 +530,6 @@ Namespace Infragistics.Win.UltraWinChart
                 End Using
             Next
             g.ResetClip()
-        End Sub
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 

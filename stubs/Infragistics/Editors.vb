@@ -11,29 +11,11 @@ Namespace Infragistics.Win.UltraWinMaskedEdit
 
     Public Enum MaskMode
         Raw = 0
-        IncludeLiterals = 1
-        IncludePromptChars = 2
-        IncludeBoth = 3
     End Enum
 
 End Namespace
 
 Namespace Infragistics.Win.UltraWinEditors
-
-    ''' <summary>How the editors use an Appearance: its settings win over the control's own.</summary>
-    Friend Module EditorLook
-        Friend Function Pick(ByVal cApp As Color, ByVal cOwn As Color, ByVal cDefault As Color) As Color
-            If Not cApp.IsEmpty Then Return cApp
-            Return If(cOwn.IsEmpty, cDefault, cOwn)
-        End Function
-        Friend Function ToHorizontal(ByVal eAlign As HAlign) As HorizontalAlignment
-            Select Case eAlign
-                Case HAlign.Center : Return HorizontalAlignment.Center
-                Case HAlign.Right : Return HorizontalAlignment.Right
-                Case Else : Return HorizontalAlignment.Left
-            End Select
-        End Function
-    End Module
 
     ''' <summary>Text box whose Appearance colours and aligns it; ValueChanged follows the text.</summary>
     Public Class UltraTextEditor
@@ -42,7 +24,7 @@ Namespace Infragistics.Win.UltraWinEditors
 
         Private WithEvents oAppearance As New Appearance
         Private cBack As Color = Color.Empty
-        Protected bInit As Boolean
+        Private bInit As Boolean
 
         Public Event ValueChanged As EventHandler
 
@@ -85,9 +67,13 @@ Namespace Infragistics.Win.UltraWinEditors
         Private Sub ApplyAppearance()
             ' The base constructor sets BackColor before the fields exist.
             If oAppearance Is Nothing Then MyBase.BackColor = cBack : Exit Sub
-            MyBase.BackColor = Pick(oAppearance.BackColor, cBack, SystemColors.Window)
-            MyBase.ForeColor = Pick(oAppearance.ForeColor, Color.Empty, SystemColors.WindowText)
-            TextAlign = ToHorizontal(oAppearance.TextHAlign)
+            MyBase.BackColor = ColorOr(oAppearance.BackColor, ColorOr(cBack, SystemColors.Window))
+            MyBase.ForeColor = ColorOr(oAppearance.ForeColor, SystemColors.WindowText)
+            Select Case oAppearance.TextHAlign
+                Case HAlign.Center : TextAlign = HorizontalAlignment.Center
+                Case HAlign.Right : TextAlign = HorizontalAlignment.Right
+                Case Else : TextAlign = HorizontalAlignment.Left
+            End Select
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -119,7 +105,6 @@ Namespace Infragistics.Win.UltraWinEditors
         Private bFilling As Boolean, bInit As Boolean
 
         Public Event SelectionChanged As EventHandler
-        Public Event ValueChanged As EventHandler
 
         Public Sub New()
             MyBase.DropDownStyle = ComboBoxStyle.DropDown
@@ -179,13 +164,10 @@ Namespace Infragistics.Win.UltraWinEditors
             Set(ByVal value As AutoCompleteMode)
                 eAutoComplete = value
                 Try
-                    Select Case value
-                        Case AutoCompleteMode.Append : MyBase.AutoCompleteMode = Windows.Forms.AutoCompleteMode.Append
-                        Case AutoCompleteMode.Suggest : MyBase.AutoCompleteMode = Windows.Forms.AutoCompleteMode.Suggest
-                        Case AutoCompleteMode.SuggestAppend : MyBase.AutoCompleteMode = Windows.Forms.AutoCompleteMode.SuggestAppend
-                        Case Else : MyBase.AutoCompleteMode = Windows.Forms.AutoCompleteMode.None
-                    End Select
-                    If value > AutoCompleteMode.None Then MyBase.AutoCompleteSource = AutoCompleteSource.ListItems
+                    If value = AutoCompleteMode.Append Then
+                        MyBase.AutoCompleteMode = Windows.Forms.AutoCompleteMode.Append
+                        MyBase.AutoCompleteSource = AutoCompleteSource.ListItems
+                    End If
                 Catch ex As Exception
                 End Try
             End Set
@@ -222,15 +204,12 @@ Namespace Infragistics.Win.UltraWinEditors
             End Set
         End Property
 
-        Public Shadows Property SelectedItem As ValueListItem
+        Public Shadows ReadOnly Property SelectedItem As ValueListItem
             Get
                 Dim i As Integer = SelectedIndex
                 If i < 0 OrElse i >= Items.Count Then Return Nothing
                 Return Items(i)
             End Get
-            Set(ByVal value As ValueListItem)
-                SelectedIndex = Items.IndexOf(value)
-            End Set
         End Property
         ''' <summary>The DataValue of the picked item; typed text that matches no item when there is none.</summary>
         Public Property Value As Object
@@ -314,7 +293,6 @@ Namespace Infragistics.Win.UltraWinEditors
             If oValueList.SortStyle <> ValueListSortStyle.None Then
                 Dim aSorted As New List(Of ValueListItem)(Items)
                 aSorted.Sort(Function(a, b) String.Compare(a.ToString, b.ToString, StringComparison.CurrentCultureIgnoreCase))
-                If oValueList.SortStyle = ValueListSortStyle.Descending Then aSorted.Reverse()
                 Items.Clear()
                 For Each oItem As ValueListItem In aSorted
                     Items.Add(oItem)
@@ -335,11 +313,6 @@ Namespace Infragistics.Win.UltraWinEditors
             MyBase.OnSelectedIndexChanged(e)
             If bFilling OrElse bInit Then Exit Sub
             RaiseEvent SelectionChanged(Me, e)
-            RaiseEvent ValueChanged(Me, e)
-        End Sub
-        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
-            MyBase.OnTextChanged(e)
-            If Not bFilling AndAlso Not bInit AndAlso SelectedIndex < 0 Then RaiseEvent ValueChanged(Me, e)
         End Sub
 
         Private Sub oAppearance_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles oAppearance.Changed
@@ -348,8 +321,8 @@ Namespace Infragistics.Win.UltraWinEditors
         Private Sub ApplyAppearance()
             ' The base constructor sets BackColor before the fields exist.
             If oAppearance Is Nothing Then MyBase.BackColor = cBack : Exit Sub
-            MyBase.BackColor = Pick(oAppearance.BackColor, cBack, SystemColors.Window)
-            MyBase.ForeColor = Pick(oAppearance.ForeColor, Color.Empty, SystemColors.WindowText)
+            MyBase.BackColor = ColorOr(oAppearance.BackColor, ColorOr(cBack, SystemColors.Window))
+            MyBase.ForeColor = ColorOr(oAppearance.ForeColor, SystemColors.WindowText)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -375,7 +348,6 @@ Namespace Infragistics.Win.UltraWinEditors
         Private oDropDown As ToolStripDropDown
         Private bShowing As Boolean
 
-        Public Shadows Event ValueChanged As EventHandler
         Public Event AfterExitEditMode As EventHandler
 
         Public Sub New()
@@ -439,17 +411,12 @@ Namespace Infragistics.Win.UltraWinEditors
             End Set
         End Property
 
+        ''' <summary>The program's masks: {longtime} for a time, {date} for a date.</summary>
         Private Function IsTimeMask() As Boolean
-            Return sMaskInput.ToLower.Contains("time") AndAlso Not sMaskInput.ToLower.Contains("date")
+            Return sMaskInput.ToLower = "{longtime}"
         End Function
         Private Function DisplayFormat() As String
-            Select Case sMaskInput.ToLower
-                Case "{longtime}" : Return "T"
-                Case "{time}" : Return "t"
-                Case "{date} {longtime}" : Return "G"
-                Case "{date} {time}" : Return "g"
-                Case Else : Return "d"
-            End Select
+            Return If(IsTimeMask(), "T", "d")
         End Function
         Private Shared Function ToDate(ByVal value As Object) As Object
             If value Is Nothing OrElse IsDBNull(value) Then Return Nothing
@@ -462,10 +429,8 @@ Namespace Infragistics.Win.UltraWinEditors
             Return Nothing
         End Function
         Private Sub SetValue(ByVal oNew As Object)
-            Dim bChanged As Boolean = Not Object.Equals(oNew, oValue)
             oValue = oNew
             ShowValue()
-            If bChanged AndAlso Not bInit Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
         End Sub
         Private Sub ShowValue()
             MyBase.Text = If(oValue Is Nothing, "", CDate(oValue).ToString(DisplayFormat))
@@ -581,7 +546,7 @@ Namespace Infragistics.Win.UltraWinEditors
 
     ''' <summary>
     ''' A set of option buttons, one per ValueListItem, laid out top to bottom and then in further
-    ''' columns; CheckedIndex / CheckedItem / Value give the checked item, ValueChanged tells a change.
+    ''' columns; CheckedIndex / CheckedItem give the checked item, ValueChanged tells a change.
     ''' </summary>
     Public Class UltraOptionSet
         Inherits Panel
@@ -640,25 +605,11 @@ Namespace Infragistics.Win.UltraWinEditors
                 If Not bInit Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
             End Set
         End Property
-        Public Property CheckedItem As ValueListItem
+        Public ReadOnly Property CheckedItem As ValueListItem
             Get
                 If lChecked < 0 OrElse lChecked >= oItems.Count Then Return Nothing
                 Return oItems(lChecked)
             End Get
-            Set(ByVal value As ValueListItem)
-                CheckedIndex = oItems.IndexOf(value)
-            End Set
-        End Property
-        Public Property Value As Object
-            Get
-                Return If(CheckedItem Is Nothing, Nothing, CheckedItem.DataValue)
-            End Get
-            Set(ByVal value As Object)
-                For i As Integer = 0 To oItems.Count - 1
-                    If Object.Equals(oItems(i).DataValue, value) Then CheckedIndex = i : Exit Property
-                Next
-                CheckedIndex = -1
-            End Set
         End Property
         ''' <summary>The checked item's text; setting it checks the item with that text.</summary>
         Public Overrides Property Text As String
@@ -764,24 +715,16 @@ Namespace Infragistics.Win.UltraWinEditors
 
     ''' <summary>Hands a grid cell's editing to another control (EditingControl, its EditingControlPropertyName).</summary>
     Public Class UltraControlContainerEditor
-        Inherits Component
-        Implements ISupportInitialize
+        Inherits InitializableComponent
 
-        Public Sub New()
-        End Sub
         Public Sub New(ByVal oContainer As IContainer)
-            oContainer.Add(Me)
+            MyBase.New(oContainer)
         End Sub
 
         Public Property Name As String
         Public Property ContainingControl As ContainerControl
         Public Property EditingControl As Control
         Public Property EditingControlPropertyName As String = "Value"
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
 End Namespace

@@ -9,32 +9,7 @@ Namespace Infragistics.Win.Misc
 
     Public Enum GroupBoxBorderStyle
         [Default] = 0
-        None = 1
-        Rectangular = 2
-        RectangularSolid = 3
-        Rounded = 4
-        RoundedSolid = 5
     End Enum
-
-    Friend Module MiscLook
-        ''' <summary>Draws the border style of an element around rBounds.</summary>
-        Friend Sub DrawBorder(ByVal g As Graphics, ByVal rBounds As Rectangle, ByVal eStyle As UIElementBorderStyle, ByVal cColor As Color)
-            Dim c As Color = If(cColor.IsEmpty, SystemColors.ControlDark, cColor)
-            Select Case eStyle
-                Case UIElementBorderStyle.Default, UIElementBorderStyle.None
-                Case UIElementBorderStyle.Inset, UIElementBorderStyle.InsetSoft, UIElementBorderStyle.Etched
-                    ControlPaint.DrawBorder(g, rBounds, c, ButtonBorderStyle.Inset)
-                Case UIElementBorderStyle.Raised, UIElementBorderStyle.RaisedSoft
-                    ControlPaint.DrawBorder(g, rBounds, c, ButtonBorderStyle.Outset)
-                Case UIElementBorderStyle.Dotted
-                    ControlPaint.DrawBorder(g, rBounds, c, ButtonBorderStyle.Dotted)
-                Case UIElementBorderStyle.Dashed
-                    ControlPaint.DrawBorder(g, rBounds, c, ButtonBorderStyle.Dashed)
-                Case Else
-                    ControlPaint.DrawBorder(g, rBounds, c, ButtonBorderStyle.Solid)
-            End Select
-        End Sub
-    End Module
 
     ''' <summary>Label painted with its Appearance (colours, gradient, alignment, font, image) and outer border.</summary>
     Public Class UltraLabel
@@ -96,35 +71,19 @@ Namespace Infragistics.Win.Misc
             End If
             Dim eFlags As TextFormatFlags = oAppearance.GetTextFlags(HAlign.Left)
             If bWrap Then eFlags = (eFlags And Not TextFormatFlags.SingleLine) Or TextFormatFlags.WordBreak
-            Dim oFont As Font = oAppearance.FontData.GetFont(Font)
-            TextRenderer.DrawText(g, Text, oFont, rText, If(oAppearance.ForeColor.IsEmpty, ForeColor, oAppearance.ForeColor), eFlags)
-            If oFont IsNot Font Then oFont.Dispose()
-            DrawBorder(g, ClientRectangle, eBorder, oAppearance.BorderColor)
+            oAppearance.DrawText(g, Text, Font, rText, ColorOr(oAppearance.ForeColor, ForeColor), eFlags)
+            ' BorderStyleOuter: InsetSoft is drawn inset, any other style that is set as a solid line.
+            Dim cBorder As Color = ColorOr(oAppearance.BorderColor, SystemColors.ControlDark)
+            If eBorder = UIElementBorderStyle.InsetSoft Then
+                ControlPaint.DrawBorder(g, ClientRectangle, cBorder, ButtonBorderStyle.Inset)
+            ElseIf eBorder <> UIElementBorderStyle.Default Then
+                ControlPaint.DrawBorder(g, ClientRectangle, cBorder, ButtonBorderStyle.Solid)
+            End If
         End Sub
     End Class
 
     Public Class UltraButton
         Inherits Button
-
-        Private WithEvents oAppearance As New Appearance
-
-        Public Property Appearance As Appearance
-            Get
-                Return oAppearance
-            End Get
-            Set(ByVal value As Appearance)
-                oAppearance = If(value, New Appearance)
-                ApplyAppearance()
-            End Set
-        End Property
-
-        Private Sub oAppearance_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles oAppearance.Changed
-            ApplyAppearance()
-        End Sub
-        Private Sub ApplyAppearance()
-            If Not oAppearance.BackColor.IsEmpty Then BackColor = oAppearance.BackColor
-            If Not oAppearance.ForeColor.IsEmpty Then ForeColor = oAppearance.ForeColor
-        End Sub
     End Class
 
     ''' <summary>Group box whose content area is filled from Appearance / ContentAreaAppearance and whose caption uses HeaderAppearance.</summary>
@@ -135,7 +94,6 @@ Namespace Infragistics.Win.Misc
         Private WithEvents oAppearance As New Appearance
         Private WithEvents oHeader As New Appearance
         Private WithEvents oContent As New Appearance
-        Private eBorder As GroupBoxBorderStyle
 
         Public Sub New()
             SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
@@ -169,14 +127,6 @@ Namespace Infragistics.Win.Misc
             End Set
         End Property
         Public Property BorderStyle As GroupBoxBorderStyle
-            Get
-                Return eBorder
-            End Get
-            Set(ByVal value As GroupBoxBorderStyle)
-                eBorder = value
-                Invalidate()
-            End Set
-        End Property
         Public Property UseAppStyling As Boolean = True
 
         Private Sub Look_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles oAppearance.Changed, oHeader.Changed, oContent.Changed
@@ -204,18 +154,16 @@ Namespace Infragistics.Win.Misc
             Dim g As Graphics = e.Graphics
             Dim oFont As Font = HeaderFont()
             Dim lTop As Integer = oFont.Height \ 2
-            If eBorder <> GroupBoxBorderStyle.None Then
-                Using oPen As New Pen(If(ContentLook.BorderColor.IsEmpty, SystemColors.ControlDark, ContentLook.BorderColor))
-                    g.DrawRectangle(oPen, 0, lTop, Width - 1, Height - lTop - 1)
-                End Using
-            End If
+            Using oPen As New Pen(ColorOr(ContentLook.BorderColor, SystemColors.ControlDark))
+                g.DrawRectangle(oPen, 0, lTop, Width - 1, Height - lTop - 1)
+            End Using
             If Text <> "" Then
                 Dim oSize As Size = TextRenderer.MeasureText(g, Text, oFont)
                 Dim rText As New Rectangle(6, 0, Math.Min(oSize.Width, Width - 12), oSize.Height)
                 Using oBrush As New SolidBrush(If(Parent Is Nothing, BackColor, Parent.BackColor))
                     g.FillRectangle(oBrush, rText)
                 End Using
-                TextRenderer.DrawText(g, Text, oFont, rText, If(oHeader.ForeColor.IsEmpty, ForeColor, oHeader.ForeColor),
+                TextRenderer.DrawText(g, Text, oFont, rText, ColorOr(oHeader.ForeColor, ForeColor),
                                       TextFormatFlags.NoPrefix Or TextFormatFlags.EndEllipsis Or TextFormatFlags.SingleLine)
             End If
             If oFont IsNot Font Then oFont.Dispose()
@@ -266,18 +214,10 @@ Namespace Infragistics.Win.Misc
 
     ''' <summary>The input validator component; the program sets no rules on it, so it checks nothing.</summary>
     Public Class UltraValidator
-        Inherits Component
-        Implements ISupportInitialize
+        Inherits InitializableComponent
 
-        Public Sub New()
-        End Sub
         Public Sub New(ByVal oContainer As IContainer)
-            oContainer.Add(Me)
-        End Sub
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            MyBase.New(oContainer)
         End Sub
     End Class
 

@@ -1,7 +1,6 @@
 ' Stand-in for Infragistics.Win.UltraWinScrollBar (the Infragistics WinForms scroll bar). Written
 ' from how the program's files use it: the forms use it as a pair of arrow buttons whose Scroll
 ' event (SmallDecrement / SmallIncrement) steps a value and whose MouseUp recalculates.
-Imports System.ComponentModel
 Imports System.Drawing
 Imports System.Windows.Forms
 
@@ -10,11 +9,8 @@ Namespace Infragistics.Win.UltraWinScrollBar
     ''' <summary>Range and behaviour settings of the scroll bar.</summary>
     Public Class ScrollBarInfo
         Public Property Enabled As Boolean = True
-        Public Property Minimum As Integer = 0
         Public Property Maximum As Integer = 100
-        Public Property SmallChange As Integer = 1
         Public Property LargeChange As Integer = 10
-        Public Property Value As Integer
         Public Property Orientation As Orientation = Orientation.Horizontal
         Public Property ScrollTipsEnabled As Boolean
         Public Property SetFocusOnClick As Boolean
@@ -26,15 +22,14 @@ Namespace Infragistics.Win.UltraWinScrollBar
     ''' and repeats while the button is held.
     ''' </summary>
     Public Class UltraScrollBar
-        Inherits Control
-        Implements ISupportInitialize
+        Inherits InitializableControl
 
         Private oInfo As New ScrollBarInfo
         Private WithEvents tmrRepeat As New Timer
         Private eHeld As ScrollEventType = ScrollEventType.EndScroll
+        Private lValue As Integer
 
         Public Event Scroll As ScrollEventHandler
-        Public Event ValueChanged As EventHandler
 
         Public Sub New()
             SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
@@ -46,48 +41,6 @@ Namespace Infragistics.Win.UltraWinScrollBar
             End Get
         End Property
         Public Property NonAutoSize As Size
-        Public Property Minimum As Integer
-            Get
-                Return oInfo.Minimum
-            End Get
-            Set(ByVal value As Integer)
-                oInfo.Minimum = value
-            End Set
-        End Property
-        Public Property Maximum As Integer
-            Get
-                Return oInfo.Maximum
-            End Get
-            Set(ByVal value As Integer)
-                oInfo.Maximum = value
-            End Set
-        End Property
-        Public Property SmallChange As Integer
-            Get
-                Return oInfo.SmallChange
-            End Get
-            Set(ByVal value As Integer)
-                oInfo.SmallChange = value
-            End Set
-        End Property
-        Public Property LargeChange As Integer
-            Get
-                Return oInfo.LargeChange
-            End Get
-            Set(ByVal value As Integer)
-                oInfo.LargeChange = value
-            End Set
-        End Property
-        Public Property Value As Integer
-            Get
-                Return oInfo.Value
-            End Get
-            Set(ByVal value As Integer)
-                If value = oInfo.Value Then Exit Property
-                oInfo.Value = value
-                RaiseEvent ValueChanged(Me, EventArgs.Empty)
-            End Set
-        End Property
 
         Private Function FirstButton() As Rectangle
             If oInfo.Orientation = Orientation.Vertical Then Return New Rectangle(0, 0, Width, Height \ 2)
@@ -128,20 +81,15 @@ Namespace Infragistics.Win.UltraWinScrollBar
             StepValue()
         End Sub
 
-        ''' <summary>One arrow step: the value moves by SmallChange within its range, then Scroll is raised.</summary>
+        ''' <summary>One arrow step: the value moves by 1 within 0 to Maximum - LargeChange + 1, then Scroll is raised.</summary>
         Private Sub StepValue()
-            Dim lOld As Integer = oInfo.Value
-            Dim lTop As Integer = Math.Max(oInfo.Minimum, oInfo.Maximum - oInfo.LargeChange + 1)
-            Dim lNew As Integer = lOld + If(eHeld = ScrollEventType.SmallDecrement, -oInfo.SmallChange, oInfo.SmallChange)
-            lNew = Math.Min(Math.Max(lNew, oInfo.Minimum), lTop)
+            Dim lOld As Integer = lValue
+            Dim lTop As Integer = Math.Max(0, oInfo.Maximum - oInfo.LargeChange + 1)
+            Dim lNew As Integer = lOld + If(eHeld = ScrollEventType.SmallDecrement, -1, 1)
+            lNew = Math.Min(Math.Max(lNew, 0), lTop)
             Dim oArgs As New ScrollEventArgs(eHeld, lOld, lNew, If(oInfo.Orientation = Orientation.Vertical, ScrollOrientation.VerticalScroll, ScrollOrientation.HorizontalScroll))
             RaiseEvent Scroll(Me, oArgs)
-            Value = oArgs.NewValue
-        End Sub
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            lValue = oArgs.NewValue
         End Sub
     End Class
 

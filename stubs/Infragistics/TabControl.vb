@@ -2,33 +2,21 @@
 ' enums of Infragistics.Win.UltraWinTabs it uses. Written from how the program's files use it: a
 ' panel switcher that paints a row of tabs and shows the page of the selected tab below them.
 Imports System.Collections.ObjectModel
-Imports System.ComponentModel
 Imports System.Drawing
 Imports System.Windows.Forms
 
 Namespace Infragistics.Win.UltraWinTabs
 
     Public Enum TabCloseButtonVisibility
-        [Default] = 0
-        Always = 1
         Never = 2
-        WhenSelected = 3
     End Enum
 
     Public Enum TabOrientation
-        [Default] = 0
         TopLeft = 1
-        TopRight = 2
-        BottomLeft = 3
-        BottomRight = 4
     End Enum
 
     Public Enum TabLayoutStyle
-        [Default] = 0
-        SingleRowAutoSize = 1
         SingleRowFixed = 2
-        SingleRowSizeToFit = 3
-        MultiRowAutoSize = 4
     End Enum
 
 End Namespace
@@ -36,16 +24,10 @@ End Namespace
 Namespace Infragistics.Win.UltraWinTabControl
 
     Public Enum UltraTabControlStyle
-        [Default] = 0
-        Flat = 1
-        PropertyPage = 2
         WindowsVista = 3
     End Enum
 
     Public Enum ViewStyle
-        [Default] = 0
-        Standard = 1
-        Office2003 = 2
         Office2007 = 3
     End Enum
 
@@ -60,8 +42,6 @@ Namespace Infragistics.Win.UltraWinTabControl
     End Class
 
     Public Class UltraTab
-        Friend oOwner As UltraTabControl
-
         Public Property Text As String = ""
         Public Property TabPage As UltraTabPageControl
         Public Property FixedWidth As Integer
@@ -72,11 +52,6 @@ Namespace Infragistics.Win.UltraWinTabControl
         Public Property AllowClosing As DefaultableBoolean
         Public Property AllowMoving As DefaultableBoolean
         Public Property CloseButtonVisibility As UltraWinTabs.TabCloseButtonVisibility
-        Public ReadOnly Property Index As Integer
-            Get
-                Return If(oOwner Is Nothing, -1, oOwner.Tabs.IndexOf(Me))
-            End Get
-        End Property
     End Class
 
     Public Class UltraTabsCollection
@@ -94,21 +69,17 @@ Namespace Infragistics.Win.UltraWinTabControl
         End Sub
         Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As UltraTab)
             MyBase.InsertItem(index, item)
-            item.oOwner = oOwner
             If oOwner.SelectedTab Is Nothing Then oOwner.SelectedTab = item Else oOwner.PerformLayout()
         End Sub
     End Class
 
     ''' <summary>Row of tabs on top; the selected tab's page fills the area below, the other pages are hidden.</summary>
     Public Class UltraTabControl
-        Inherits Control
-        Implements ISupportInitialize
+        Inherits InitializableControl
 
         Private Const lStripHeight As Integer = 29
         Private oTabs As UltraTabsCollection
         Private oSelected As UltraTab
-
-        Public Event SelectedTabChanged As EventHandler
 
         Public Sub New()
             oTabs = New UltraTabsCollection(Me)
@@ -120,7 +91,7 @@ Namespace Infragistics.Win.UltraWinTabControl
                 Return oTabs
             End Get
         End Property
-        Public Property SelectedTab As UltraTab
+        Friend Property SelectedTab As UltraTab
             Get
                 Return oSelected
             End Get
@@ -129,7 +100,6 @@ Namespace Infragistics.Win.UltraWinTabControl
                 oSelected = value
                 PerformLayout()
                 Invalidate()
-                RaiseEvent SelectedTabChanged(Me, EventArgs.Empty)
             End Set
         End Property
         Public Property SharedControlsPage As UltraTabSharedControlsPage
@@ -185,9 +155,7 @@ Namespace Infragistics.Win.UltraWinTabControl
                     End If
                     oLook.PaintBack(g, r, If(oTab Is oSelected, SystemColors.Window, SystemColors.Control))
                     g.DrawRectangle(oPen, r.X, r.Y, r.Width, r.Height - If(oTab Is oSelected, 1, 0))
-                    Dim oFont As Font = oLook.FontData.GetFont(Font)
-                    TextRenderer.DrawText(g, oTab.Text, oFont, r, If(oLook.ForeColor.IsEmpty, ForeColor, oLook.ForeColor), oLook.GetTextFlags(HAlign.Center))
-                    If oFont IsNot Font Then oFont.Dispose()
+                    oLook.DrawText(g, oTab.Text, Font, r, ColorOr(oLook.ForeColor, ForeColor), oLook.GetTextFlags(HAlign.Center))
                 Next
             End Using
         End Sub
@@ -199,9 +167,7 @@ Namespace Infragistics.Win.UltraWinTabControl
             Next
         End Sub
 
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        Public Overrides Sub EndInit()
             PerformLayout()
         End Sub
     End Class

@@ -16,30 +16,15 @@ End Namespace
 
 Namespace Infragistics.Win.UltraWinGrid.ExcelExport
 
-    ''' <summary>Raised for each data cell before it is written; Value may be changed, Cancel skips the cell.</summary>
+    ''' <summary>Raised for each data cell before it is written (the program reads nothing from it).</summary>
     Public Class CellExportingEventArgs
         Inherits EventArgs
-        Public Sub New(ByVal oRow As UltraGridRow, ByVal oColumn As UltraGridColumn, ByVal oValue As Object)
-            GridRow = oRow
-            GridColumn = oColumn
-            Value = oValue
-        End Sub
-        Public ReadOnly Property GridRow As UltraGridRow
-        Public ReadOnly Property GridColumn As UltraGridColumn
-        Public Property Value As Object
-        Public Property Cancel As Boolean
     End Class
 
     Public Class UltraGridExcelExporter
         Inherits Component
 
         Public Event CellExporting(ByVal sender As Object, ByVal e As CellExportingEventArgs)
-
-        Public Sub New()
-        End Sub
-        Public Sub New(ByVal oContainer As IContainer)
-            oContainer.Add(Me)
-        End Sub
 
         ''' <summary>One sheet: the column captions, then the rows as shown (group rows as a line with their text).</summary>
         Public Sub Export(ByVal oGrid As UltraGrid, ByVal sFileName As String, ByVal eFormat As Infragistics.Documents.Excel.WorkbookFormat)
@@ -99,15 +84,14 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
                 End If
                 For i As Integer = 0 To aCols.Count - 1
                     Dim oValue As Object = oRow.GetCellValue(aCols(i))
-                    Dim e As New CellExportingEventArgs(oRow, aCols(i), oValue)
-                    RaiseEvent CellExporting(Me, e)
-                    If e.Cancel OrElse e.Value Is Nothing OrElse IsDBNull(e.Value) Then Continue For
+                    RaiseEvent CellExporting(Me, New CellExportingEventArgs)
+                    If oValue Is Nothing OrElse IsDBNull(oValue) Then Continue For
                     Dim oCell As ICell = oLine.CreateCell(i)
-                    If TypeOf e.Value Is String OrElse TypeOf e.Value Is Boolean OrElse TypeOf e.Value Is Date OrElse Not IsNumeric(e.Value) Then
-                        ' Unchanged values are written as the grid shows them (value-list text, format).
-                        oCell.SetCellValue(If(e.Value Is oValue, oRow.oGrid.GetCellText(oRow, aCols(i)), Convert.ToString(e.Value)))
+                    If TypeOf oValue Is String OrElse TypeOf oValue Is Boolean OrElse TypeOf oValue Is Date OrElse Not IsNumeric(oValue) Then
+                        ' Such values are written as the grid shows them (value-list text, format).
+                        oCell.SetCellValue(oRow.oGrid.GetCellText(oRow, aCols(i)))
                     Else
-                        oCell.SetCellValue(CDbl(e.Value))
+                        oCell.SetCellValue(CDbl(oValue))
                         If aCols(i).Format <> "" Then oCell.CellStyle = GetNumberStyle(oBook, aCols(i).Format, dicStyles)
                     End If
                 Next

@@ -1,5 +1,5 @@
 ' Stand-in for the Infragistics WinForms grid controls UltraGrid and UltraDropDown, drawn by hand on a
-' WinForms Control: binds a DataTable/DataView, sorts, groups (OutlookGroupBy), selects, edits, and
+' WinForms Control: binds a DataTable, sorts, groups (OutlookGroupBy), selects, edits, and
 ' raises the grid events the program handles. Written from how the program's files use them.
 Imports System.Collections.Generic
 Imports System.ComponentModel
@@ -14,8 +14,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
     ''' <summary>What UltraGrid and UltraDropDown share: the layout and the data source.</summary>
     Public MustInherit Class UltraGridBase
-        Inherits Control
-        Implements ISupportInitialize
+        Inherits InitializableControl
 
         Private oSource As Object
         Private ReadOnly oLayout As UltraGridLayout
@@ -29,7 +28,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return oLayout
             End Get
         End Property
-        ''' <summary>A DataTable, DataView or DataSet (with DataMember); setting it (again) rebinds.</summary>
+        ''' <summary>A DataTable (what the program binds); setting it (again) rebinds.</summary>
         Public Property DataSource As Object
             Get
                 Return oSource
@@ -39,27 +38,16 @@ Namespace Infragistics.Win.UltraWinGrid
                 OnDataSourceChanged()
             End Set
         End Property
-        Public Property DataMember As String = ""
         Public Property UseOsThemes As DefaultableBoolean
 
         Friend Function GetDataView() As DataView
-            If TypeOf oSource Is DataView Then Return CType(oSource, DataView)
-            If TypeOf oSource Is DataTable Then Return CType(oSource, DataTable).DefaultView
-            If TypeOf oSource Is DataSet Then
-                Dim ds As DataSet = CType(oSource, DataSet)
-                If DataMember <> "" AndAlso ds.Tables.Contains(DataMember) Then Return ds.Tables(DataMember).DefaultView
-                If ds.Tables.Count > 0 Then Return ds.Tables(0).DefaultView
-            End If
-            Return Nothing
+            Dim dt As DataTable = TryCast(oSource, DataTable)
+            Return If(dt Is Nothing, Nothing, dt.DefaultView)
         End Function
         Protected Overridable Sub OnDataSourceChanged()
         End Sub
         Friend Overridable Sub OnLayoutChanged(ByVal bRows As Boolean)
             Invalidate()
-        End Sub
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 
@@ -109,16 +97,12 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public Event InitializeLayout(ByVal sender As Object, ByVal e As InitializeLayoutEventArgs)
         Public Event InitializeRow(ByVal sender As Object, ByVal e As InitializeRowEventArgs)
-        Public Event InitializeGroupByRow(ByVal sender As Object, ByVal e As InitializeGroupByRowEventArgs)
         Public Event AfterSelectChange(ByVal sender As Object, ByVal e As AfterSelectChangeEventArgs)
         Public Event AfterRowActivate As EventHandler
         Public Event AfterRowExpanded(ByVal sender As Object, ByVal e As RowEventArgs)
         Public Event AfterRowCollapsed(ByVal sender As Object, ByVal e As RowEventArgs)
         Public Event AfterCellUpdate(ByVal sender As Object, ByVal e As CellEventArgs)
-        Public Event ClickCell(ByVal sender As Object, ByVal e As ClickCellEventArgs)
         Public Event DoubleClickRow(ByVal sender As Object, ByVal e As DoubleClickRowEventArgs)
-        Public Event BeforeRowsDeleted(ByVal sender As Object, ByVal e As BeforeRowsDeletedEventArgs)
-        Public Event AfterRowsDeleted As EventHandler
 
         Public Sub New()
             SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.UserPaint Or
@@ -183,14 +167,10 @@ Namespace Infragistics.Win.UltraWinGrid
                     ExitEdit(True)
                 Case UltraGridAction.EnterEditMode
                     Return oActiveCell IsNot Nothing AndAlso CanEdit(oActiveCell, False) AndAlso BeginEdit(oActiveCell)
-                Case UltraGridAction.BelowCell, UltraGridAction.NextRow
+                Case UltraGridAction.BelowCell
                     Return MoveActive(1)
-                Case UltraGridAction.AboveCell, UltraGridAction.PrevRow
+                Case UltraGridAction.AboveCell
                     Return MoveActive(-1)
-                Case UltraGridAction.FirstRowInGrid
-                    Return MoveActive(-Integer.MaxValue \ 2)
-                Case UltraGridAction.LastRowInGrid
-                    Return MoveActive(Integer.MaxValue \ 2)
             End Select
             Return True
         End Function
@@ -204,7 +184,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If oView IsNot Nothing Then AddHandler oView.ListChanged, AddressOf View_ListChanged
             dicRows.Clear()
             dicGroups.Clear()
-            oSelected.Rows.lRows.Clear()
+            oSelected.Rows.lItems.Clear()
             oActiveRow = Nothing
             oActiveCell = Nothing
             lTopIndex = 0
@@ -242,7 +222,7 @@ Namespace Infragistics.Win.UltraWinGrid
                     ' Values changed in place: the rows keep their order (RefreshSort sorts again).
                     If e.NewIndex >= 0 AndAlso e.NewIndex < oView.Count Then
                         Dim oRow As UltraGridRow = Nothing
-                        If dicRows.TryGetValue(oView(e.NewIndex).Row, oRow) AndAlso oRow.bInitialized AndAlso Not bBinding Then FireInitializeRow(oRow, True)
+                        If dicRows.TryGetValue(oView(e.NewIndex).Row, oRow) AndAlso oRow.bInitialized AndAlso Not bBinding Then FireInitializeRow(oRow)
                     End If
                 Case ListChangedType.PropertyDescriptorAdded, ListChangedType.PropertyDescriptorDeleted, ListChangedType.PropertyDescriptorChanged
                     SyncColumns()
@@ -282,13 +262,13 @@ Namespace Infragistics.Win.UltraWinGrid
                     For Each dr As DataRow In dicRows.Keys.ToArray
                         If Not oKeep.Contains(dicRows(dr)) Then dicRows.Remove(dr)
                     Next
-                    oSelected.Rows.lRows.RemoveAll(Function(r) Not oKeep.Contains(r))
+                    oSelected.Rows.lItems.RemoveAll(Function(r) Not oKeep.Contains(r))
                     If oActiveRow IsNot Nothing AndAlso Not oActiveRow.IsGroupByRow AndAlso Not oKeep.Contains(oActiveRow) Then
                         oActiveRow = Nothing
                         oActiveCell = Nothing
                     End If
                 End If
-                Dim aSort As List(Of UltraGridColumn) = oBand.SortedColumns.Where(Function(c) oBand.Columns.lColumns.Contains(c)).ToList
+                Dim aSort As List(Of UltraGridColumn) = oBand.SortedColumns.Where(Function(c) oBand.Columns.lItems.Contains(c)).ToList
                 If aSort.Count > 0 Then lNew = lNew.OrderBy(Function(r) r, New RowComparer(aSort)).ToList
                 lData = lNew
                 Dim aGroup As New List(Of UltraGridColumn)
@@ -305,9 +285,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Private Function BuildLevel(ByVal lRows As List(Of UltraGridRow), ByVal aGroup As List(Of UltraGridColumn), ByVal lLevel As Integer,
                                     ByVal oParent As UltraGridGroupByRow, ByVal sPath As String) As List(Of UltraGridRow)
             If lLevel >= aGroup.Count Then
-                For i As Integer = 0 To lRows.Count - 1
-                    lRows(i).oParent = oParent
-                    lRows(i).lIndex = i
+                For Each oRow As UltraGridRow In lRows
+                    oRow.oParent = oParent
                 Next
                 Return lRows
             End If
@@ -328,7 +307,6 @@ Namespace Infragistics.Win.UltraWinGrid
                     dicGroups.Add(sKey, oGroup)
                 End If
                 oGroup.oParent = oParent
-                oGroup.lIndex = lResult.Count
                 oGroup.Rows.lRows = BuildLevel(lRun, aGroup, lLevel + 1, oGroup, sKey)
                 lResult.Add(oGroup)
             End While
@@ -337,29 +315,13 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private Sub FirePendingInits()
             For Each oRow As UltraGridRow In lData.ToArray
-                If Not oRow.bInitialized Then FireInitializeRow(oRow, False)
-            Next
-            For Each oGroup As UltraGridGroupByRow In dicGroups.Values.ToArray
-                If oGroup.bInitialized Then Continue For
-                oGroup.bInitialized = True
-                RaiseEvent InitializeGroupByRow(Me, New InitializeGroupByRowEventArgs(oGroup))
+                If Not oRow.bInitialized Then FireInitializeRow(oRow)
             Next
         End Sub
 
-        Friend Sub FireInitializeRow(ByVal oRow As UltraGridRow, ByVal bReInitialize As Boolean)
+        Private Sub FireInitializeRow(ByVal oRow As UltraGridRow)
             oRow.bInitialized = True
-            RaiseEvent InitializeRow(Me, New InitializeRowEventArgs(oRow, bReInitialize))
-        End Sub
-
-        Friend Sub RefreshRows(ByVal eAction As RefreshRow)
-            If eAction = RefreshRow.FireInitializeRow Then
-                For Each oRow As UltraGridRow In lData.ToArray
-                    FireInitializeRow(oRow, True)
-                Next
-            ElseIf eAction = RefreshRow.ReloadData Then
-                bDirty = True
-            End If
-            Invalidate()
+            RaiseEvent InitializeRow(Me, New InitializeRowEventArgs(oRow))
         End Sub
 
         Private Class RowComparer
@@ -404,30 +366,25 @@ Namespace Infragistics.Win.UltraWinGrid
             Invalidate()
         End Sub
 
-        Friend Sub OnAppearanceChanged(ByVal sender As Object, ByVal e As EventArgs)
+        ''' <summary>A row's or cell's own Appearance, made on first use; its changes repaint the grid.</summary>
+        Friend Function OwnAppearance(ByRef oAppearance As Appearance) As Appearance
+            If oAppearance Is Nothing Then
+                oAppearance = New Appearance
+                AddHandler oAppearance.Changed, AddressOf OnAppearanceChanged
+            End If
+            Return oAppearance
+        End Function
+
+        Private Sub OnAppearanceChanged(ByVal sender As Object, ByVal e As EventArgs)
             Invalidate()
         End Sub
-
-        Friend Function DeleteRows(ByVal aRows() As UltraGridRow, ByVal bPrompt As Boolean) As Boolean
-            Dim e As New BeforeRowsDeletedEventArgs(aRows, bPrompt)
-            RaiseEvent BeforeRowsDeleted(Me, e)
-            If e.Cancel Then Return False
-            If e.DisplayPromptMsg AndAlso MessageBox.Show(aRows.Length & " Zeile(n) löschen?", "Löschen",
-                                                          MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Return False
-            For Each oRow As UltraGridRow In aRows
-                If oRow.oDataRow IsNot Nothing AndAlso oRow.oDataRow.RowState <> DataRowState.Deleted AndAlso
-                   oRow.oDataRow.RowState <> DataRowState.Detached Then oRow.oDataRow.Delete()
-            Next
-            RaiseEvent AfterRowsDeleted(Me, EventArgs.Empty)
-            Return True
-        End Function
 #End Region
 
 #Region "Selection, activation, expansion"
         ''' <summary>bSingle: selecting a row unselects the others unless SelectTypeRow is Extended.</summary>
         Friend Sub SetRowSelected(ByVal oRow As UltraGridRow, ByVal bSelect As Boolean, ByVal bSingle As Boolean)
             If oRow Is Nothing OrElse oRow.IsGroupByRow Then Exit Sub
-            Dim lSel As List(Of UltraGridRow) = oSelected.Rows.lRows
+            Dim lSel As List(Of UltraGridRow) = oSelected.Rows.lItems
             If bSelect Then
                 If lSel.Contains(oRow) AndAlso (Not bSingle OrElse lSel.Count = 1) Then Exit Sub
                 If bSingle AndAlso DisplayLayout.Override.SelectTypeRow <> SelectType.Extended Then lSel.Clear()
@@ -441,7 +398,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Friend Sub OnSelectionChanged()
             Invalidate()
-            RaiseEvent AfterSelectChange(Me, New AfterSelectChangeEventArgs(GetType(UltraGridRow)))
+            RaiseEvent AfterSelectChange(Me, New AfterSelectChangeEventArgs)
         End Sub
 
         Friend Sub OnRowExpandedChanged(ByVal oRow As UltraGridGroupByRow)
@@ -478,7 +435,6 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private Sub AddDisplayRows(ByVal lDisp As List(Of UltraGridRow), ByVal lRows As List(Of UltraGridRow))
             For Each oRow As UltraGridRow In lRows
-                If oRow.Hidden Then Continue For
                 lDisp.Add(oRow)
                 If oRow.IsGroupByRow AndAlso oRow.Expanded Then AddDisplayRows(lDisp, CType(oRow, UltraGridGroupByRow).Rows.lRows)
             Next
@@ -497,7 +453,7 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' <summary>Shown columns in display order (Header.VisiblePosition); group-by columns are left out when grouped.</summary>
         Friend Function GetVisibleColumns() As List(Of UltraGridColumn)
             Dim bGrouped As Boolean = DisplayLayout.ViewStyleBand = ViewStyleBand.OutlookGroupBy
-            Dim lCols As List(Of UltraGridColumn) = DisplayLayout.Bands(0).Columns.lColumns
+            Dim lCols As List(Of UltraGridColumn) = DisplayLayout.Bands(0).Columns.lItems
             Return lCols.Where(Function(c) Not c.Hidden AndAlso Not (bGrouped AndAlso c.bGroupBy)).
                 OrderBy(Function(c) If(c.Header.VisiblePosition >= 0, c.Header.VisiblePosition, 1000 + lCols.IndexOf(c))).ToList
         End Function
@@ -644,7 +600,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Function GetCellText(ByVal oRow As UltraGridRow, ByVal oCol As UltraGridColumn) As String
             Dim oValue As Object = oRow.GetCellValue(oCol)
             Dim oCell As UltraGridCell = If(oRow.Cells Is Nothing, Nothing, oRow.Cells.GetIfSet(oCol))
-            Dim oValueList As IValueList = If(oCell IsNot Nothing, oCell.ActiveValueList, oCol.ValueList)
+            Dim oValueList As IValueList = If(oCell IsNot Nothing, oCell.ValueList, Nothing)
             If oValueList IsNot Nothing AndAlso Not IsDBNull(oValue) Then
                 For Each oItem As ValueListItem In oValueList.GetValueListItems
                     If CompareValues(oItem.DataValue, oValue) = 0 Then Return oItem.ToString
@@ -659,16 +615,6 @@ Namespace Infragistics.Win.UltraWinGrid
             Return oValue.ToString
         End Function
 
-        Private Shared Function ColorOr(ByVal c As Color, ByVal cDefault As Color) As Color
-            Return If(c.IsEmpty, cDefault, c)
-        End Function
-
-        Private Sub DrawText(ByVal g As Graphics, ByVal sText As String, ByVal oApp As Appearance, ByVal r As Rectangle, ByVal cFore As Color, ByVal f As TextFormatFlags)
-            Dim oFont As Font = oApp.FontData.GetFont(Font)
-            TextRenderer.DrawText(g, sText, oFont, r, cFore, f)
-            If oFont IsNot Font Then oFont.Dispose()
-        End Sub
-
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             DoLayout()
             Dim g As Graphics = e.Graphics
@@ -680,7 +626,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If hCap > 0 Then
                 Dim r As New Rectangle(0, 0, ClientSize.Width, hCap)
                 oLay.CaptionAppearance.PaintBack(g, r, SystemColors.Control)
-                DrawText(g, Text, oLay.CaptionAppearance, r, ColorOr(oLay.CaptionAppearance.ForeColor, SystemColors.ControlText), oLay.CaptionAppearance.GetTextFlags(HAlign.Center))
+                oLay.CaptionAppearance.DrawText(g, Text, Font, r, ColorOr(oLay.CaptionAppearance.ForeColor, SystemColors.ControlText), oLay.CaptionAppearance.GetTextFlags(HAlign.Center))
             End If
             Dim hHead As Integer = HeaderHeight()
             If hHead > 0 Then
@@ -700,7 +646,7 @@ Namespace Infragistics.Win.UltraWinGrid
                             {New Point(xm - 4, ym + 2), New Point(xm + 4, ym + 2), New Point(xm, ym - 3)})
                         g.FillPolygon(SystemBrushes.ControlDarkDark, aPts)
                     End If
-                    DrawText(g, p.Key.Header.Caption, a, rText, ColorOr(a.ForeColor, SystemColors.ControlText),
+                    a.DrawText(g, p.Key.Header.Caption, Font, rText, ColorOr(a.ForeColor, SystemColors.ControlText),
                              (a.GetTextFlags(HAlign.Left) And Not TextFormatFlags.SingleLine) Or TextFormatFlags.WordBreak)
                 Next
             End If
@@ -731,19 +677,19 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim a As New Appearance
                 oOver.GroupByRowAppearance.MergeInto(a)
                 oGroup.Column.GroupByRowAppearance.MergeInto(a)
-                If oRow.AppearanceIfSet IsNot Nothing Then oRow.AppearanceIfSet.MergeInto(a)
+                If oRow.oAppearance IsNot Nothing Then oRow.oAppearance.MergeInto(a)
                 a.PaintBack(g, r, SystemColors.Control)
                 Dim rBox As New Rectangle(x + 4, rRow.Y + (rRow.Height - 9) \ 2, 8, 8)
                 g.FillRectangle(SystemBrushes.Window, rBox)
                 g.DrawRectangle(SystemPens.ControlDarkDark, rBox)
                 g.DrawLine(SystemPens.ControlText, rBox.Left + 2, rBox.Top + 4, rBox.Right - 2, rBox.Top + 4)
                 If Not oGroup.Expanded Then g.DrawLine(SystemPens.ControlText, rBox.Left + 4, rBox.Top + 2, rBox.Left + 4, rBox.Bottom - 2)
-                DrawText(g, oGroup.Description, a, New Rectangle(x + 18, rRow.Y, Math.Max(0, r.Right - x - 18), rRow.Height),
+                a.DrawText(g, oGroup.Description, Font, New Rectangle(x + 18, rRow.Y, Math.Max(0, r.Right - x - 18), rRow.Height),
                          ColorOr(a.ForeColor, SystemColors.ControlText), TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis Or TextFormatFlags.NoPrefix)
                 g.DrawLine(SystemPens.ControlDark, r.Left, r.Bottom - 1, r.Right, r.Bottom - 1)
                 Exit Sub
             End If
-            Dim bSel As Boolean = oSelected.Rows.lRows.Contains(oRow)
+            Dim bSel As Boolean = oSelected.Rows.lItems.Contains(oRow)
             Dim bActive As Boolean = oRow Is oActiveRow
             For Each p As KeyValuePair(Of UltraGridColumn, Rectangle) In aCols
                 Dim r As New Rectangle(p.Value.X, rRow.Y, p.Value.Width, rRow.Height)
@@ -753,15 +699,15 @@ Namespace Infragistics.Win.UltraWinGrid
                 oOver.RowAppearance.MergeInto(a)
                 oOver.CellAppearance.MergeInto(a)
                 p.Key.CellAppearance.MergeInto(a)
-                If oRow.AppearanceIfSet IsNot Nothing Then oRow.AppearanceIfSet.MergeInto(a)
-                If oCell.AppearanceIfSet IsNot Nothing Then oCell.AppearanceIfSet.MergeInto(a)
+                If oRow.oAppearance IsNot Nothing Then oRow.oAppearance.MergeInto(a)
+                If oCell.oAppearance IsNot Nothing Then oCell.oAppearance.MergeInto(a)
                 Dim cFore As Color = ColorOr(a.ForeColor, SystemColors.WindowText)
                 ' Selected rows are highlighted; the active row too when ActiveRowAppearance gives a colour.
                 Dim aSel As Appearance = Nothing
                 If bActive AndAlso Not oOver.ActiveRowAppearance.BackColor.IsEmpty Then
                     aSel = oOver.ActiveRowAppearance
                 ElseIf bSel Then
-                    aSel = oOver.SelectedRowAppearance
+                    aSel = New Appearance
                 End If
                 If aSel IsNot Nothing Then
                     Using oBrush As New SolidBrush(ColorOr(aSel.BackColor, SystemColors.Highlight))
@@ -771,14 +717,14 @@ Namespace Infragistics.Win.UltraWinGrid
                 Else
                     a.PaintBack(g, r, SystemColors.Window)
                 End If
-                If oCell.ActiveActivation = Activation.Disabled Then cFore = SystemColors.GrayText
+                If p.Key.CellActivation = Activation.Disabled Then cFore = SystemColors.GrayText
                 Dim rText As Rectangle = Rectangle.Inflate(r, -2, 0)
-                If oCell.ActiveValueList IsNot Nothing AndAlso oCell.ActiveActivation = Activation.AllowEdit Then
+                If oCell.ValueList IsNot Nothing AndAlso p.Key.CellActivation = Activation.AllowEdit Then
                     Dim rButton As Rectangle = GetListButton(r)
                     ControlPaint.DrawComboButton(g, rButton, ButtonState.Normal)
                     rText.Width -= rButton.Width
                 End If
-                DrawText(g, GetCellText(oRow, p.Key), a, rText, cFore, a.GetTextFlags(HAlign.Left))
+                a.DrawText(g, GetCellText(oRow, p.Key), Font, rText, cFore, a.GetTextFlags(HAlign.Left))
                 Using oPen As New Pen(ColorOr(a.BorderColor, Color.Silver))
                     g.DrawLine(oPen, r.Right - 1, r.Top, r.Right - 1, r.Bottom - 1)
                     g.DrawLine(oPen, r.Left, r.Bottom - 1, r.Right - 1, r.Bottom - 1)
@@ -803,7 +749,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim r As New Rectangle(aCols(lIdx).Value.X, rFoot.Y, aCols(lIdx).Value.Width, hFoot)
                 oSum.Appearance.PaintBack(g, r, SystemColors.Control)
                 Dim rValue As Double = oSum.Calculate(lData.Select(Function(x) x.GetCellValue(oSource)))
-                DrawText(g, String.Format(CultureInfo.CurrentCulture, oSum.DisplayFormat, rValue), oSum.Appearance, Rectangle.Inflate(r, -2, 0),
+                oSum.Appearance.DrawText(g, String.Format(CultureInfo.CurrentCulture, oSum.DisplayFormat, rValue), Font, Rectangle.Inflate(r, -2, 0),
                          ColorOr(oSum.Appearance.ForeColor, SystemColors.ControlText), oSum.Appearance.GetTextFlags(HAlign.Right))
             Next
             g.DrawLine(SystemPens.ControlDark, rFoot.Left, rFoot.Top, rFoot.Right, rFoot.Top)
@@ -849,12 +795,11 @@ Namespace Infragistics.Win.UltraWinGrid
             End If
             If oCol Is Nothing OrElse e.Clicks <> 1 Then Exit Sub
             Dim oCell As UltraGridCell = oRow.Cells(oCol)
-            If oCell.ActiveValueList IsNot Nothing AndAlso oCell.ActiveActivation = Activation.AllowEdit AndAlso GetListButton(GetCellRect(oCell)).Contains(e.Location) Then
+            If oCell.ValueList IsNot Nothing AndAlso oCol.CellActivation = Activation.AllowEdit AndAlso GetListButton(GetCellRect(oCell)).Contains(e.Location) Then
                 ShowValueList(oCell)
             ElseIf CanEdit(oCell, True) Then
                 BeginEdit(oCell)
             End If
-            RaiseEvent ClickCell(Me, New ClickCellEventArgs(oCell))
         End Sub
 
         Protected Overrides Sub OnMouseDoubleClick(ByVal e As MouseEventArgs)
@@ -909,8 +854,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 Case Keys.Enter, Keys.F2
                     If oActiveCell IsNot Nothing AndAlso CanEdit(oActiveCell, False) Then BeginEdit(oActiveCell)
                 Case Keys.F4
-                    If oActiveCell IsNot Nothing AndAlso oActiveCell.ActiveValueList IsNot Nothing AndAlso
-                       oActiveCell.ActiveActivation = Activation.AllowEdit Then ShowValueList(oActiveCell)
+                    If oActiveCell IsNot Nothing AndAlso oActiveCell.ValueList IsNot Nothing AndAlso
+                       oActiveCell.Column.CellActivation = Activation.AllowEdit Then ShowValueList(oActiveCell)
                 Case Else : Exit Sub
             End Select
             e.Handled = True
@@ -931,11 +876,11 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' <summary>Editable: AllowUpdate not False, cell activation AllowEdit, no value list, and (on click) an edit click action.</summary>
         Private Function CanEdit(ByVal oCell As UltraGridCell, ByVal bClick As Boolean) As Boolean
             If DisplayLayout.Override.AllowUpdate = DefaultableBoolean.False Then Return False
-            If oCell.ActiveActivation <> Activation.AllowEdit OrElse oCell.ActiveValueList IsNot Nothing Then Return False
+            If oCell.Column.CellActivation <> Activation.AllowEdit OrElse oCell.ValueList IsNot Nothing Then Return False
             If Not bClick Then Return True
             Dim eClick As CellClickAction = oCell.Column.CellClickAction
             If eClick = CellClickAction.Default Then eClick = DisplayLayout.Override.CellClickAction
-            Return eClick = CellClickAction.Edit OrElse eClick = CellClickAction.EditAndSelectText
+            Return eClick = CellClickAction.EditAndSelectText
         End Function
 
         Private Function BeginEdit(ByVal oCell As UltraGridCell) As Boolean
@@ -1020,7 +965,7 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' <summary>Opens the cell's value list under the cell; a pick writes DataValue and raises AfterCellUpdate.</summary>
         Private Sub ShowValueList(ByVal oCell As UltraGridCell)
             ExitEdit(True)
-            Dim aItems As IList(Of ValueListItem) = oCell.ActiveValueList.GetValueListItems
+            Dim aItems As IList(Of ValueListItem) = oCell.ValueList.GetValueListItems
             Dim r As Rectangle = GetCellRect(oCell)
             If aItems.Count = 0 OrElse r.IsEmpty Then Exit Sub
             If oList Is Nothing Then

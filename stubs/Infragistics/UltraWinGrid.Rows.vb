@@ -35,19 +35,9 @@ Namespace Infragistics.Win.UltraWinGrid
         Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
             Return GetEnumerator()
         End Function
-        ''' <summary>RefreshDisplay repaints; FireInitializeRow raises InitializeRow again; ReloadData re-reads the data.</summary>
+        ''' <summary>RefreshDisplay (the one action the program asks for) repaints.</summary>
         Public Sub Refresh(ByVal eAction As RefreshRow)
-            oGrid.RefreshRows(eAction)
-        End Sub
-        Public Sub ExpandAll(ByVal bRecursive As Boolean)
-            For Each oRow As UltraGridRow In lRows.ToArray
-                oRow.Expanded = True
-            Next
-        End Sub
-        Public Sub CollapseAll(ByVal bRecursive As Boolean)
-            For Each oRow As UltraGridRow In lRows.ToArray
-                oRow.Expanded = False
-            Next
+            oGrid.Invalidate()
         End Sub
     End Class
 
@@ -85,10 +75,9 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend ReadOnly oDataRow As DataRow
         Friend oView As DataRowView
         Friend oParent As UltraGridGroupByRow
-        Friend lIndex As Integer
         Friend bInitialized As Boolean
+        Friend oAppearance As Appearance
         Private oCells As CellsCollection
-        Private oAppearance As Appearance
         Protected sDescription As String = ""
 
         Friend Sub New(ByVal oOwner As UltraGrid, ByVal oRow As DataRow)
@@ -96,21 +85,9 @@ Namespace Infragistics.Win.UltraWinGrid
             oDataRow = oRow
         End Sub
 
-        Public ReadOnly Property Band As UltraGridBand
+        Friend ReadOnly Property Band As UltraGridBand
             Get
                 Return oGrid.DisplayLayout.Bands(0)
-            End Get
-        End Property
-        Public ReadOnly Property ParentRow As UltraGridRow
-            Get
-                Return oParent
-            End Get
-        End Property
-        ''' <summary>Position within the collection that holds the row (as shown, i.e. sorted).</summary>
-        Public ReadOnly Property Index As Integer
-            Get
-                oGrid.EnsureRows()
-                Return lIndex
             End Get
         End Property
         ''' <summary>The bound DataRowView.</summary>
@@ -149,28 +126,17 @@ Namespace Infragistics.Win.UltraWinGrid
         End Property
         Public ReadOnly Property Appearance As Appearance
             Get
-                If oAppearance Is Nothing Then
-                    oAppearance = New Appearance
-                    AddHandler oAppearance.Changed, AddressOf oGrid.OnAppearanceChanged
-                End If
-                Return oAppearance
-            End Get
-        End Property
-        Friend ReadOnly Property AppearanceIfSet As Appearance
-            Get
-                Return oAppearance
+                Return oGrid.OwnAppearance(oAppearance)
             End Get
         End Property
         Public Property Selected As Boolean
             Get
-                Return oGrid.Selected.Rows.Contains(Me)
+                Return oGrid.Selected.Rows.lItems.Contains(Me)
             End Get
             Set(ByVal value As Boolean)
                 oGrid.SetRowSelected(Me, value, True)
             End Set
         End Property
-        Public Property Hidden As Boolean
-        Public Property Tag As Object
 
         Public Function GetCellValue(ByVal oColumn As UltraGridColumn) As Object
             If oDataRow Is Nothing OrElse oDataRow.RowState = DataRowState.Deleted OrElse oDataRow.RowState = DataRowState.Detached Then Return DBNull.Value
@@ -182,14 +148,6 @@ Namespace Infragistics.Win.UltraWinGrid
             oGrid.ActiveRow = Me
             Return oGrid.ActiveRow Is Me
         End Function
-        ''' <summary>Deletes the row's data (raises BeforeRowsDeleted, which may cancel).</summary>
-        Public Function Delete(Optional ByVal bDisplayPrompt As Boolean = True) As Boolean
-            Return oGrid.DeleteRows(New UltraGridRow() {Me}, bDisplayPrompt)
-        End Function
-        Public Sub Refresh(Optional ByVal eAction As RefreshRow = RefreshRow.RefreshDisplay)
-            If eAction = RefreshRow.FireInitializeRow Then oGrid.FireInitializeRow(Me, True)
-            oGrid.Invalidate()
-        End Sub
     End Class
 
     ''' <summary>A row standing for all rows with one value of a group-by column; Rows are its children.</summary>
@@ -204,7 +162,7 @@ Namespace Infragistics.Win.UltraWinGrid
             sDescription = If(IsDBNull(oGroupValue) OrElse oGroupValue Is Nothing, "", oGroupValue.ToString)
             Rows = New RowsCollection(oOwner)
         End Sub
-        Public ReadOnly Property Column As UltraGridColumn
+        Friend ReadOnly Property Column As UltraGridColumn
         ''' <summary>The raw group value (e.g. "aPhysik").</summary>
         Public ReadOnly Property Value As Object
         Public ReadOnly Property Rows As RowsCollection
@@ -227,18 +185,15 @@ Namespace Infragistics.Win.UltraWinGrid
     End Class
 
     Public Class UltraGridCell
-        Private oAppearance As Appearance
+        Friend oAppearance As Appearance
 
         Friend Sub New(ByVal oOwner As UltraGridRow, ByVal oCol As UltraGridColumn)
             Row = oOwner
             Column = oCol
         End Sub
         Public ReadOnly Property Row As UltraGridRow
-        Public ReadOnly Property Column As UltraGridColumn
-        Public Property Activation As Activation
-        Public Property Style As ColumnStyle
-        Public Property Tag As Object
-        ''' <summary>A value list for this cell only (else the column's).</summary>
+        Friend ReadOnly Property Column As UltraGridColumn
+        ''' <summary>The values offered for this cell (a drop-down list).</summary>
         Public Property ValueList As IValueList
 
         ''' <summary>The cell's data; setting it writes the bound DataRow.</summary>
@@ -250,39 +205,11 @@ Namespace Infragistics.Win.UltraWinGrid
                 Row.oDataRow(Column.Key) = If(value, DBNull.Value)
             End Set
         End Property
-        ''' <summary>The shown text: value-list text or the value formatted with Column.Format.</summary>
-        Public ReadOnly Property Text As String
-            Get
-                Return Row.oGrid.GetCellText(Row, Column)
-            End Get
-        End Property
         Public ReadOnly Property Appearance As Appearance
             Get
-                If oAppearance Is Nothing Then
-                    oAppearance = New Appearance
-                    AddHandler oAppearance.Changed, AddressOf Row.oGrid.OnAppearanceChanged
-                End If
-                Return oAppearance
+                Return Row.oGrid.OwnAppearance(oAppearance)
             End Get
         End Property
-        Friend ReadOnly Property AppearanceIfSet As Appearance
-            Get
-                Return oAppearance
-            End Get
-        End Property
-        Friend ReadOnly Property ActiveValueList As IValueList
-            Get
-                Return If(ValueList, Column.ValueList)
-            End Get
-        End Property
-        Friend ReadOnly Property ActiveActivation As Activation
-            Get
-                Return CType(Math.Max(CInt(Activation), CInt(Column.CellActivation)), Activation)
-            End Get
-        End Property
-        Public Sub Activate()
-            Row.oGrid.ActiveCell = Me
-        End Sub
     End Class
 
     Public Class CellsCollection
@@ -312,11 +239,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return oCell
             End Get
         End Property
-        Public ReadOnly Property Count As Integer
-            Get
-                Return oRow.Band.Columns.Count
-            End Get
-        End Property
         Friend Function GetIfSet(ByVal oColumn As UltraGridColumn) As UltraGridCell
             Dim oCell As UltraGridCell = Nothing
             dicCells.TryGetValue(oColumn, oCell)
@@ -333,42 +255,22 @@ Namespace Infragistics.Win.UltraWinGrid
     End Class
 
     Public Class SelectedRowsCollection
-        Implements IEnumerable
+        Inherits GridCollection(Of UltraGridRow)
         Private ReadOnly oGrid As UltraGrid
-        Friend ReadOnly lRows As New List(Of UltraGridRow)
 
         Friend Sub New(ByVal oOwner As UltraGrid)
             oGrid = oOwner
         End Sub
-        Default Public ReadOnly Property Item(ByVal lIndex As Integer) As UltraGridRow
-            Get
-                Return lRows(lIndex)
-            End Get
-        End Property
-        Public ReadOnly Property Count As Integer
-            Get
-                Return lRows.Count
-            End Get
-        End Property
-        Public Function Contains(ByVal oRow As UltraGridRow) As Boolean
-            Return lRows.Contains(oRow)
-        End Function
         ''' <summary>Adds a row to the selection (keeps the others); raises AfterSelectChange.</summary>
         Public Sub Add(ByVal oRow As UltraGridRow)
             oGrid.SetRowSelected(oRow, True, False)
         End Sub
-        Public Sub Remove(ByVal oRow As UltraGridRow)
-            oGrid.SetRowSelected(oRow, False, False)
-        End Sub
         ''' <summary>Unselects all rows; raises AfterSelectChange when something was selected.</summary>
         Public Sub Clear()
-            If lRows.Count = 0 Then Exit Sub
-            lRows.Clear()
+            If lItems.Count = 0 Then Exit Sub
+            lItems.Clear()
             oGrid.OnSelectionChanged()
         End Sub
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return lRows.ToArray.GetEnumerator
-        End Function
     End Class
 
 End Namespace

@@ -11,97 +11,62 @@ Namespace Infragistics.Win.UltraWinGrid
 #Region "Enums"
     Public Enum Activation
         AllowEdit = 0
-        ActivateOnly = 1
         NoEdit = 2
         Disabled = 3
     End Enum
     Public Enum AllowAddNew
-        [Default] = 0
         No = 1
-        Yes = 2
     End Enum
     Public Enum AllowColMoving
-        [Default] = 0
         NotAllowed = 1
-        WithinBand = 2
     End Enum
     Public Enum AllowColSizing
-        [Default] = 0
         None = 1
         Free = 2
-        Synchronized = 3
     End Enum
     Public Enum AllowColSwapping
-        [Default] = 0
         NotAllowed = 1
-        WithinBand = 2
     End Enum
     <Flags()> Public Enum AllowMultiCellOperation
-        [Default] = 0
-        None = 1
         Copy = 2
         CopyWithHeaders = 4
     End Enum
     Public Enum AutoFitStyle
-        None = 0
         ResizeAllColumns = 1
         ExtendLastColumn = 2
     End Enum
     Public Enum CellClickAction
         [Default] = 0
-        Edit = 1
         RowSelect = 2
         CellSelect = 3
         EditAndSelectText = 4
     End Enum
     Public Enum ColumnAutoSizeMode
-        [Default] = 0
         None = 1
-        VisibleRows = 2
         AllRowsInBand = 3
     End Enum
-    Public Enum ColumnStyle
-        [Default] = 0
-        Edit = 1
-        DropDown = 2
-        DropDownList = 3
-    End Enum
     Public Enum HeaderClickAction
-        [Default] = 0
         [Select] = 1
         SortSingle = 2
         SortMulti = 3
     End Enum
     Public Enum RefreshRow
-        FireInitializeRow = 0
         RefreshDisplay = 1
-        ReloadData = 2
     End Enum
     Public Enum RowSizing
-        [Default] = 0
-        Fixed = 1
-        Free = 2
         AutoFixed = 3
-        AutoFree = 4
     End Enum
     Public Enum ScrollBounds
-        ScrollToLastItem = 0
         ScrollToFill = 1
     End Enum
     Public Enum ScrollStyle
-        Deferred = 0
         Immediate = 1
     End Enum
     Public Enum Scrollbars
-        [Default] = 0
-        None = 1
         Vertical = 2
         Horizontal = 3
-        Both = 4
-        Automatic = 5
     End Enum
     Public Enum SelectType
-        [Default] = 0
         None = 1
         [Single] = 2
         Extended = 3
@@ -113,53 +78,32 @@ Namespace Infragistics.Win.UltraWinGrid
         Disabled = 3
     End Enum
     <Flags()> Public Enum SummaryDisplayAreas
-        [Default] = 0
-        None = 1
-        Top = 2
-        TopFixed = 4
-        Bottom = 8
         BottomFixed = 16
     End Enum
     Public Enum SummaryPosition
-        Left = 0
-        Center = 1
-        Right = 2
         UseSummaryPositionColumn = 3
     End Enum
     Public Enum SummaryType
-        Average = 0
-        Count = 1
-        Maximum = 2
-        Minimum = 3
         Sum = 4
     End Enum
     Public Enum TabNavigation
-        NextCell = 0
         NextControl = 1
         NextControlOnLastCell = 2
     End Enum
     Public Enum TipStyle
-        [Default] = 0
-        Show = 1
         Hide = 2
     End Enum
     Public Enum UltraGridAction
         AboveCell = 0
         BelowCell = 1
-        PrevRow = 2
-        NextRow = 3
-        FirstRowInGrid = 4
-        LastRowInGrid = 5
         EnterEditMode = 6
         ExitEditMode = 7
     End Enum
     Public Enum ViewStyle
         SingleBand = 0
-        MultiBand = 1
     End Enum
     Public Enum ViewStyleBand
         Vertical = 0
-        Horizontal = 1
         OutlookGroupBy = 2
     End Enum
 #End Region
@@ -177,11 +121,6 @@ Namespace Infragistics.Win.UltraWinGrid
             oBands = New BandsCollection(Me)
         End Sub
 
-        Public ReadOnly Property Grid As UltraGridBase
-            Get
-                Return oGrid
-            End Get
-        End Property
         Public ReadOnly Property Bands As BandsCollection
             Get
                 Return oBands
@@ -243,7 +182,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property GroupByRowAppearance As New Appearance
         Public Property HeaderAppearance As New Appearance
         Public Property RowAppearance As New Appearance
-        Public Property SelectedRowAppearance As New Appearance
         Public Property TemplateAddRowAppearance As New Appearance
         Public Property AllowAddNew As AllowAddNew
         Public Property AllowColMoving As AllowColMoving
@@ -283,7 +221,6 @@ Namespace Infragistics.Win.UltraWinGrid
 
 #Region "Bands and columns"
     Public Class BandsCollection
-        Implements IEnumerable(Of UltraGridBand)
         Private ReadOnly oLayout As UltraGridLayout
         Private ReadOnly lBands As New List(Of UltraGridBand)
 
@@ -297,43 +234,24 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return lBands(lIndex)
             End Get
         End Property
-        Default Public ReadOnly Property Item(ByVal sKey As String) As UltraGridBand
-            Get
-                Return lBands.Find(Function(b) String.Equals(b.Key, sKey, StringComparison.OrdinalIgnoreCase))
-            End Get
-        End Property
-        Public ReadOnly Property Count As Integer
-            Get
-                Return lBands.Count
-            End Get
-        End Property
         Public Sub Add(ByVal oBand As UltraGridBand)
             oBand.Layout = oLayout
             lBands.Add(oBand)
         End Sub
-        Public Function GetEnumerator() As IEnumerator(Of UltraGridBand) Implements IEnumerable(Of UltraGridBand).GetEnumerator
-            Return lBands.GetEnumerator
-        End Function
-        Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return lBands.GetEnumerator
-        End Function
     End Class
 
     Public Class BandHeader
         Public Property Appearance As New Appearance
-        Public Property Caption As String
     End Class
 
     Public Class UltraGridBand
         Private bColHeadersVisible As Boolean = True
 
         Public Sub New(ByVal sKey As String, ByVal lParentIndex As Integer)
-            Key = sKey
             Columns = New ColumnsCollection(Me)
             SortedColumns = New SortedColumnsCollection(Me)
         End Sub
-        Public Property Key As String
-        Public Property Layout As UltraGridLayout
+        Friend Property Layout As UltraGridLayout
         Public ReadOnly Property Columns As ColumnsCollection
         Public ReadOnly Property SortedColumns As SortedColumnsCollection
         Public ReadOnly Property Summaries As New SummarySettingsCollection
@@ -348,59 +266,58 @@ Namespace Infragistics.Win.UltraWinGrid
                 bColHeadersVisible = value : Changed(False)
             End Set
         End Property
-        Public ReadOnly Property Index As Integer
-            Get
-                Return 0
-            End Get
-        End Property
 
         Friend Sub Changed(ByVal bRows As Boolean)
             If Layout IsNot Nothing Then Layout.Changed(bRows)
         End Sub
     End Class
 
+    ''' <summary>What the grid's collections share: items by index, Count and For Each.</summary>
+    Public MustInherit Class GridCollection(Of T)
+        Implements IEnumerable(Of T)
+        Friend ReadOnly lItems As New List(Of T)
+
+        Default Public ReadOnly Property Item(ByVal lIndex As Integer) As T
+            Get
+                Return lItems(lIndex)
+            End Get
+        End Property
+        Public ReadOnly Property Count As Integer
+            Get
+                Return lItems.Count
+            End Get
+        End Property
+        Public Function GetEnumerator() As IEnumerator(Of T) Implements IEnumerable(Of T).GetEnumerator
+            Return lItems.GetEnumerator
+        End Function
+        Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return lItems.GetEnumerator
+        End Function
+    End Class
+
     Public Class ColumnsCollection
-        Implements IEnumerable(Of UltraGridColumn)
+        Inherits GridCollection(Of UltraGridColumn)
         Private ReadOnly oBand As UltraGridBand
-        Friend ReadOnly lColumns As New List(Of UltraGridColumn)
 
         Friend Sub New(ByVal oOwner As UltraGridBand)
             oBand = oOwner
         End Sub
-        Default Public ReadOnly Property Item(ByVal lIndex As Integer) As UltraGridColumn
-            Get
-                Return lColumns(lIndex)
-            End Get
-        End Property
-        Default Public ReadOnly Property Item(ByVal sKey As String) As UltraGridColumn
+        Default Public Overloads ReadOnly Property Item(ByVal sKey As String) As UltraGridColumn
             Get
                 Dim oCol As UltraGridColumn = Find(sKey)
                 If oCol Is Nothing Then Throw New ArgumentException("Spalte '" & sKey & "' nicht gefunden.")
                 Return oCol
             End Get
         End Property
-        Public ReadOnly Property Count As Integer
-            Get
-                Return lColumns.Count
-            End Get
-        End Property
-        Public Function Exists(ByVal sKey As String) As Boolean
-            Return Find(sKey) IsNot Nothing
-        End Function
         Friend Function Find(ByVal sKey As String) As UltraGridColumn
-            Return lColumns.Find(Function(c) String.Equals(c.Key, sKey, StringComparison.OrdinalIgnoreCase))
-        End Function
-        Public Function Add(ByVal sKey As String) As UltraGridColumn
-            Dim oCol As New UltraGridColumn(sKey)
-            AddRange(New Object() {oCol})
-            Return oCol
+            Return lItems.Find(Function(c) String.Equals(c.Key, sKey, StringComparison.OrdinalIgnoreCase))
         End Function
         ''' <summary>Designer columns; their constructor sort settings become the band's sort.</summary>
         Public Sub AddRange(ByVal aColumns() As Object)
             Dim lSorted As New List(Of UltraGridColumn)
             For Each oCol As UltraGridColumn In aColumns
                 oCol.Band = oBand
-                lColumns.Add(oCol)
+                lItems.Add(oCol)
                 If oCol.lDesignSortIndex >= 0 AndAlso (oCol.eSort = SortIndicator.Ascending OrElse oCol.eSort = SortIndicator.Descending) Then lSorted.Add(oCol)
             Next
             For Each oCol As UltraGridColumn In lSorted.OrderBy(Function(c) c.lDesignSortIndex)
@@ -415,18 +332,12 @@ Namespace Infragistics.Win.UltraWinGrid
                 If oCol Is Nothing Then oCol = New UltraGridColumn(sKey) With {.Band = oBand}
                 lNew.Add(oCol)
             Next
-            For Each oCol As UltraGridColumn In lColumns.ToArray
+            For Each oCol As UltraGridColumn In lItems.ToArray
                 If Not lNew.Contains(oCol) Then oBand.SortedColumns.Remove(oCol)
             Next
-            lColumns.Clear()
-            lColumns.AddRange(lNew)
+            lItems.Clear()
+            lItems.AddRange(lNew)
         End Sub
-        Public Function GetEnumerator() As IEnumerator(Of UltraGridColumn) Implements IEnumerable(Of UltraGridColumn).GetEnumerator
-            Return lColumns.GetEnumerator
-        End Function
-        Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return lColumns.GetEnumerator
-        End Function
     End Class
 
     Public Class ColumnHeader
@@ -437,11 +348,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Sub New(ByVal oOwner As UltraGridColumn)
             oColumn = oOwner
         End Sub
-        Public ReadOnly Property Column As UltraGridColumn
-            Get
-                Return oColumn
-            End Get
-        End Property
         ''' <summary>Header text; the column key when not set.</summary>
         Public Property Caption As String
             Get
@@ -481,33 +387,23 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Sub New(ByVal sKey As String, ByVal lIndex As Integer, ByVal oValueList As Object, ByVal lSortIndex As Integer,
                        ByVal eSortIndicator As SortIndicator, ByVal bIsGroupBy As Boolean)
             Me.New(sKey)
-            ValueList = TryCast(oValueList, IValueList)
             lDesignSortIndex = lSortIndex
             eSort = eSortIndicator
             bGroupBy = bIsGroupBy
         End Sub
 
-        Public Property Key As String
+        Friend Property Key As String
         Public Property Band As UltraGridBand
         Public ReadOnly Property Header As ColumnHeader
-        Public ReadOnly Property Index As Integer
-            Get
-                If Band Is Nothing Then Return -1
-                Return Band.Columns.lColumns.IndexOf(Me)
-            End Get
-        End Property
         Public Property CellAppearance As New Appearance
         Public Property GroupByRowAppearance As New Appearance
-        Public Property ValueList As IValueList
         Public Property SortComparer As IComparer
         Public Property CellActivation As Activation
         Public Property CellClickAction As CellClickAction
-        Public Property Style As ColumnStyle
         Public Property LockedWidth As Boolean
         Public Property AutoSizeMode As ColumnAutoSizeMode
         Public Property VertScrollBar As Boolean
         Public Property DataType As Type
-        Public Property Tag As Object
 
         ''' <summary>Width in pixels (100 when not set).</summary>
         Public Property Width As Integer
@@ -550,11 +446,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 End If
             End Set
         End Property
-        Public ReadOnly Property IsGroupByColumn As Boolean
-            Get
-                Return bGroupBy
-            End Get
-        End Property
         ''' <summary>A control-container editor whose EditingControl edits the cells of this column.</summary>
         Public Property EditorComponent As Object
             Get
@@ -577,131 +468,80 @@ Namespace Infragistics.Win.UltraWinGrid
 
     ''' <summary>The band's sort order; group-by columns come first.</summary>
     Public Class SortedColumnsCollection
-        Implements IEnumerable(Of UltraGridColumn)
+        Inherits GridCollection(Of UltraGridColumn)
         Private ReadOnly oBand As UltraGridBand
-        Private ReadOnly lColumns As New List(Of UltraGridColumn)
 
         Friend Sub New(ByVal oOwner As UltraGridBand)
             oBand = oOwner
         End Sub
-        Default Public ReadOnly Property Item(ByVal lIndex As Integer) As UltraGridColumn
-            Get
-                Return lColumns(lIndex)
-            End Get
-        End Property
-        Public ReadOnly Property Count As Integer
-            Get
-                Return lColumns.Count
-            End Get
-        End Property
         ''' <summary>Sorts by the column (key or UltraGridColumn); bGroupBy also groups the rows by it.</summary>
         Public Function Add(ByVal oColumn As Object, ByVal bDescending As Boolean, Optional ByVal bGroupBy As Boolean = False) As UltraGridColumn
             Dim oCol As UltraGridColumn = TryCast(oColumn, UltraGridColumn)
             If oCol Is Nothing Then oCol = oBand.Columns(CStr(oColumn))
-            lColumns.Remove(oCol)
+            lItems.Remove(oCol)
             oCol.eSort = If(bDescending, SortIndicator.Descending, SortIndicator.Ascending)
             oCol.bGroupBy = bGroupBy
             If bGroupBy Then
-                lColumns.Insert(lColumns.FindAll(Function(c) c.bGroupBy).Count, oCol)
+                lItems.Insert(lItems.FindAll(Function(c) c.bGroupBy).Count, oCol)
             Else
-                lColumns.Add(oCol)
+                lItems.Add(oCol)
             End If
             oBand.Changed(True)
             Return oCol
         End Function
-        Public Sub Remove(ByVal oColumn As Object)
-            Dim oCol As UltraGridColumn = TryCast(oColumn, UltraGridColumn)
-            If oCol Is Nothing Then oCol = oBand.Columns.Find(CStr(oColumn))
-            If oCol Is Nothing OrElse Not lColumns.Remove(oCol) Then Exit Sub
+        Friend Sub Remove(ByVal oCol As UltraGridColumn)
+            If Not lItems.Remove(oCol) Then Exit Sub
             If oCol.CanSort Then oCol.eSort = SortIndicator.None
             oCol.bGroupBy = False
             oBand.Changed(True)
         End Sub
         Public Sub Clear()
-            For Each oCol As UltraGridColumn In lColumns
+            For Each oCol As UltraGridColumn In lItems
                 If oCol.CanSort Then oCol.eSort = SortIndicator.None
                 oCol.bGroupBy = False
             Next
-            lColumns.Clear()
+            lItems.Clear()
             oBand.Changed(True)
         End Sub
         ''' <summary>Sorts (and groups) the rows again, e.g. after rows were added.</summary>
         Public Sub RefreshSort(ByVal bRegroup As Boolean)
             oBand.Changed(True)
         End Sub
-        Public Function GetEnumerator() As IEnumerator(Of UltraGridColumn) Implements IEnumerable(Of UltraGridColumn).GetEnumerator
-            Return lColumns.GetEnumerator
-        End Function
-        Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return lColumns.GetEnumerator
-        End Function
     End Class
 #End Region
 
 #Region "Summaries"
-    ''' <summary>A summary (e.g. the sum of a column) shown in the footer under its position column.</summary>
+    ''' <summary>The sum of a column (the one summary the program makes), shown in the footer under its position column.</summary>
     Public Class SummarySettings
         Public Sub New(ByVal sKey As String, ByVal eType As SummaryType, ByVal oCustomCalculator As Object,
                        ByVal sSourceColumn As String, ByVal lSourceIndex As Integer, ByVal bSourceInBand As Boolean,
                        ByVal sBandKey As String, ByVal lBandIndex As Integer, ByVal ePosition As SummaryPosition,
                        ByVal sPositionColumn As String, ByVal lPositionIndex As Integer, ByVal bPositionInBand As Boolean)
-            Key = sKey
-            SummaryType = eType
             SourceColumnKey = sSourceColumn
-            SummaryPosition = ePosition
             SummaryPositionColumnKey = sPositionColumn
         End Sub
-        Public Property Key As String
-        Public Property SummaryType As SummaryType
-        Public Property SourceColumnKey As String
-        Public Property SummaryPosition As SummaryPosition
-        Public Property SummaryPositionColumnKey As String
+        Friend Property SourceColumnKey As String
+        Friend Property SummaryPositionColumnKey As String
         Public Property DisplayFormat As String = "{0}"
         Public Property Appearance As New Appearance
         Public Property GroupBySummaryValueAppearance As New Appearance
 
-        ''' <summary>The summary over the given values (DBNull and non-numbers are skipped).</summary>
+        ''' <summary>The sum of the given values (DBNull and non-numbers are skipped).</summary>
         Friend Function Calculate(ByVal aValues As IEnumerable(Of Object)) As Double
-            Dim lValues As New List(Of Double)
+            Dim rSum As Double = 0
             For Each oValue As Object In aValues
-                If oValue IsNot Nothing AndAlso Not IsDBNull(oValue) AndAlso IsNumeric(oValue) Then lValues.Add(CDbl(oValue))
+                If oValue IsNot Nothing AndAlso Not IsDBNull(oValue) AndAlso IsNumeric(oValue) Then rSum += CDbl(oValue)
             Next
-            Select Case SummaryType
-                Case SummaryType.Count : Return lValues.Count
-                Case SummaryType.Sum : Return lValues.Sum
-            End Select
-            If lValues.Count = 0 Then Return 0
-            Select Case SummaryType
-                Case SummaryType.Average : Return lValues.Average
-                Case SummaryType.Maximum : Return lValues.Max
-                Case Else : Return lValues.Min
-            End Select
+            Return rSum
         End Function
     End Class
 
     Public Class SummarySettingsCollection
-        Implements IEnumerable(Of SummarySettings)
-        Private ReadOnly lItems As New List(Of SummarySettings)
+        Inherits GridCollection(Of SummarySettings)
 
-        Default Public ReadOnly Property Item(ByVal lIndex As Integer) As SummarySettings
-            Get
-                Return lItems(lIndex)
-            End Get
-        End Property
-        Public ReadOnly Property Count As Integer
-            Get
-                Return lItems.Count
-            End Get
-        End Property
         Public Sub AddRange(ByVal aItems() As SummarySettings)
             lItems.AddRange(aItems)
         End Sub
-        Public Function GetEnumerator() As IEnumerator(Of SummarySettings) Implements IEnumerable(Of SummarySettings).GetEnumerator
-            Return lItems.GetEnumerator
-        End Function
-        Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return lItems.GetEnumerator
-        End Function
     End Class
 #End Region
 
@@ -714,31 +554,19 @@ Namespace Infragistics.Win.UltraWinGrid
         Public ReadOnly Property Layout As UltraGridLayout
     End Class
 
-    Public Class InitializeRowEventArgs
-        Inherits EventArgs
-        Public Sub New(ByVal oRow As UltraGridRow, ByVal bReInitialize As Boolean)
-            Row = oRow
-            ReInitialize = bReInitialize
-        End Sub
-        Public ReadOnly Property Row As UltraGridRow
-        ''' <summary>True when raised again because the row's data changed.</summary>
-        Public ReadOnly Property ReInitialize As Boolean
-    End Class
-
-    Public Class InitializeGroupByRowEventArgs
-        Inherits EventArgs
-        Public Sub New(ByVal oRow As UltraGridGroupByRow)
-            Row = oRow
-        End Sub
-        Public ReadOnly Property Row As UltraGridGroupByRow
-    End Class
-
     Public Class RowEventArgs
         Inherits EventArgs
         Public Sub New(ByVal oRow As UltraGridRow)
             Row = oRow
         End Sub
         Public ReadOnly Property Row As UltraGridRow
+    End Class
+
+    Public Class InitializeRowEventArgs
+        Inherits RowEventArgs
+        Public Sub New(ByVal oRow As UltraGridRow)
+            MyBase.New(oRow)
+        End Sub
     End Class
 
     Public Class DoubleClickRowEventArgs
@@ -756,31 +584,9 @@ Namespace Infragistics.Win.UltraWinGrid
         Public ReadOnly Property Cell As UltraGridCell
     End Class
 
-    Public Class ClickCellEventArgs
-        Inherits CellEventArgs
-        Public Sub New(ByVal oCell As UltraGridCell)
-            MyBase.New(oCell)
-        End Sub
-    End Class
-
+    ''' <summary>Raised when the selected rows changed.</summary>
     Public Class AfterSelectChangeEventArgs
         Inherits EventArgs
-        Public Sub New(ByVal oType As Type)
-            Type = oType
-        End Sub
-        ''' <summary>What was selected: GetType(UltraGridRow).</summary>
-        Public ReadOnly Property Type As Type
-    End Class
-
-    Public Class BeforeRowsDeletedEventArgs
-        Inherits EventArgs
-        Public Sub New(ByVal aRows() As UltraGridRow, ByVal bPrompt As Boolean)
-            Rows = aRows
-            DisplayPromptMsg = bPrompt
-        End Sub
-        Public ReadOnly Property Rows As UltraGridRow()
-        Public Property DisplayPromptMsg As Boolean
-        Public Property Cancel As Boolean
     End Class
 #End Region
 

@@ -1,6 +1,8 @@
 ' Stand-in for Infragistics.Win (Infragistics WinForms base library: Appearance, value lists, enums).
-' Written from how the program's files use these types, on top of System.Drawing / WinForms.
+' Written from how the program's files use these types, on top of System.Drawing / WinForms; also
+' holds what the other stand-in files share (designer-initialisation bases, appearance helpers).
 Imports System.Collections.ObjectModel
+Imports System.ComponentModel
 Imports System.Drawing
 Imports System.Windows.Forms
 
@@ -16,32 +18,22 @@ Namespace Infragistics.Win
         [Default] = 0
         None = 1
         Dotted = 2
-        Dashed = 3
         Solid = 4
-        Inset = 5
         Raised = 6
         InsetSoft = 7
-        RaisedSoft = 8
-        Etched = 9
-        Rounded = 10
         Rounded1 = 11
         Rounded1Etched = 12
-        Rounded2 = 13
-        Rounded3 = 14
         Rounded4 = 15
     End Enum
 
     Public Enum GradientStyle
         [Default] = 0
-        None = 1
         Vertical = 2
         Horizontal = 3
     End Enum
 
     Public Enum GradientAlignment
-        [Default] = 0
         Element = 1
-        Client = 2
     End Enum
 
     Public Enum HAlign
@@ -53,29 +45,21 @@ Namespace Infragistics.Win
 
     Public Enum VAlign
         [Default] = 0
-        Top = 1
         Middle = 2
         Bottom = 3
     End Enum
 
     Public Enum TextTrimming
-        [Default] = 0
-        None = 1
-        Character = 2
-        Word = 3
         EllipsisCharacter = 4
-        EllipsisWord = 5
     End Enum
 
     Public Enum HeaderStyle
-        [Default] = 0
         Standard = 1
         WindowsXPCommand = 2
         WindowsVista = 3
     End Enum
 
     Public Enum DropDownStyle
-        [Default] = 0
         DropDown = 1
         DropDownList = 2
     End Enum
@@ -83,36 +67,25 @@ Namespace Infragistics.Win
     Public Enum ButtonDisplayStyle
         Always = 0
         OnMouseEnter = 1
-        OnMouseHover = 2
         Never = 3
     End Enum
 
     Public Enum AutoCompleteMode
-        [Default] = 0
-        None = 1
         Append = 2
-        Suggest = 3
-        SuggestAppend = 4
     End Enum
 
     Public Enum ValueListSortStyle
         None = 0
         Ascending = 1
-        Descending = 2
     End Enum
 
     Public Enum TextFlowDirection
         Horizontal = 0
-        Vertical = 1
     End Enum
 
     ''' <summary>Header text orientation (designer setting only).</summary>
     Public Class TextOrientationInfo
-        Public Property Degrees As Integer
-        Public Property FlowDirection As TextFlowDirection
         Public Sub New(ByVal lDegrees As Integer, ByVal eFlow As TextFlowDirection)
-            Degrees = lDegrees
-            FlowDirection = eFlow
         End Sub
     End Class
 
@@ -128,14 +101,6 @@ Namespace Infragistics.Win
             End Get
             Set(ByVal value As DefaultableBoolean)
                 eBold = value : RaiseEvent Changed(Me, EventArgs.Empty)
-            End Set
-        End Property
-        Public Property Italic As DefaultableBoolean
-            Get
-                Return eItalic
-            End Get
-            Set(ByVal value As DefaultableBoolean)
-                eItalic = value : RaiseEvent Changed(Me, EventArgs.Empty)
             End Set
         End Property
         Public Property Name As String
@@ -167,7 +132,7 @@ Namespace Infragistics.Win
                 Return eItalic.ToString
             End Get
             Set(ByVal value As String)
-                Italic = CType([Enum].Parse(GetType(DefaultableBoolean), value, True), DefaultableBoolean)
+                eItalic = CType([Enum].Parse(GetType(DefaultableBoolean), value, True), DefaultableBoolean) : RaiseEvent Changed(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -185,7 +150,7 @@ Namespace Infragistics.Win
         End Sub
 
         ''' <summary>The base font with the settings made here applied.</summary>
-        Public Function GetFont(ByVal oBase As Font) As Font
+        Friend Function GetFont(ByVal oBase As Font) As Font
             If Not IsSet Then Return oBase
             Dim oStyle As FontStyle = oBase.Style
             If eBold = DefaultableBoolean.True Then oStyle = oStyle Or FontStyle.Bold
@@ -204,7 +169,7 @@ Namespace Infragistics.Win
         Private WithEvents oFont As New FontData
 
         ''' <summary>Raised when a setting that changes the look is made, so the owner repaints.</summary>
-        Public Event Changed As EventHandler
+        Friend Event Changed As EventHandler
 
         Public Property BackColor As Color
             Get
@@ -246,14 +211,6 @@ Namespace Infragistics.Win
                 eHAlign = value : OnChanged()
             End Set
         End Property
-        Public Property TextVAlign As VAlign
-            Get
-                Return eVAlign
-            End Get
-            Set(ByVal value As VAlign)
-                eVAlign = value : OnChanged()
-            End Set
-        End Property
         Public Property TextHAlignAsString As String
             Get
                 Return eHAlign.ToString
@@ -267,7 +224,7 @@ Namespace Infragistics.Win
                 Return eVAlign.ToString
             End Get
             Set(ByVal value As String)
-                TextVAlign = CType([Enum].Parse(GetType(VAlign), value, True), VAlign)
+                eVAlign = CType([Enum].Parse(GetType(VAlign), value, True), VAlign) : OnChanged()
             End Set
         End Property
         Public ReadOnly Property FontData As FontData
@@ -292,7 +249,7 @@ Namespace Infragistics.Win
         End Sub
 
         ''' <summary>Copies the settings made here onto oTarget (later layers win over earlier ones).</summary>
-        Public Sub MergeInto(ByVal oTarget As Appearance)
+        Friend Sub MergeInto(ByVal oTarget As Appearance)
             If Not cBack.IsEmpty Then oTarget.cBack = cBack
             If Not cBack2.IsEmpty Then oTarget.cBack2 = cBack2
             If Not cFore.IsEmpty Then oTarget.cFore = cFore
@@ -305,7 +262,7 @@ Namespace Infragistics.Win
         End Sub
 
         ''' <summary>Fills rBounds with BackColor (and the BackColor2 gradient when set).</summary>
-        Public Sub PaintBack(ByVal g As Graphics, ByVal rBounds As Rectangle, ByVal cDefault As Color)
+        Friend Sub PaintBack(ByVal g As Graphics, ByVal rBounds As Rectangle, ByVal cDefault As Color)
             If rBounds.Width <= 0 OrElse rBounds.Height <= 0 Then Exit Sub
             Dim c1 As Color = If(cBack.IsEmpty, cDefault, cBack)
             If Not cBack2.IsEmpty AndAlso (BackGradientStyle = GradientStyle.Vertical OrElse BackGradientStyle = GradientStyle.Horizontal) Then
@@ -321,20 +278,34 @@ Namespace Infragistics.Win
         End Sub
 
         ''' <summary>TextFormatFlags for the alignment set here (left / middle when not set).</summary>
-        Public Function GetTextFlags(ByVal eDefault As HAlign) As TextFormatFlags
+        Friend Function GetTextFlags(ByVal eDefault As HAlign) As TextFormatFlags
             Dim f As TextFormatFlags = TextFormatFlags.EndEllipsis Or TextFormatFlags.NoPrefix Or TextFormatFlags.SingleLine
             Select Case If(eHAlign = HAlign.Default, eDefault, eHAlign)
                 Case HAlign.Center : f = f Or TextFormatFlags.HorizontalCenter
                 Case HAlign.Right : f = f Or TextFormatFlags.Right
             End Select
             Select Case eVAlign
-                Case VAlign.Top : f = f Or TextFormatFlags.Top
                 Case VAlign.Bottom : f = f Or TextFormatFlags.Bottom
                 Case Else : f = f Or TextFormatFlags.VerticalCenter
             End Select
             Return f
         End Function
+
+        ''' <summary>Draws sText in rBounds in oBase with the font settings made here.</summary>
+        Friend Sub DrawText(ByVal g As Graphics, ByVal sText As String, ByVal oBase As Font, ByVal rBounds As Rectangle, ByVal cFore As Color, ByVal eFlags As TextFormatFlags)
+            Dim oUsed As Font = oFont.GetFont(oBase)
+            TextRenderer.DrawText(g, sText, oUsed, rBounds, cFore, eFlags)
+            If oUsed IsNot oBase Then oUsed.Dispose()
+        End Sub
     End Class
+
+    ''' <summary>What the stand-in controls share in applying an Appearance.</summary>
+    Friend Module Look
+        ''' <summary>The colour c, or cDefault when c is not set.</summary>
+        Friend Function ColorOr(ByVal c As Color, ByVal cDefault As Color) As Color
+            Return If(c.IsEmpty, cDefault, c)
+        End Function
+    End Module
 
     ''' <summary>Something that offers values to pick from (combo lists, grid cell drop-downs).</summary>
     Public Interface IValueList
@@ -348,7 +319,6 @@ Namespace Infragistics.Win
         Public Property CheckState As CheckState
         ''' <summary>The bound row (a DataRowView) when the list is filled from a DataSource.</summary>
         Public Property ListObject As Object
-        Public Property Tag As Object
         Public ReadOnly Property Appearance As New Appearance
 
         Public Sub New()
@@ -367,7 +337,7 @@ Namespace Infragistics.Win
     Public Class ValueListItemsCollection
         Inherits Collection(Of ValueListItem)
 
-        Public Event Changed As EventHandler
+        Friend Event Changed As EventHandler
 
         Public Overloads Function Add(ByVal oDataValue As Object, Optional ByVal sDisplayText As String = Nothing) As ValueListItem
             Dim oItem As New ValueListItem(oDataValue, sDisplayText)
@@ -384,14 +354,6 @@ Namespace Infragistics.Win
             MyBase.InsertItem(index, item)
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
-        Protected Overrides Sub SetItem(ByVal index As Integer, ByVal item As ValueListItem)
-            MyBase.SetItem(index, item)
-            RaiseEvent Changed(Me, EventArgs.Empty)
-        End Sub
-        Protected Overrides Sub RemoveItem(ByVal index As Integer)
-            MyBase.RemoveItem(index)
-            RaiseEvent Changed(Me, EventArgs.Empty)
-        End Sub
         Protected Overrides Sub ClearItems()
             MyBase.ClearItems()
             RaiseEvent Changed(Me, EventArgs.Empty)
@@ -402,12 +364,37 @@ Namespace Infragistics.Win
         Implements IValueList
 
         Public ReadOnly Property ValueListItems As New ValueListItemsCollection
-        Public Property SortStyle As ValueListSortStyle
-        Public Property Key As String
+        Friend Property SortStyle As ValueListSortStyle
 
         Public Function GetValueListItems() As IList(Of ValueListItem) Implements IValueList.GetValueListItems
             Return ValueListItems
         End Function
+    End Class
+
+    ''' <summary>A control the designer initialises through ISupportInitialize; nothing to do unless EndInit is overridden.</summary>
+    Public MustInherit Class InitializableControl
+        Inherits Control
+        Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Overridable Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    ''' <summary>A designer component that joins the form's container and is initialised through ISupportInitialize.</summary>
+    Public MustInherit Class InitializableComponent
+        Inherits Component
+        Implements ISupportInitialize
+
+        Protected Sub New(ByVal oContainer As IContainer)
+            oContainer.Add(Me)
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 
 End Namespace

@@ -37,13 +37,13 @@ Namespace Global.System.Data.OleDb
                         aOut(Matching(aTokens, NextToken(aTokens, i), 1)) = ") is null)"
                     Case "top"
                         Dim lCount As Integer = NextToken(aTokens, i)
-                        If Regex.IsMatch(aTokens(PrevToken(aTokens, i)), "^(select|distinct)$", RegexOptions.IgnoreCase) Then
+                        If Regex.IsMatch(aTokens(NextToken(aTokens, i, -1)), "^(select|distinct)$", RegexOptions.IgnoreCase) Then
                             sLimit = " limit " & aTokens(lCount)
                             aOut(i) = ""
                             aOut(lCount) = ""
                         End If
                     Case "+"
-                        If IsText(aTokens, PrevToken(aTokens, i), -1) OrElse IsText(aTokens, NextToken(aTokens, i), 1) Then aOut(i) = "||"
+                        If IsText(aTokens, NextToken(aTokens, i, -1), -1) OrElse IsText(aTokens, NextToken(aTokens, i), 1) Then aOut(i) = "||"
                 End Select
                 If aTokens(i).StartsWith("#") Then
                     aOut(i) = "'" & Date.Parse(aTokens(i).Trim("#"c), CultureInfo.InvariantCulture).ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture) & "'"
@@ -61,7 +61,7 @@ Namespace Global.System.Data.OleDb
             If lDir < 0 Then
                 If aTokens(j) <> ")" Then Return False
                 lOpen = Matching(aTokens, j, -1)
-                lName = PrevToken(aTokens, lOpen)
+                lName = NextToken(aTokens, lOpen, -1)
             ElseIf lOpen >= aTokens.Length OrElse aTokens(lOpen) <> "(" Then
                 Return False
             End If
@@ -94,17 +94,11 @@ Namespace Global.System.Data.OleDb
             Loop
         End Function
 
-        Private Shared Function NextToken(ByVal aTokens As String(), ByVal j As Integer) As Integer
+        ''' <summary>The next (lDir 1) or previous (lDir -1) token that is not blank.</summary>
+        Private Shared Function NextToken(ByVal aTokens As String(), ByVal j As Integer, Optional ByVal lDir As Integer = 1) As Integer
             Do
-                j += 1
-            Loop While j < aTokens.Length AndAlso aTokens(j).Trim = ""
-            Return j
-        End Function
-
-        Private Shared Function PrevToken(ByVal aTokens As String(), ByVal j As Integer) As Integer
-            Do
-                j -= 1
-            Loop While j >= 0 AndAlso aTokens(j).Trim = ""
+                j += lDir
+            Loop While j >= 0 AndAlso j < aTokens.Length AndAlso aTokens(j).Trim = ""
             Return j
         End Function
     End Class

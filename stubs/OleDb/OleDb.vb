@@ -26,13 +26,6 @@ Namespace Global.System.Data.OleDb
             JetSql.RegisterFunctions()
         End Sub
 
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal sConnection As String)
-            ConnectionString = sConnection
-        End Sub
-
         Public Overrides Property ConnectionString As String
             Get
                 Return sConnectionString
@@ -132,16 +125,9 @@ Namespace Global.System.Data.OleDb
 
         Private ReadOnly oCmd As New SqliteCommand
 
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal sSql As String)
-            CommandText = sSql
-        End Sub
-
         Public Sub New(ByVal sSql As String, ByVal oConnection As OleDbConnection)
             CommandText = sSql
-            Connection = oConnection
+            DbConnection = oConnection
         End Sub
 
         Public Overrides Property CommandText As String
@@ -150,16 +136,7 @@ Namespace Global.System.Data.OleDb
         Public Overrides Property DesignTimeVisible As Boolean
         Public Overrides Property UpdatedRowSource As UpdateRowSource
         Protected Overrides Property DbTransaction As DbTransaction
-        Public Shadows Property Connection As OleDbConnection
-
         Protected Overrides Property DbConnection As DbConnection
-            Get
-                Return Connection
-            End Get
-            Set(ByVal value As DbConnection)
-                Connection = CType(value, OleDbConnection)
-            End Set
-        End Property
 
         Public Shadows ReadOnly Property Parameters As OleDbParameterCollection
             Get
@@ -175,7 +152,7 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>The SQLite command with the translated SQL; parameters lose their names, as Jet binds ? by position.</summary>
         Private Function Prepared() As SqliteCommand
-            oCmd.Connection = Connection.Sqlite
+            oCmd.Connection = CType(DbConnection, OleDbConnection).Sqlite
             oCmd.CommandText = JetSql.Translate(CommandText)
             For Each oParam As SqliteParameter In oCmd.Parameters
                 oParam.ParameterName = Nothing
@@ -234,12 +211,8 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbDataAdapter
         Inherits DbDataAdapter
 
-        Public Sub New(ByVal oCommand As OleDbCommand)
-            SelectCommand = oCommand
-        End Sub
-
         Public Sub New(ByVal sSql As String, ByVal oConnection As OleDbConnection)
-            Me.New(New OleDbCommand(sSql, oConnection))
+            SelectCommand = New OleDbCommand(sSql, oConnection)
         End Sub
     End Class
 
