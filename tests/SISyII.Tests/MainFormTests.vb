@@ -151,6 +151,20 @@ Public Class MainFormTests
         End Try
     End Sub
 
+    ''' <summary>J15, J28, J29: help, the coming-soon item and the test label answer with their messages.</summary>
+    <Fact>
+    Public Sub HelpComingSoonAndTestLabelShowTheirMessages()
+        lstMessages.Clear()
+        UI(Sub()
+               Raise(frmMain.tsmiHelp, "Click", EventArgs.Empty)
+               Raise(frmMain.TsmiUranberechnung, "Click", EventArgs.Empty)
+               Raise(frmMain.lblTest, "Click", EventArgs.Empty)
+           End Sub)
+        Assert.Contains(lstMessages, Function(s) s.StartsWith("Nuklid suchen"))
+        Assert.Contains(lstMessages, Function(s) s.Contains("per Update zur Verfügung"))
+        Assert.Contains(lstMessages, Function(s) s.StartsWith("Testmodus"))
+    End Sub
+
     ''' <summary>ClearData empties the branch text of both daughter rows.</summary>
     <Fact>
     Public Sub DaughterBranchTextFollowsTheNuclide()

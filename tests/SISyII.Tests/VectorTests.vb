@@ -4,7 +4,7 @@ Imports Infragistics.Win.UltraWinGrid
 Imports JALSANIXUtil
 
 ''' <summary>
-''' The nuclide vector dialogs (frmNVCalc, frmNVInit), driven through their own controls. Tests that
+''' The nuclide vector dialogs (frmNVCalc, frmNVInit, frmNVNew), driven through their own controls. Tests that
 ''' save work on a temp copy of the shipped vector file.
 ''' </summary>
 Public Class VectorTests
@@ -76,6 +76,30 @@ Public Class VectorTests
                                     oForm.Show()
                                     Assert.Equal("Co-60 I-131 Sr-90", Nuclides(oForm.grdVektor))
                                     Assert.Equal(0.2 / 0.9, CDbl(GridRow(oForm.grdVektor, "I-131").Cells("Anteil").Value), 6)
+                                    oForm.Close()
+                                End Using
+                            End Sub)
+                     End Sub)
+    End Sub
+
+    ''' <summary>J24: "Neu" refuses a name that exists and copies another vector with its shares.</summary>
+    <Fact>
+    Public Sub NewVectorRefusesExistingNameAndCopies()
+        OnVectorCopy(Sub()
+                         lstMessages.Clear()
+                         UI(Sub()
+                                Using oForm As New frmNVNew
+                                    oForm.Show()
+                                    oForm.txtName.Text = "Beispiel KKW"
+                                    Raise(oForm.btnSave, "Click", EventArgs.Empty)
+                                    Assert.Contains("Die Bezeichnung existiert bereits.", lstMessages)
+
+                                    oForm.optCopy.Checked = True
+                                    oForm.txtName.Text = "Kopie"
+                                    Raise(oForm.btnSave, "Click", EventArgs.Empty)
+                                    Dim dtCopy As DataTable = frmMain.FillDataTable("select Leitnuklid, Bezug from Vektoren where Nr = " & oForm.VRecNr, cnVektor)
+                                    Assert.Equal("Co-60", dtCopy.Rows(0)("Leitnuklid").ToString)
+                                    Assert.Equal(3, frmMain.FillDataTable("select * from Anteile where VNr = " & oForm.VRecNr, cnVektor).Rows.Count)
                                     oForm.Close()
                                 End Using
                             End Sub)
