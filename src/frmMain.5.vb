@@ -570,6 +570,13 @@ Partial Public Class frmMain
         End Select
     End Sub
 
+    ''' <summary>The strongest alpha line (largest emission of dtAlpha) shows its emission bold.</summary>
+    Private Sub grdAlpha_InitializeRow(ByVal sender As Object, ByVal e As InitializeRowEventArgs) Handles grdAlpha.InitializeRow
+        If e.Row.Cells(1).Value = dtAlpha.Compute("Max([" & dtAlpha.Columns(1).ColumnName & "])", "") Then
+            e.Row.Cells(1).Appearance.FontData.Bold = DefaultableBoolean.True
+        End If
+    End Sub
+
 #End Region
 
 #Region "   Excel-Export der Tabellen"

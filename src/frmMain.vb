@@ -99,8 +99,9 @@ Partial Public Class frmMain
         Dim sMsg As String = "Nuklid suchen: Namen wie Co-60 oder Tc-99m eingeben und Enter drücken," & vbCrLf &
                              "oder links Element und Masse wählen." & vbCrLf & vbCrLf &
                              "Menü Suchen: Nuklide nach Alpha-, Beta- oder Gammaenergie." & vbCrLf &
-                             "Menü Tabelle: Grenzwerte Deutschland, Schweiz, Transport und Wörterbuch." & vbCrLf &
-                             "Menü Berechnen: Zerfall, Nuklidvektor, Abschirmung, Dosis und Transport." & vbCrLf & vbCrLf &
+                             "Menü Tabelle: A-Werte IAEA (Transport), Grenzwerte Deutschland und Schweiz." & vbCrLf &
+                             "Menü Berechnen: Zerfall, Nuklidvektor, Abschirmung, Dosis und Transport." & vbCrLf &
+                             "Menü Unterstützung: Übersetzungen (Wörterbuch)." & vbCrLf & vbCrLf &
                              "Rechtsklick auf eine Tabelle des Hauptfensters speichert sie als Excel-Datei."
         MessageBoxEx.Show(sMsg, Setting.AppName & " - Hilfe", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub

@@ -17,6 +17,8 @@ INSERT INTO Allgemein VALUES
  (54,'Xe','Xenon','Xenon',131.293,0.005894,'0 °C, 1013 hPa',2,161.4,165.05,23.9),
  (55,'Cs','Caesium','Caesium',132.905,1.93,NULL,0,301.6,944,29.0),
  (56,'Ba','Barium','Barium',137.327,3.51,NULL,0,1000,2170,1.1),
+ (62,'Sm','Samarium','Samarium',150.36,7.52,NULL,0,1345,2067,5922),
+ (63,'Eu','Europium','Europium',151.964,5.24,NULL,0,1099,1802,4530),
  (82,'Pb','Blei','Lead',207.2,11.34,NULL,0,600.61,2022,0.171),
  (84,'Po','Polonium','Polonium',209,9.2,NULL,0,527,1235,NULL);
 
@@ -40,7 +42,9 @@ INSERT INTO Nuklide VALUES
  (12,'Tc-99','Tc',99,0,56,43,'b-',NULL,1,NULL,211100,'y',7.71043E+07,6.34E+08,0,'Ru-99',NULL,NULL),
  (13,'Ru-99','Ru',99,0,55,44,'st',NULL,NULL,NULL,NULL,'',0,NULL,0,NULL,NULL,NULL),
  (14,'Po-210','Po',210,0,126,84,'a',NULL,1,NULL,138.376,'d',138.376,1.66E+14,0,'Pb-206',NULL,NULL),
- (15,'Pb-206','Pb',206,0,124,82,'st',NULL,NULL,NULL,NULL,'',0,NULL,0,NULL,NULL,NULL);
+ (15,'Pb-206','Pb',206,0,124,82,'st',NULL,NULL,NULL,NULL,'',0,NULL,0,NULL,NULL,NULL),
+ (16,'Eu-150','Eu',150,0,87,63,'b+',NULL,1,NULL,36.9,'y',13477.7,2.39E+12,0,'Sm-150',NULL,NULL),
+ (17,'Sm-150','Sm',150,0,88,62,'st',NULL,NULL,NULL,NULL,'',0,NULL,0,NULL,NULL,NULL);
 
 CREATE TABLE MutterTochter (Mutter TEXT, Tochter TEXT, Anteil DOUBLE, Zerfall TEXT);
 -- Anteil in Prozent
@@ -48,7 +52,7 @@ INSERT INTO MutterTochter VALUES
  ('Co-60','Ni-60',100,'b-'),('Sr-90','Y-90',100,'b-'),('Y-90','Zr-90',100,'b-'),
  ('Cs-137','Ba-137m',94.7,'b-'),('Cs-137','Ba-137',5.3,'b-'),('Ba-137m','Ba-137',100,'it'),
  ('I-131','Xe-131',100,'b-'),('Tc-99m','Tc-99',99.9963,'it'),('Tc-99m','Ru-99',0.0037,'b-'),
- ('Tc-99','Ru-99',100,'b-'),('Po-210','Pb-206',100,'a');
+ ('Tc-99','Ru-99',100,'b-'),('Po-210','Pb-206',100,'a'),('Eu-150','Sm-150',100,'b+');
 
 CREATE TABLE Alpha (Name TEXT, Energie DOUBLE, Emission DOUBLE);
 INSERT INTO Alpha VALUES ('Po-210',5.3044,0.99999),('Po-210',4.5167,0.00001);
@@ -69,7 +73,8 @@ INSERT INTO Gamma VALUES
  (3,'Cs-137',0.6617,0.851,9.3E-14),(4,'Ba-137m',0.6617,0.899,9.8E-14),
  (5,'I-131',0.0802,0.0262,2.7E-16),(6,'I-131',0.2843,0.0612,2.96E-15),(7,'I-131',0.3645,0.815,5.05E-14),
  (8,'I-131',0.6370,0.0716,7.5E-15),(9,'I-131',0.7229,0.0177,2.05E-15),
- (10,'Tc-99m',0.1405,0.885,1.9E-14),(11,'Po-210',0.8031,0.0000103,NULL);
+ (10,'Tc-99m',0.1405,0.885,1.9E-14),(11,'Po-210',0.8031,0.0000103,NULL),
+ (12,'Eu-150',0.3340,0.960,NULL),(13,'Eu-150',0.4394,0.804,NULL),(14,'Eu-150',0.5843,0.526,NULL);
 
 CREATE TABLE Dictionary (D TEXT, E TEXT, F TEXT);
 INSERT INTO Dictionary VALUES
@@ -99,7 +104,9 @@ INSERT INTO SSV19 VALUES
  (43,'Tc-99m','',1E7,100,0.7,100,100,100,1000,1000,1000,1000,1000,1000,100,'6,01 h',-1),
  (53,'I-131','',1E6,10,0.2,20,10,10,100,100,100,100,100,100,10,'8,02 d',-1),
  (55,'Cs-137','+',1E4,0.1,0.1,2,0.06,0.06,10,20,6,10,2,10,0.6,'30,1 a',-1),
- (84,'Po-210','',1E4,0.1,0.06,0.1,0.1,0.04,1,1,0.6,1,0.3,0.3,0.1,'138 d',-1);
+ (84,'Po-210','',1E4,0.1,0.06,0.1,0.1,0.04,1,1,0.6,1,0.3,0.3,0.1,'138 d',-1),
+ (63,'Eu-150','12,6 h',1E6,1000,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,'12,6 h',0),
+ (63,'Eu-150','34,2 a',1E6,0.1,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,'34,2 a',-1);
 
 -- StSV 2017 Anhang 3: 2 HWZ, 3 Zerfall, 4 e inh Sv/Bq, 5 e ing Sv/Bq, 6 h10 (mSv/h)/GBq, 7 h0.07 (mSv/h)/GBq,
 -- 8 hc0.07 (mSv/h)/(kBq/cm²), 9 LE Bq/kg, 10 LA Bq, 11 CA Bq/m³, 12 CS Bq/cm², 13 instabiles Tochternuklid
@@ -113,7 +120,9 @@ INSERT INTO [CH-STSV17Num] VALUES
  (43,'Tc-99m','','6.01 h','IT',2.9E-11,2.2E-11,0.021,3,0.2,1E5,1E7,NULL,3E5,NULL,100,NULL,-1),
  (53,'I-131','','8.02 d','β-',1.1E-8,2.2E-8,0.065,1300,1.4,1E4,1E6,NULL,8E2,NULL,10,NULL,-1),
  (55,'Cs-137','','30.1 a','β-',6.7E-9,1.3E-8,0.093,1100,1.4,1E2,1E4,NULL,1E3,NULL,3,'Ba-137m',-1),
- (84,'Po-210','','138 d','α',2.2E-6,2.4E-7,NULL,NULL,NULL,1E2,1E4,NULL,4,NULL,0.3,NULL,-1);
+ (84,'Po-210','','138 d','α',2.2E-6,2.4E-7,NULL,NULL,NULL,1E2,1E4,NULL,4,NULL,0.3,NULL,-1),
+ (63,'Eu-150','12.6 h','12.6 h','β-',2.8E-10,3.8E-10,NULL,NULL,NULL,1E6,1E6,NULL,3E4,NULL,NULL,NULL,0),
+ (63,'Eu-150','34.2 a','34.2 a','EC',3.4E-8,1.3E-9,NULL,NULL,NULL,1E2,1E6,NULL,2E2,NULL,NULL,NULL,-1);
 
 -- IAEA SSR-6 Tabelle 2: A1, A2 in TBq, Befreit Bq, BefreitSpez Bq/g; FN = Fußnote
 CREATE TABLE IAEA19 (Nuklid TEXT, Art TEXT, A1 DOUBLE, A1FN TEXT, A2 DOUBLE, Befreit DOUBLE, BefreitFN TEXT,
@@ -127,6 +136,8 @@ INSERT INTO IAEA19 VALUES
  ('I-131','',3,NULL,0.7,1E6,NULL,100,NULL),
  ('Cs-137','',2,'(a)',0.6,1E4,'(b)',10,'(b)'),
  ('Po-210','',40,NULL,0.02,1E4,NULL,10,NULL),
+ ('Eu-150','short lived',2,NULL,0.7,1E6,NULL,1000,NULL),
+ ('Eu-150','long lived',0.7,NULL,0.7,1E6,NULL,10,NULL),
  ('U (nat)','',NULL,NULL,NULL,1E3,'(b)',1,'(b)');
 
 -- Abschirmrechner: Stoffe, Aufbaufaktoren (Dosis, Punktquelle) und je Stoff.Nr eine Tabelle mit

@@ -969,7 +969,8 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim r As Rectangle = GetCellRect(oCell)
             If aItems.Count = 0 OrElse r.IsEmpty Then Exit Sub
             If oList Is Nothing Then
-                oList = New ListBox With {.IntegralHeight = False, .BorderStyle = BorderStyle.FixedSingle, .Visible = False}
+                oList = New ListBox With {.IntegralHeight = False, .BorderStyle = BorderStyle.FixedSingle, .Visible = False,
+                                         .BackColor = SystemColors.Window, .ForeColor = SystemColors.WindowText}
                 AddHandler oList.MouseClick, Sub(s, ev) PickValue()
                 AddHandler oList.KeyDown, AddressOf List_KeyDown
                 AddHandler oList.LostFocus, Sub(s, ev) CloseValueList()

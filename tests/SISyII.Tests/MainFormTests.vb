@@ -86,26 +86,25 @@ Public Class MainFormTests
            End Sub)
     End Sub
 
+    ''' <summary>Eu-150's two shipped forms: a pick in each group's drop-down refills that group's limits.</summary>
     <Fact>
     Public Sub FormPickRefillsItsLimits()
-        Search("Cs-137")
+        Search("Eu-150")
         UI(Sub()
-               Assert.Equal("1.0E+04", Wert(202))
-               Dim oForm As DataRow = dtGWDeutsch.Rows.Add(dtGWDeutsch.Select("[1] = 'Cs-137'")(0).ItemArray)
-               oForm("1v") = "Test"
-               oForm("2") = 5000.0
-               dtNucDeutsch.Rows.Add("Cs-137", "Test")
-               Try
-                   Dim oRow As UltraGridRow = frmMain.grdData.Rows.Cast(Of UltraGridGroupByRow).SelectMany(Function(g) g.Rows.Cast(Of UltraGridRow)).First(Function(r) CInt(r.Cells("ID").Value) = 201)
-                   CallPrivate(frmMain.grdData, "ShowValueList", oRow.Cells("Wert"))
-                   Dim oList As ListBox = frmMain.grdData.Controls.OfType(Of ListBox).First()
-                   oList.SelectedIndex = oList.Items.Count - 1
-                   Raise(oList, "KeyDown", New KeyEventArgs(Keys.Enter))
-                   Assert.Equal("Test", Wert(201))
-                   Assert.Equal("5.0E+03", Wert(202))
-               Finally
-                   dtGWDeutsch.Rows.Remove(oForm)
-               End Try
+               Dim PickForm = Sub(lID As Integer, lIndex As Integer)
+                                  Dim oRow As UltraGridRow = frmMain.grdData.Rows.Cast(Of UltraGridGroupByRow).SelectMany(Function(g) g.Rows.Cast(Of UltraGridRow)).First(Function(r) CInt(r.Cells("ID").Value) = lID)
+                                  frmMain.grdData.ActiveRow = oRow
+                                  CallPrivate(frmMain.grdData, "ShowValueList", oRow.Cells("Wert"))
+                                  Dim oList As ListBox = frmMain.grdData.Controls.OfType(Of ListBox).First()
+                                  Assert.Equal(2, oList.Items.Count)
+                                  oList.SelectedIndex = lIndex
+                                  Raise(oList, "KeyDown", New KeyEventArgs(Keys.Enter))
+                              End Sub
+               Assert.Equal({"12,6 h", "1.0E+03", "3.0E+04", "long lived", "7.0E-01"}, {Wert(201), Wert(203), Wert(254), Wert(291), Wert(292)})
+               For Each lID As Integer In {201, 251, 291} : PickForm(lID, 1) : Next
+               Assert.Equal({"34,2 a", "1.0E-01", "2.0E+02", "short lived", "2.0E+00"}, {Wert(201), Wert(203), Wert(254), Wert(291), Wert(292)})
+               For Each lID As Integer In {201, 251, 291} : PickForm(lID, 0) : Next
+               Assert.Equal({"12,6 h", "1.0E+03", "3.0E+04", "long lived", "7.0E-01"}, {Wert(201), Wert(203), Wert(254), Wert(291), Wert(292)})
            End Sub)
     End Sub
 
@@ -117,7 +116,10 @@ Public Class MainFormTests
                Assert.Equal("Alpha  (0 Einträge)", frmMain.grdAlpha.Text)
            End Sub)
         Search("Po-210")
-        UI(Sub() Assert.Equal("Alpha  (2 Einträge)", frmMain.grdAlpha.Text))
+        UI(Sub()
+               Assert.Equal("Alpha  (2 Einträge)", frmMain.grdAlpha.Text)
+               Assert.Equal({"Default", "True"}, frmMain.grdAlpha.Rows.Cast(Of UltraGridRow).Select(Function(r) r.Cells(1).Appearance.FontData.Bold.ToString))
+           End Sub)
     End Sub
 
     <Fact>
@@ -160,7 +162,7 @@ Public Class MainFormTests
                Raise(frmMain.TsmiUranberechnung, "Click", EventArgs.Empty)
                Raise(frmMain.lblTest, "Click", EventArgs.Empty)
            End Sub)
-        Assert.Contains(lstMessages, Function(s) s.StartsWith("Nuklid suchen"))
+        Assert.Contains(lstMessages, Function(s) s.StartsWith("Nuklid suchen") AndAlso s.Contains("Menü Unterstützung: Übersetzungen"))
         Assert.Contains(lstMessages, Function(s) s.Contains("per Update zur Verfügung"))
         Assert.Contains(lstMessages, Function(s) s.StartsWith("Testmodus"))
     End Sub
