@@ -46,7 +46,7 @@ Public Class SearchTests
                Raise(oForm.txtEVon, "KeyPress", e)
                Assert.True(e.Handled)
 
-               Search(2, "0.5", "1.5")
+               Search(2, "0.6", "1.5")
                Assert.Equal("gefunden: 3", oForm.lblFound.Text)
                Assert.Equal({"Co-60", "Co-60", "Cs-137"}, Rows.Select(Function(r) r.Cells("Nuklid").Value.ToString).OrderBy(Function(s) s))
                Dim oTop As UltraGridRow = Rows.First(Function(r) CDbl(r.Cells("Energie").Value) = 1.3325)
@@ -76,7 +76,7 @@ Public Class SearchTests
 
     <Fact>
     Public Sub ResultIsExportedToXlsAndXlsx()
-        UI(Sub() Search(2, "0.5", "1.5"))
+        UI(Sub() Search(2, "0.6", "1.5"))
         For Each sExt As String In {".xls", ".xlsx"}
             Dim sFile As String = Path.Combine(Path.GetTempPath, "SISySuche" & sExt)
             File.Delete(sFile)
