@@ -12,13 +12,6 @@ Public Class MainFormTests
         StartProgram()
     End Sub
 
-    Private Shared Sub Search(ByVal sNuclide As String)
-        UI(Sub()
-               frmMain.txtSuche.Text = sNuclide
-               Raise(frmMain.txtSuche, "KeyDown", New KeyEventArgs(Keys.Enter))
-           End Sub)
-    End Sub
-
     Private Shared Function Wert(ByVal lID As Integer, Optional ByVal lCol As Integer = 3) As String
         Return dtDaten.Select("ID = " & lID)(0)(lCol).ToString
     End Function
@@ -36,7 +29,7 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub SearchBoxShowsNuclideData()
-        Search("Co-60")
+        ShowNuclide("Co-60")
         UI(Sub()
                Assert.Equal("Co-60", sNuclideShowed)
                Assert.Equal("60", frmMain.grdMasse.Selected.Rows(0).Cells("Masse").Value.ToString)
@@ -52,10 +45,10 @@ Public Class MainFormTests
                Assert.NotNull(frmMain.picZerfall.Image)
            End Sub)
 
-        Search("Tc-99m")
+        ShowNuclide("Tc-99m")
         UI(Sub() Assert.Equal("Tc-99m", sNuclideShowed))
 
-        Search("Xx-1")
+        ShowNuclide("Xx-1")
         UI(Sub()
                Assert.Equal("Tc-99m", frmMain.txtSuche.Tag.ToString)
                Assert.Equal("43", Wert(101))
@@ -89,8 +82,10 @@ Public Class MainFormTests
     ''' <summary>Eu-150's two shipped forms: a pick in each group's drop-down refills that group's limits.</summary>
     <Fact>
     Public Sub FormPickRefillsItsLimits()
-        Search("Eu-150")
+        ShowNuclide("Eu-150")
         UI(Sub()
+               ' The form and one limit of each group: German specific limit, Swiss CA, transport A1.
+               Dim Shown = Function() {Wert(201), Wert(203), Wert(254), Wert(291), Wert(292)}
                Dim PickForm = Sub(lID As Integer, lIndex As Integer)
                                   Dim oRow As UltraGridRow = frmMain.grdData.Rows.Cast(Of UltraGridGroupByRow).SelectMany(Function(g) g.Rows.Cast(Of UltraGridRow)).First(Function(r) CInt(r.Cells("ID").Value) = lID)
                                   frmMain.grdData.ActiveRow = oRow
@@ -100,22 +95,22 @@ Public Class MainFormTests
                                   oList.SelectedIndex = lIndex
                                   Raise(oList, "KeyDown", New KeyEventArgs(Keys.Enter))
                               End Sub
-               Assert.Equal({"12,6 h", "1.0E+03", "3.0E+04", "long lived", "7.0E-01"}, {Wert(201), Wert(203), Wert(254), Wert(291), Wert(292)})
+               Assert.Equal({"12,6 h", "1.0E+03", "3.0E+04", "long lived", "7.0E-01"}, Shown())
                For Each lID As Integer In {201, 251, 291} : PickForm(lID, 1) : Next
-               Assert.Equal({"34,2 a", "1.0E-01", "2.0E+02", "short lived", "2.0E+00"}, {Wert(201), Wert(203), Wert(254), Wert(291), Wert(292)})
+               Assert.Equal({"34,2 a", "1.0E-01", "2.0E+02", "short lived", "2.0E+00"}, Shown())
                For Each lID As Integer In {201, 251, 291} : PickForm(lID, 0) : Next
-               Assert.Equal({"12,6 h", "1.0E+03", "3.0E+04", "long lived", "7.0E-01"}, {Wert(201), Wert(203), Wert(254), Wert(291), Wert(292)})
+               Assert.Equal({"12,6 h", "1.0E+03", "3.0E+04", "long lived", "7.0E-01"}, Shown())
            End Sub)
     End Sub
 
     <Fact>
     Public Sub EnergyLinesAreCountedInCaptions()
-        Search("Cs-137")
+        ShowNuclide("Cs-137")
         UI(Sub()
                Assert.Equal("Beta  (2 Einträge)", frmMain.grdBeta.Text)
                Assert.Equal("Alpha  (0 Einträge)", frmMain.grdAlpha.Text)
            End Sub)
-        Search("Po-210")
+        ShowNuclide("Po-210")
         UI(Sub()
                Assert.Equal("Alpha  (2 Einträge)", frmMain.grdAlpha.Text)
                Assert.Equal({"Default", "True"}, frmMain.grdAlpha.Rows.Cast(Of UltraGridRow).Select(Function(r) r.Cells(1).Appearance.FontData.Bold.ToString))
@@ -124,12 +119,12 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub FavouriteIsAddedPickedAndRemoved()
-        Search("I-131")
+        ShowNuclide("I-131")
         UI(Sub() Raise(frmMain.picFavAdd, "Click", EventArgs.Empty))
         Assert.Contains("I-131", File.ReadAllText(sFavXML))
         Assert.Contains("I-131", File.ReadAllText(Setting.AppData & "xSISyFav.xml"))
 
-        Search("Co-60")
+        ShowNuclide("Co-60")
         UI(Sub()
                frmMain.cmbFavoriten.SelectedIndex = frmMain.cmbFavoriten.FindString("I-131")
                Assert.Equal("I-131", sNuclideShowed)
@@ -170,13 +165,13 @@ Public Class MainFormTests
     ''' <summary>ClearData empties the branch text of both daughter rows.</summary>
     <Fact>
     Public Sub DaughterBranchTextFollowsTheNuclide()
-        Search("Cs-137")
+        ShowNuclide("Cs-137")
         UI(Sub()
                Assert.Equal("Ba-137m", Wert(108))
                Assert.StartsWith("94.", Wert(108, 4))
                Assert.NotEqual("", Wert(109, 4))
            End Sub)
-        Search("Co-60")
+        ShowNuclide("Co-60")
         UI(Sub()
                Assert.Equal("Ni-60", Wert(108))
                Assert.Equal("", Wert(109, 4))

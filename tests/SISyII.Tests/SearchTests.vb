@@ -98,10 +98,7 @@ Public Class SearchTests
     Public Sub MainGridRightClickExportsLines()
         Dim sFile As String = Path.Combine(Path.GetTempPath, "SISyGamma.xls")
         File.Delete(sFile)
-        UI(Sub()
-               frmMain.txtSuche.Text = "Co-60"
-               Raise(frmMain.txtSuche, "KeyDown", New KeyEventArgs(Keys.Enter))
-           End Sub)
+        ShowNuclide("Co-60")
         sSaveFile = sFile
         UI(Sub() Raise(frmMain.grdGamma, "MouseUp", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)))
         Dim oBook As IWorkbook = WorkbookFactory.Create(sFile)

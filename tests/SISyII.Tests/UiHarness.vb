@@ -46,6 +46,14 @@ Public Module UiHarness
            End Sub)
     End Sub
 
+    ''' <summary>Types the nuclide into the main window's search box and presses Enter, as a user does.</summary>
+    Public Sub ShowNuclide(ByVal sNuclide As String)
+        UI(Sub()
+               frmMain.txtSuche.Text = sNuclide
+               Raise(frmMain.txtSuche, "KeyDown", New KeyEventArgs(Keys.Enter))
+           End Sub)
+    End Sub
+
     ''' <summary>Raises a control's event the way the control does, through its On... method.</summary>
     Public Sub Raise(ByVal oControl As Object, ByVal sEvent As String, ByVal e As EventArgs)
         oControl.GetType().GetMethod("On" & sEvent, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public,

@@ -12,17 +12,10 @@ Public Class ZerfallTests
         StartProgram()
     End Sub
 
-    Private Shared Sub Search(ByVal sNuclide As String)
-        UI(Sub()
-               frmMain.txtSuche.Text = sNuclide
-               Raise(frmMain.txtSuche, "KeyDown", New KeyEventArgs(Keys.Enter))
-           End Sub)
-    End Sub
-
     ''' <summary>Opens frmZerfall on the nuclide shown in the main window, runs oAction on it, closes it.</summary>
     Private Shared Sub WithForm(ByVal sNuclide As String, ByVal oAction As Action(Of SISyII.frmZerfall))
         Dim sSearch As String = sNuclideSearch
-        Search(sNuclide)
+        ShowNuclide(sNuclide)
         UI(Sub()
                Dim oForm As New SISyII.frmZerfall
                Try
@@ -70,7 +63,7 @@ Public Class ZerfallTests
 
     <Fact>
     Public Sub DoubleClickOnDaughterBoxShowsIt()
-        Search("Sr-90")
+        ShowNuclide("Sr-90")
         UI(Sub()
                Dim GetField = Function(sName As String) GetType(SISyII.frmMain).GetField(sName, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frmMain)
                Dim rBox As Single = CSng(GetField("rDecayBoxSize"))
