@@ -283,6 +283,12 @@ Public Class frmAbschirmrechner2
     Private Sub ClearData()
         Me.txtDLMit.Text = ""
         Me.txtDLOhne.Text = ""
+        Me.lblDosis.Text = ""
+        Me.lblSFaktor.Text = ""
+        Me.lblDR.Text = ""
+        For Each dr As DataRow In dtVergleich.Rows
+            dr("F") = ""
+        Next
     End Sub
 
 
@@ -416,7 +422,8 @@ Public Class frmAbschirmrechner2
             ' back 1E9 Bq.
             rAkt = rDLOhne * ((rAbstand) ^ 2) / (rGK * 0.000000000001)
 
-            Me.txtAkt.Text = FormatSci(rAkt, "0.0E+00")
+            ' As in ShowData, a zero activity (an empty box) leaves the typed text in place.
+            If rAkt <> 0 Then Me.txtAkt.Text = FormatSci(rAkt, "0.0E+00")
 
         Catch ex As Exception
 
@@ -433,7 +440,7 @@ Public Class frmAbschirmrechner2
 
             rAkt = rDLOhne * ((rAbstand) ^ 2) / (rGK * 0.000000000001)
 
-            Me.txtAkt.Text = FormatSci(rAkt, "0.0E+00")
+            If rAkt <> 0 Then Me.txtAkt.Text = FormatSci(rAkt, "0.0E+00")
             rDLMit = rDLOhne / rSF
             Me.txtDLMit.Text = FormatSci(rDLMit, "0.0E+00")
         Catch ex As Exception

@@ -212,7 +212,7 @@ Public Class frmBfSODL
             End If
 
         Catch ex As Exception
-
+            MessageBoxEx.Show(Me, ex.Message, "Mein Ort")
         End Try
     End Sub
 

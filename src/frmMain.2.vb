@@ -99,7 +99,7 @@ Partial Public Class frmMain
                                      txtSuche.Font.Unit, 0)
 
         ' The named editors and grids scale their fonts by the width ratio. Every other control
-        ' below uses the height ratio.
+        ' below uses the height ratio; ResizeControlStore passes the named ones over.
         cmbFavoriten.Font = New Font(cmbFavoriten.Font.FontFamily, CSng(cmbFavoriten.Font.Size * rWidth),
                                      cmbFavoriten.Font.Style,
                                      cmbFavoriten.Font.Unit, 0)
@@ -150,6 +150,7 @@ Partial Public Class frmMain
 
         If oCtl.HasChildren Then
             For Each objControl As Control In oCtl.Controls()
+                If {txtSuche, cmbFavoriten, grdElemente, grdMasse, grdData, grdAlpha, grdBeta, grdGamma}.Contains(objControl) Then Continue For
                 If objControl.HasChildren Then
                     ResizeControlStore(objControl, rRatio)
                 Else
@@ -544,6 +545,8 @@ Partial Public Class frmMain
         ' The whole response is read into memory, then written over the previous file. Request
         ' errors are not caught here.
         strStations = sr.ReadToEnd()
+        response.Close()
+        sr.Close()
         'WRITE JSON
         My.Computer.FileSystem.WriteAllText(sFile, strStations, False)
 

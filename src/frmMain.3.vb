@@ -191,6 +191,7 @@ Partial Public Class frmMain
                 Return bResult
             End If
         Catch ex As Exception
+            oConn.Close()
             bResult = False
             Return bResult
         End Try
@@ -204,6 +205,7 @@ Partial Public Class frmMain
             dtVektorenACCDB = FillDataTable(sSelect, oConn2)
             If dtVektorenACCDB.Rows.Count < 1 Then
                 'leere ACCDB löschen
+                oConn2.Close()
                 System.IO.File.Delete(sFilename2)
                 If System.IO.File.Exists(sFilename2) = False Then
                     bResult = True
@@ -223,6 +225,9 @@ Partial Public Class frmMain
         Catch ex As Exception
             bResult = False
             Return bResult
+        Finally
+            oConn.Close()
+            oConn2.Close()
         End Try
 
         bResult = True
@@ -602,9 +607,9 @@ Partial Public Class frmMain
 
         StartTime = Microsoft.VisualBasic.DateAndTime.Timer()
         Do Until CurrentCompletePercentage >= 1
-            Opacity = 1 - CurrentCompletePercentage
+            Opacity = CurrentCompletePercentage
             ' Fraction of elapsed time. For example, with TotalSeconds 2, after 0.5 s it is 0.25
-            ' and the next Opacity is 0.75. The 10 ms sleep allows about 100 steps per second.
+            ' and the next Opacity is 0.25. The 10 ms sleep allows about 100 steps per second.
             CurrentCompletePercentage = (Microsoft.VisualBasic.DateAndTime.Timer() - StartTime) / TotalSeconds
             Call System.Threading.Thread.Sleep(10)
         Loop
@@ -677,6 +682,8 @@ Partial Public Class frmMain
             oResult.Read()
             sResult = oResult.GetString(0).ToString
         End If
+        oResult.Close()
+        oCmd.Dispose()
         GetLiteratur = sResult
     End Function
     ''' <summary>

@@ -157,6 +157,7 @@ Partial Public Class frmMain
         ' scrolled.
         PnlZerfall.AutoScroll = True
         PnlZerfall.BackColor = picZerfall.BackColor
+        If picZerfall.Image IsNot Nothing Then picZerfall.Image.Dispose()
         picZerfall.Image = Nothing
         picZerfall.Dock = DockStyle.None
         picZerfall.SizeMode = PictureBoxSizeMode.AutoSize
@@ -240,6 +241,7 @@ Partial Public Class frmMain
             lWidth = Convert.ToInt32((lNMax - lNMin + 3) * rDecayBoxSize)
             lHeight = Convert.ToInt32((lPMax - lPMin + 2) * rDecayBoxSize)
 
+            picZerfall.Image.Dispose()
             picZerfall.Image = New Bitmap(lWidth, lHeight)
             Dim myDecayChart As Graphics
             myDecayChart = Graphics.FromImage(picZerfall.Image)
@@ -377,6 +379,7 @@ Partial Public Class frmMain
                     rHeight = rTop + rDecayBoxSize
 
                     myFontBrush = System.Drawing.Brushes.Black
+                    myBoxBrush = System.Drawing.Brushes.White
                     ' The full-colour box follows Art1. "st" also switches the text to white
                     ' on the black box.
                     Select Case LCase(Nuklid.Item("Art1").ToString)

@@ -103,6 +103,7 @@ Partial Public Class frmMain
         End With
 
         ' Selects the first mass so a nuclide can be shown right after the element changes.
+        If grdMasse.Rows.Count = 0 Then Exit Sub
         grdMasse.Rows(0).Selected = True
         grdMasse.ActiveRow = grdMasse.Rows(0)
     End Sub

@@ -380,6 +380,8 @@ Public Class frmNVCalc
         Next dr
         If Len(sWhereIn) > 0 Then
             sWhereIn = "(" & Strings.Left(sWhereIn, Len(sWhereIn) - 1) & ")"
+        Else
+            sWhereIn = "('')"
         End If
 
         'Vektor Nuklide lesen
@@ -400,8 +402,11 @@ Public Class frmNVCalc
         Next dr
 
         grdInventar.Selected.Rows.Clear()
-        grdInventar.Rows(0).Selected = True
-        grdInventar.ActiveRow = grdInventar.Rows(0)
+        ' A vector without shares leaves the grid empty.
+        If grdInventar.Rows.Count > 0 Then
+            grdInventar.Rows(0).Selected = True
+            grdInventar.ActiveRow = grdInventar.Rows(0)
+        End If
 
         'Comboboxen setzen
         cmbNucAct.DataSource = dt
@@ -482,6 +487,7 @@ Public Class frmNVCalc
         Dim frmInit As New frmNVInit
 
         frmInit.ShowDialog()
+        frmInit.Dispose()
         ' The list is reloaded because the edit dialog may change vectors. The selection returns
         ' to the first entry.
         ReadVektoren()

@@ -303,7 +303,7 @@ Public Class frmNVInit
         If IsNumeric(lblS.Text) = False Then
             sSQL = "Die Summe der Anteile muss 1 sein."
         Else
-            rS = System.Convert.ToDecimal(lblS.Text)
+            rS = CDec(lblS.Text)
             If Math.Round(rS, 2, MidpointRounding.AwayFromZero) <> 1 Then sSQL = "Die Summe der Anteile muss 1 sein."
         End If
         If cmbKey.SelectedIndex < 0 Then sSQL = "Sie müssen ein Schlüsselnuklid angeben."

@@ -147,7 +147,11 @@ Public Class frmNVNew
             .DataSource = frmMain.FillDataTable(sSQL, cnVektor)
             .DisplayMember = "Name"
             .ValueMember = "Nr"
-            .SelectedIndex = 0
+            ' Setting index 0 on an empty list throws; the first vector is made without a copy.
+            Try
+                .SelectedIndex = 0
+            Catch ex As Exception
+            End Try
         End With
 
         txtName.MaxLength = 50

@@ -160,10 +160,6 @@ Public Class frmSearch
         rMaxH = -1#
         If Not (dtResult Is Nothing) Then
 
-            For Each oRow As DataRow In dtResult.Rows
-                Call RowAdd(oRow)
-            Next oRow
-
             ' Compute on an empty table would yield DBNull, which CDouble cannot convert.
             If dtResult.Rows.Count > 0 Then
                 ' sEneL was overwritten by the half-life unit above, so the energy column name is
@@ -172,6 +168,11 @@ Public Class frmSearch
                 rMaxE = CDouble(dtResult.Compute("max(" & sEneL & ")", ""))
                 rMaxW = CDouble(dtResult.Compute("max(Emission)", ""))
                 rMaxH = CDouble(dtResult.Compute("max(HWZDays)", ""))
+
+                ' The grid marks the maxima as each row is added, so they are known first.
+                For Each oRow As DataRow In dtResult.Rows
+                    Call RowAdd(oRow)
+                Next oRow
 
                 lblFound.Text = "gefunden: " & CStr(Format(dtResult.Rows.Count, "0"))
 

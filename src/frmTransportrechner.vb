@@ -421,10 +421,12 @@ Public Class frmTransportrechner
                                           ByVal e As EventArgs) Handles dteAktivitaet.AfterExitEditMode
         ' A changed date makes the shown results stale, so they are cleared.
         Me.CalcClear()
+        Me.grdTransport.DisplayLayout.Bands(0).Columns(1).Header.Caption = "Akt.[Bq]" & vbCrLf & Format(dteAktivitaet.Value, "dd.MM.yy").ToString
     End Sub
     Private Sub dteTransport_AfterExitEditMode(ByVal sender As Object, _
                                     ByVal e As EventArgs) Handles dteTransport.AfterExitEditMode
         Me.CalcClear()
+        Me.grdTransport.DisplayLayout.Bands(0).Columns(2).Header.Caption = "Akt.[Bq]" & vbCrLf & Format(dteTransport.Value, "dd.MM.yy").ToString
     End Sub
     Private Sub frmTransportrechner_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         RemoveHandler scrAkt.Scroll, AddressOf ScrollUpDown
@@ -475,7 +477,7 @@ Public Class frmTransportrechner
             .Columns(0).Header.Caption = "Nuklid"
             .Columns(1).Header.Caption = "Akt.[Bq]" & vbCrLf & Format(dteAktivitaet.Value, "dd.MM.yy").ToString
             .Columns(1).Format = "0.00E+00"
-            .Columns(2).Header.Caption = "Akt.[Bq]" & vbCrLf & Format(Now, "dd.MM.yy").ToString
+            .Columns(2).Header.Caption = "Akt.[Bq]" & vbCrLf & Format(dteTransport.Value, "dd.MM.yy").ToString
             .Columns(2).Format = "0.00E+00"
             .Columns(3).Header.Caption = "Freigrenze" & vbCrLf & "[Bq]"
             .Columns(3).Format = "0E+00"

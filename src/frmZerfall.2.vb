@@ -612,7 +612,7 @@ Partial Public Class frmZerfall
 		End With
 
 		'Initialisation
-		If ((chtAktivitaet.Series.Count - 1) = lstDecay.GetUpperBound(1)) Then Exit Sub
+		If ((chtAktivitaet.Series.Count - 1) = lstDecay.GetUpperBound(1) + 1) Then Exit Sub
 
 		'Für jede Nuklid eine EIgeschaftsserie
 		For lIndex = 0 To lstDecay.GetUpperBound(1)

@@ -96,13 +96,14 @@ Partial Public Class frmZerfall
             ' is a fresh snapshot of the chain.
             CalcMotherDaughter(lstNuclide, rAct0, rTime, lStabil)
 
+            ' Column 0 collects the sum of all radioactive members at this time step (none for
+            ' a stable nuclide).
+            lstDecay(i, 0).Name = "Summe"
             For j = 1 To lStabil
                 lstDecay(i, j).Name = lstNuclide(j - 1).Name
                 lstDecay(i, j).Activity = lstNuclide(j - 1).Activity
                 lstDecay(i, j).Atoms = lstNuclide(j - 1).Atoms
                 If lstNuclide(j - 1).Activity > rAktMax Then rAktMax = lstNuclide(j - 1).Activity
-                ' Column 0 collects the sum of all radioactive members at this time step.
-                lstDecay(i, 0).Name = "Summe"
                 lstDecay(i, 0).Activity += lstNuclide(j - 1).Activity
                 If lstDecay(i, 0).Activity > rAktMax Then rAktMax = lstDecay(i, 0).Activity
             Next j

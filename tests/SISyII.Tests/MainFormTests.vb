@@ -64,6 +64,10 @@ Public Class MainFormTests
                oMass.Selected = True
                Assert.Equal("Cs-137", sNuclideShowed)
                Assert.Equal("Cs-137", frmMain.txtSuche.Text)
+               ' No element selected: the mass list stays empty.
+               frmMain.grdElemente.Selected.Rows.Clear()
+               Assert.Equal(0, frmMain.grdMasse.Rows.Count)
+               oElement.Selected = True
            End Sub)
     End Sub
 

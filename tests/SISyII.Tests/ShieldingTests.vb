@@ -128,6 +128,13 @@ Public Class ShieldingTests
                Assert.Equal(Format(0.000038, "0.0E+00"), oForm.lblDosis.Text)
                Enter(oForm.txtDauer, "2000")
                Assert.Equal(Format(0.00076, "0.0E+00"), oForm.lblDosis.Text)
+               ' A zero distance stops the calculation and leaves no earlier result; leaving the
+               ' emptied dose-rate boxes keeps the entered activity.
+               Enter(oForm.txtAbstand, "0")
+               Assert.Equal({"", "", "", "", ""}, {oForm.txtDLMit.Text, oForm.lblDosis.Text, oForm.lblSFaktor.Text, oForm.lblDR.Text, oForm.dgvVergleich.Rows(0).Cells("F").Value.ToString})
+               Raise(oForm.txtDLMit, "Leave", EventArgs.Empty)
+               Raise(oForm.txtDLOhne, "Leave", EventArgs.Empty)
+               Assert.Equal(Format(1000000000.0, "0.0E+00"), oForm.txtAkt.Text)
                oForm.Close()
                Assert.Equal(2000, SISyII.My.Settings.lShieldDuration)
            End Sub)

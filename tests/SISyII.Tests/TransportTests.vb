@@ -35,6 +35,10 @@ Public Class TransportTests
 
                oForm.dteAktivitaet.Value = #1/1/2024#
                oForm.dteTransport.Value = #1/1/2025#
+               Raise(oForm.dteAktivitaet, "Leave", EventArgs.Empty)
+               Raise(oForm.dteTransport, "Leave", EventArgs.Empty)
+               Assert.EndsWith("01.01.24", oForm.grdTransport.DisplayLayout.Bands(0).Columns(1).Header.Caption)
+               Assert.EndsWith("01.01.25", oForm.grdTransport.DisplayLayout.Bands(0).Columns(2).Header.Caption)
                Add(oForm, "Co-60", "1E6")
                Add(oForm, "Cs-137", "2E9")
                oForm.txtMasse.Text = "1E3"

@@ -56,10 +56,15 @@ Public Class VectorTests
                                     Raise(oForm.btnNormalize, "Click", EventArgs.Empty)
                                     Assert.Contains("Geben Sie zu I-131 einen Anteil ein.", lstMessages)
 
-                                    oForm.grdVektor.ActiveCell = GridRow(oForm.grdVektor, "I-131").Cells("Anteil")
-                                    oForm.grdVektor.PerformAction(UltraGridAction.EnterEditMode)
-                                    oForm.txtAnteil.Text = "0.2"
-                                    Raise(oForm.txtAnteil, "KeyDown", New KeyEventArgs(Keys.Enter))
+                                    For Each sShare As String In {"150", "0.2"}
+                                        oForm.grdVektor.ActiveCell = GridRow(oForm.grdVektor, "I-131").Cells("Anteil")
+                                        oForm.grdVektor.PerformAction(UltraGridAction.EnterEditMode)
+                                        oForm.txtAnteil.Text = sShare
+                                        Raise(oForm.txtAnteil, "KeyDown", New KeyEventArgs(Keys.Enter))
+                                        ' A sum above 100 is shown with an exponent and refused.
+                                        If sShare = "150" Then oForm.cmbKey.Value = "Co-60" : Raise(oForm.btnSave, "Click", EventArgs.Empty)
+                                    Next
+                                    Assert.Contains("Die Summe der Anteile muss 1 sein.", lstMessages)
                                     oForm.grdVektor.ActiveRow = GridRow(oForm.grdVektor, "Cs-137")
                                     Raise(oForm.picRemove, "Click", EventArgs.Empty)
                                     Raise(oForm.btnNormalize, "Click", EventArgs.Empty)
@@ -82,6 +87,16 @@ Public Class VectorTests
                      End Sub)
     End Sub
 
+    Private Shared Function NewVector(ByVal sName As String) As Integer
+        Using oForm As New frmNVNew
+            oForm.Show()
+            oForm.txtName.Text = sName
+            Raise(oForm.btnSave, "Click", EventArgs.Empty)
+            oForm.Close()
+            Return oForm.VRecNr
+        End Using
+    End Function
+
     ''' <summary>J24: "Neu" refuses a name that exists and copies another vector with its shares.</summary>
     <Fact>
     Public Sub NewVectorRefusesExistingNameAndCopies()
@@ -102,6 +117,17 @@ Public Class VectorTests
                                     Assert.Equal(3, frmMain.FillDataTable("select * from Anteile where VNr = " & oForm.VRecNr, cnVektor).Rows.Count)
                                     oForm.Close()
                                 End Using
+                                ' A new vector has no shares yet: the calculator shows it empty.
+                                Dim lEmpty As Integer = NewVector("Leer")
+                                Using oForm As New frmNVCalc
+                                    oForm.Show()
+                                    oForm.cmbVektor.Value = lEmpty
+                                    Assert.Equal(0, oForm.grdInventar.Rows.Count)
+                                    oForm.Close()
+                                End Using
+                                ' With no vector at all the first one can be made.
+                                Basics.ExecuteQueryOLEDB(cnVektor, "delete from Vektoren")
+                                Assert.True(NewVector("Erster") > 0)
                             End Sub)
                      End Sub)
     End Sub
