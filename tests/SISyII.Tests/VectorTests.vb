@@ -56,15 +56,18 @@ Public Class VectorTests
                                     Raise(oForm.btnNormalize, "Click", EventArgs.Empty)
                                     Assert.Contains("Geben Sie zu I-131 einen Anteil ein.", lstMessages)
 
-                                    For Each sShare As String In {"150", "0.2"}
-                                        oForm.grdVektor.ActiveCell = GridRow(oForm.grdVektor, "I-131").Cells("Anteil")
-                                        oForm.grdVektor.PerformAction(UltraGridAction.EnterEditMode)
-                                        oForm.txtAnteil.Text = sShare
-                                        Raise(oForm.txtAnteil, "KeyDown", New KeyEventArgs(Keys.Enter))
-                                        ' A sum above 100 is shown with an exponent and refused.
-                                        If sShare = "150" Then oForm.cmbKey.Value = "Co-60" : Raise(oForm.btnSave, "Click", EventArgs.Empty)
-                                    Next
+                                    Dim EnterShare = Sub(sShare As String)
+                                                         oForm.grdVektor.ActiveCell = GridRow(oForm.grdVektor, "I-131").Cells("Anteil")
+                                                         oForm.grdVektor.PerformAction(UltraGridAction.EnterEditMode)
+                                                         oForm.txtAnteil.Text = sShare
+                                                         Raise(oForm.txtAnteil, "KeyDown", New KeyEventArgs(Keys.Enter))
+                                                     End Sub
+                                    ' A sum above 100 is shown with an exponent and refused.
+                                    EnterShare("150")
+                                    oForm.cmbKey.Value = "Co-60"
+                                    Raise(oForm.btnSave, "Click", EventArgs.Empty)
                                     Assert.Contains("Die Summe der Anteile muss 1 sein.", lstMessages)
+                                    EnterShare("0.2")
                                     oForm.grdVektor.ActiveRow = GridRow(oForm.grdVektor, "Cs-137")
                                     Raise(oForm.picRemove, "Click", EventArgs.Empty)
                                     Raise(oForm.btnNormalize, "Click", EventArgs.Empty)

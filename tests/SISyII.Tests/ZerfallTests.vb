@@ -31,25 +31,28 @@ Public Class ZerfallTests
            End Sub)
     End Sub
 
+    ''' <summary>Calculates 1E6 Bq forwards over Co-60's half-life (1925.38 d) from today noon.</summary>
+    Private Shared Sub CalculateOneCo60HalfLife(ByVal oForm As SISyII.frmZerfall)
+        Dim dStart As Date = Today.AddHours(12)
+        oForm.dteBeginn.Value = dStart : oForm.timBeginn.Value = dStart
+        oForm.dteEnde.Value = dStart.AddDays(1925.38) : oForm.timEnde.Value = dStart.AddDays(1925.38)
+        oForm.txtAktBeginn.Text = "1.000E06"
+        Raise(oForm.btnBerechnen, "Click", EventArgs.Empty)
+    End Sub
+
     ''' <summary>Co-60 keeps half after one half-life; Ni-60 is stable: its chart and table show the sum line.</summary>
     <Fact>
     Public Sub ActivityOneHalfLifeLaterIsHalved()
-        For Each sNuclide As String In {"Co-60", "Ni-60"}
-            WithForm(sNuclide, Sub(oForm)
-                                   Dim dStart As Date = Today.AddHours(12)
-                                   oForm.dteBeginn.Value = dStart : oForm.timBeginn.Value = dStart
-                                   oForm.dteEnde.Value = dStart.AddDays(1925.38) : oForm.timEnde.Value = dStart.AddDays(1925.38)
-                                   oForm.txtAktBeginn.Text = "1.000E06"
-                                   Raise(oForm.btnBerechnen, "Click", EventArgs.Empty)
-                                   If sNuclide = "Co-60" Then
-                                       Assert.Equal(500000.0, Basics.CTextBoxToDouble(oForm.txtAktEnde), 0)
-                                   Else
-                                       Dim oChart As Object = GetType(SISyII.frmZerfall).GetProperty("chtAktivitaet", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(oForm)
-                                       Assert.Equal(2, oChart.Series.Count)
-                                       Assert.Equal("Summe", oForm.lblNuklid.Text)
-                                   End If
-                               End Sub)
-        Next
+        WithForm("Co-60", Sub(oForm)
+                              CalculateOneCo60HalfLife(oForm)
+                              Assert.Equal(500000.0, Basics.CTextBoxToDouble(oForm.txtAktEnde), 0)
+                          End Sub)
+        WithForm("Ni-60", Sub(oForm)
+                              CalculateOneCo60HalfLife(oForm)
+                              Dim oChart As Object = GetType(SISyII.frmZerfall).GetProperty("chtAktivitaet", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(oForm)
+                              Assert.Equal(2, oChart.Series.Count)
+                              Assert.Equal("Summe", oForm.lblNuklid.Text)
+                          End Sub)
     End Sub
 
     ''' <summary>Backwards in time mode the start activity is the larger one (PLAN §7 slip).</summary>
