@@ -8,7 +8,7 @@ Public Class frmAbout
     Me.Close()
   End Sub
 
-  Private Sub frmInfoLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub frmAboutLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     Dim ClientKey As String
 
     '---Version und Copyright aus Assembly

@@ -61,10 +61,10 @@ Public Class frmAbschirmrechner
     ''' </summary>
     Private Function CalcB() As Double
         'Purpose: Adjust the built-up factor by energy
-        Dim rEnergy As Double = 0
-        If IsNothing(dtAufbau) = True Then Return rEnergy
+        Dim rBL As Double = 0
+        If IsNothing(dtAufbau) = True Then Return rBL
         ' Energies below the first or above the last table row get no build-up factor.
-        If rEnergie < CDbl(dtAufbau.Rows(0)("E")) Or rEnergie > CDbl(dtAufbau.Rows(dtAufbau.Rows.Count - 1)("E")) Then Return rEnergy
+        If rEnergie < CDbl(dtAufbau.Rows(0)("E")) Or rEnergie > CDbl(dtAufbau.Rows(dtAufbau.Rows.Count - 1)("E")) Then Return rBL
 
         Dim iCount As Integer
         Dim rBLw1 As Double
@@ -93,7 +93,7 @@ Public Class frmAbschirmrechner
                 Exit For
             End If
         Next
-        If IsNothing(drRow) = True Then Return rEnergy
+        If IsNothing(drRow) = True Then Return rBL
         rBLw2 = CDbl(drRow("E"))
         rBL2 = CalcBBetween(rBLw2)
         'suche untere energie
@@ -104,17 +104,17 @@ Public Class frmAbschirmrechner
                 Exit For
             End If
         Next
-        If IsNothing(drRow) = True Then Return rEnergy
+        If IsNothing(drRow) = True Then Return rBL
         rBLw1 = CDbl(drRow("E"))
         rBL1 = CalcBBetween(rBLw1)
         If rBLw1 = rBLw2 Then
-            rEnergy = rBL2
+            rBL = rBL2
         Else
             rSteig = (rBL2 - rBL1) / (rBLw2 - rBLw1)
             rAbschn = rBL1 - (rSteig * rBLw1)
-            rEnergy = rSteig * rEnergie + rAbschn
+            rBL = rSteig * rEnergie + rAbschn
         End If
-        Return rEnergy
+        Return rBL
     End Function
 
     Private Function CalcBBetween(ByVal rEnergie As Double) As Double
@@ -258,20 +258,20 @@ Public Class frmAbschirmrechner
         CalcEnergy = 0
         Dim dtEnergy As DataTable
         Dim dr As DataRow
-        Dim bSumE, bSumEm, rEmi As Double
+        Dim rSumE, rSumEm, rEmi As Double
         ' Quotes are doubled so a name containing an apostrophe stays one SQL literal.
         Dim sTxt As String = "select Energie, Emission from Gamma where Name = '" & Replace(sNuklid, "'", "''") & "' and Energie >= 0.01 and Emission >= 0.05 order by Energie"
         dtEnergy = frmMain.FillDataTable(sTxt, Nothing)
         If IsNothing(dtGamma) Then Exit Function
         If dtEnergy.Rows.Count < 1 Then Exit Function
-        bSumE = 0
-        bSumEm = 0
+        rSumE = 0
+        rSumEm = 0
         For Each dr In dtEnergy.Rows
             rEmi = CDbl(dr("Emission"))
-            bSumE += CDbl(dr("Energie")) * rEmi
-            bSumEm += rEmi
+            rSumE += CDbl(dr("Energie")) * rEmi
+            rSumEm += rEmi
         Next
-        CalcEnergy = bSumE / bSumEm
+        CalcEnergy = rSumE / rSumEm
     End Function
 
     ''' <summary>

@@ -43,10 +43,10 @@ Public Class frmAbschirmrechner2
         Dim dr As DataRow
         Dim r2 As Double
         Dim r3 As Double
-        Dim rDickeTemp As Double
+        Dim rTrans2 As Double
         Dim rDickeTemp2 As Double
-        Dim rSFaktor As Double
-        Dim rSFaktor2 As Double
+        Dim rCm As Double
+        Dim rCm2 As Double
 
         If dsSF.Tables.Count = 0 Then Return 0                  'Leerer DS. Was tun???
 
@@ -92,28 +92,28 @@ Public Class frmAbschirmrechner2
         End If
         r2 = CDbl(dr.Item(lPos))
 
-        rSFaktor = CDbl(dr.Item("cm"))
+        rCm = CDbl(dr.Item("cm"))
 
         If Lp < 1 Then
             Return 0    'Wert ist kleiner als der kleinste Tabellenwert
         End If
 
         dr = dtMaterial.Rows(Lp - 1)
-        rDickeTemp = CDbl(dr.Item(lPos))
-        rSFaktor2 = CDbl(dr.Item("cm"))
-        If rDickeTemp <> r2 Then
+        rTrans2 = CDbl(dr.Item(lPos))
+        rCm2 = CDbl(dr.Item("cm"))
+        If rTrans2 <> r2 Then
             Try
                 ' Thickness is interpolated linearly in transmission between the row found and the
                 ' row before it. Example: rows 1 cm → 0.5 and 2 cm → 0.25 with F = 3 give r1 =
                 ' 0.333, r3 = -4, rDickeTemp2 = 3, result 1.67 cm.
-                r3 = (rSFaktor - rSFaktor2) / (r2 - rDickeTemp)
-                rDickeTemp2 = rSFaktor2 - r3 * rDickeTemp
+                r3 = (rCm - rCm2) / (r2 - rTrans2)
+                rDickeTemp2 = rCm2 - r3 * rTrans2
                 CalcDBetween = r3 * r1 + rDickeTemp2
             Catch ex As Exception
                 CalcDBetween = 0
             End Try
         Else
-            CalcDBetween = rSFaktor
+            CalcDBetween = rCm
         End If
 
 
@@ -619,7 +619,7 @@ Public Class frmAbschirmrechner2
     Private Sub cmbStoff_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbStoff.SelectionChanged
         CalcDL()
     End Sub
-    Private Sub frmAbschirmrechner_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmAbschirmrechner2_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         RemoveHandler Me.scrAbstand.Scroll, AddressOf ScrollUpDown
         RemoveHandler Me.scrAkt.Scroll, AddressOf ScrollUpDown
         RemoveHandler Me.scrDauer.Scroll, AddressOf ScrollUpDown
@@ -638,7 +638,7 @@ Public Class frmAbschirmrechner2
             .rShieldThickness = rDicke
         End With
     End Sub
-    Private Sub frmAbschirmrechner_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAbschirmrechner2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.StartPosition = FormStartPosition.CenterParent
 
         ReadTables()

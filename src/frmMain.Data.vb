@@ -622,7 +622,7 @@ Partial Public Class frmMain
     ''' </summary>
     Function FillDataTable(ByRef sSelect As String, Optional ByRef cn As OleDbConnection = Nothing) As DataTable
         'dynamic for conn
-        Dim oCmd As OleDbDataAdapter
+        Dim oAdapter As OleDbDataAdapter
         Dim oDS As DataSet
         Dim oConn As OleDbConnection = cn
         Dim ex As Exception
@@ -633,12 +633,12 @@ Partial Public Class frmMain
         End If
         Try
             oDS = New DataSet
-            oCmd = New OleDb.OleDbDataAdapter(sSelect, oConn)
-            oCmd.Fill(oDS)
+            oAdapter = New OleDb.OleDbDataAdapter(sSelect, oConn)
+            oAdapter.Fill(oDS)
             ' Only the first table of the result is returned. It stays usable after the DataSet is
             ' disposed.
             FillDataTable = oDS.Tables(0)
-            oCmd.Dispose()
+            oAdapter.Dispose()
             oDS.Dispose()
         Catch ex
         End Try

@@ -140,7 +140,7 @@ Partial Public Class frmMain
         Dim lWidth As Integer
         Dim lHeight As Integer
 
-        Dim rLeft As Single, rTop As Single, rWidth As Single, rHeight As Single
+        Dim rLeft As Single, rTop As Single, rRight As Single, rBottom As Single
         Dim rTextLeft As Single, rTextTop As Single
         Dim rPictureBoxSize As Single
         Dim rAnteil As Single
@@ -373,10 +373,8 @@ Partial Public Class frmMain
 
                     rLeft = (Convert.ToInt32(Nuklid.Item("NZahl")) - lNMin) * rDecayBoxSize
                     rTop = (lPMax - Convert.ToInt32(Nuklid.Item("PZahl"))) * rDecayBoxSize
-                    ' rWidth and rHeight hold the right and bottom edges of the box, not its
-                    ' size.
-                    rWidth = rLeft + rDecayBoxSize
-                    rHeight = rTop + rDecayBoxSize
+                    rRight = rLeft + rDecayBoxSize
+                    rBottom = rTop + rDecayBoxSize
 
                     myFontBrush = System.Drawing.Brushes.Black
                     myBoxBrush = System.Drawing.Brushes.White
@@ -461,14 +459,14 @@ Partial Public Class frmMain
                             Else
 
                                 ' NullKoordinate berechnen
-                                myPoints(0).X = rWidth
-                                myPoints(0).Y = rHeight
+                                myPoints(0).X = rRight
+                                myPoints(0).Y = rBottom
 
-                                myPoints(1).X = rWidth
-                                myPoints(1).Y = rHeight - (rAnteil * rDecayBoxSize)
+                                myPoints(1).X = rRight
+                                myPoints(1).Y = rBottom - (rAnteil * rDecayBoxSize)
 
-                                myPoints(2).X = rWidth - (rAnteil * rDecayBoxSize)
-                                myPoints(2).Y = rHeight
+                                myPoints(2).X = rRight - (rAnteil * rDecayBoxSize)
+                                myPoints(2).Y = rBottom
 
 
                             End If
@@ -502,10 +500,10 @@ Partial Public Class frmMain
                     If (LCase(Nuklid.Item("Art1").ToString) = "a") Or (LCase(Nuklid.Item("Art2").ToString) = "a") Then
                         rLeft = rLeft - rDecayBoxSize
                         rTop = rTop + 2 * rDecayBoxSize
-                        rWidth = rLeft + rDecayBoxSize
-                        rHeight = rTop - rDecayBoxSize
+                        rRight = rLeft + rDecayBoxSize
+                        rBottom = rTop - rDecayBoxSize
 
-                        myDecayChart.DrawLine(decayPen, rLeft, rTop, rWidth, rHeight)
+                        myDecayChart.DrawLine(decayPen, rLeft, rTop, rRight, rBottom)
 
                         ' NullKoordinate berechnen
                         myPoints(0).X = rLeft

@@ -207,7 +207,7 @@ Partial Public Class frmMain
 
 
     Private Sub ShowData()
-        Dim bStable As Boolean = False
+        Dim bSpaltbar As Boolean = False
         Dim dVal As Double = 0
         Dim sFmt As String = ""
         Dim sArt As String = ""
@@ -297,8 +297,8 @@ Partial Public Class frmMain
                             dr(3) = Format(dVal, "0.0E+00").ToString
                         End If
                     Case 106
-                        bStable = CNull2Boolean(findNuklid(0)("Spaltbar"))
-                        dr(3) = IIf(bStable, "Ja", "Nein").ToString
+                        bSpaltbar = CNull2Boolean(findNuklid(0)("Spaltbar"))
+                        dr(3) = IIf(bSpaltbar, "Ja", "Nein").ToString
                     Case 108
                         dr(3) = findNuklid(0)("Tochter1").ToString
                         ' Overwrites the Tochter1 value with the main MutterTochter branch and its

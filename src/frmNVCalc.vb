@@ -19,7 +19,7 @@ Public Class frmNVCalc
 #Region "SubsAndFunctions"
 
     Private Sub CalcActivity()
-        Dim lReadOK As Boolean = True
+        Dim bReadOK As Boolean = True
         Dim dAct As Double = 0.0
         Dim dAnteil As Double = 0.0
         Dim dZerfall As Double = 0.0
@@ -60,7 +60,7 @@ Public Class frmNVCalc
         NuklDate = Me.dteBezug.Text & " 12:00:00"
         MeaDate = Me.dteMessung.Text & " 12:00:00"
 
-        lReadOK = True
+        bReadOK = True
         Select Case optMethod.CheckedIndex
             Case 0 'Aktivität
                 ' This needs a selection in the combo. "Gesamt" means the input is the total
@@ -68,20 +68,20 @@ Public Class frmNVCalc
                 sLeit = cmbNucAct.Value.ToString
                 dAct = CTextBoxToDouble(txtAct)
                 If sLeit = "Gesamt" Then
-                    lReadOK = False
+                    bReadOK = False
                     dAktBez = dAct
                 Else
                     dAktStart = dAct
                 End If
 
             Case 1 ' DosisLeistung
-                lReadOK = False
+                bReadOK = False
                 ' The Bq/(Sv/h) factor is multiplied by the dose rate. Example: 2,00E+06 ×
                 ' 5,00E-06 Sv/h = 10 Bq total at the measurement date.
                 dAktBez = CTextBoxToDouble(txtActDL) * CTextBoxToDouble(txtDL)
 
             Case 2 ' Kontamination
-                lReadOK = False
+                bReadOK = False
                 ' Bq/cm² is multiplied by cm². Example: 4 × 100 = 400 Bq total.
                 dAktBez = CTextBoxToDouble(txtCont) * CTextBoxToDouble(txtArea)
 
@@ -91,7 +91,7 @@ Public Class frmNVCalc
                 ' activity input.
                 dAct = CTextBoxToDouble(txtVol) * CTextBoxToDouble(txtActVol)
                 If sLeit = "Gesamt" Then
-                    lReadOK = False
+                    bReadOK = False
                     dAktBez = dAct
                 Else
                     dAktStart = dAct
@@ -101,7 +101,7 @@ Public Class frmNVCalc
                 sLeit = cmbNucMas.Value.ToString
                 dAct = CTextBoxToDouble(txtMass) * CTextBoxToDouble(txtActMass)
                 If sLeit = "Gesamt" Then
-                    lReadOK = False
+                    bReadOK = False
                     dAktBez = dAct
                 Else
                     dAktStart = dAct
@@ -112,7 +112,7 @@ Public Class frmNVCalc
         ' divided by that nuclide's vector share. Example: 1000 Bq with factor 2 and share 0.25
         ' gives 8000 Bq total at the vector date. An unknown nuclide gets share 0, so dAktTest
         ' stays 0 and every result is 0.
-        If lReadOK Then
+        If bReadOK Then
             dHWZ = GetHWZ(sLeit)
             dZerfall = CalcZerfallsfaktor(MeaDate, NuklDate, dHWZ, 0.0)
             dAktStart = dAktStart * dZerfall
@@ -547,7 +547,7 @@ Public Class frmNVCalc
 
     End Sub
 
-    Private Sub frmNVCalculate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmNVCalc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Cursor = Cursors.WaitCursor
 
         Me.StartPosition = FormStartPosition.CenterParent

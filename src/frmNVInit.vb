@@ -429,7 +429,7 @@ Public Class frmNVInit
 
     End Sub
 
-    Private Sub frmNuklidVektor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmNVInit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Cursor = Cursors.WaitCursor
         Me.StartPosition = FormStartPosition.CenterParent
         Initialize()

@@ -138,7 +138,7 @@ Public Class frmNVNew
 
     End Sub
 
-    Private Sub frmNuklidVektorNew_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmNVNew_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim sSQL As String = ""
 

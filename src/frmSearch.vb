@@ -40,12 +40,12 @@ Public Class frmSearch
 
         Dim rTmp As Double = 0
         Dim sTmp As String = ""
-        Dim oEnergie As String = ""
+        Dim sEnergie As String = ""
 
         Dim oRow As DataRow = dtShow.NewRow
         oRow("Nuklid") = oResult("Name")
-        oEnergie = IIf(optArt.CheckedIndex = 1, "EMaximal", "Energie").ToString
-        oRow("Energie") = oResult(oEnergie)
+        sEnergie = IIf(optArt.CheckedIndex = 1, "EMaximal", "Energie").ToString
+        oRow("Energie") = oResult(sEnergie)
 
         ' Emission is a fraction; the grid shows percent. Example: 0.851 becomes 85.100000.
         rTmp = oResult("Emission") * 100

@@ -46,7 +46,7 @@ Public Class frmTransportrechner
         Next
     End Sub
     Private Function CalcTotal() As Boolean
-        Dim D1, D2, HWZ, FG, VFG, A1, VA1, VA2, VB, VBS As Double, iDays As Integer, dDat0, dDat1 As DateTime, iLoop As Integer
+        Dim D1, D2, HWZ, FG, VFG, Masse, VA1, VA2, VB, VBS As Double, iError As Integer, dDat0, dDat1 As DateTime, iLoop As Integer
         Dim sAnfrage As String = ""
 
         CalcTotal = False
@@ -69,11 +69,10 @@ Public Class frmTransportrechner
         End If
 
         dDat0 = Convert.ToDateTime(dteAktivitaet.Value) : dDat1 = Convert.ToDateTime(dteTransport.Value)
-        ' A1 holds the mass in grams here, not the IAEA value. In the loop, FG is reused as the
-        ' divisor for every limit.
-        A1 = Me.GetTextBoxValue(txtMasse)
+        ' The mass is in grams. In the loop, FG is reused as the divisor for every limit.
+        Masse = Me.GetTextBoxValue(txtMasse)
         ' Zero is refused because VBS divides by the mass; any non-zero value passes.
-        If A1 = 0 Then
+        If Masse = 0 Then
             sAnfrage = "Geben Sie eine Masse > 0 ein !"
             JALSANIXUtil.MessageBoxEx.Show(sAnfrage, "Berechnen nicht möglich", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Function
@@ -85,7 +84,7 @@ Public Class frmTransportrechner
                 HWZ = .Item(iLoop).Cells("HWZ").Value
                 ' HWZ is the half-life in days from Nuklide.HWZDays. The activity D1 at the
                 ' activity date is decayed to the transport date and stored as D2.
-                FG = JALSANIXUtil.Basics.CalcActivity(dDat0, dDat1, HWZ, D1, True, iDays)
+                FG = JALSANIXUtil.Basics.CalcActivity(dDat0, dDat1, HWZ, D1, True, iError)
                 D1 = FG : .Item(iLoop).Cells("D2").Value = D1
 
                 If Not .Item(iLoop).Cells("FG").Value Is DBNull.Value Then
@@ -114,7 +113,7 @@ Public Class frmTransportrechner
                     FG = .Item(iLoop).Cells("BS").Value
                     ' VBS is D2 divided by the mass in g, then by BS. Example: 1E6 Bq in 1000 g is
                     ' 1E3 Bq/g; with BS = 100 Bq/g, VBS = 10.
-                    .Item(iLoop).Cells("VBS").Value = D1 / A1 / FG
+                    .Item(iLoop).Cells("VBS").Value = D1 / Masse / FG
                 End If
 
                 ' Each total is a sum of fractions over all rows, and a row without a given limit

@@ -160,8 +160,8 @@ Partial Public Class frmZerfall
 		If rAct = 0 Or lNucs = 0 Or lstNucs.Count < 1 Then Exit Sub
 		' Arrays are sized lNucs + 1 and used from index 1; lNucs must not exceed lstNucs.Count.
 		Dim rLambdaA(lNucs) As Double
-		Dim rLambdaA_Sum(lNucs) As Double
-		Dim rLamdaAi_Lamdaj(lNucs, lNucs) As Double
+		Dim rLambdaA_Product(lNucs) As Double
+		Dim rLambdaAi_Lambdaj(lNucs, lNucs) As Double
 		Dim rEn(lNucs) As Double
 		Dim i As Integer
 		Dim j As Integer = 0
@@ -176,20 +176,20 @@ Partial Public Class frmZerfall
 		rEn(0) = 1
 		'Schritt 2
 		For i = 1 To lNucs
-			' rLambdaA_Sum(i) is the product, not the sum, of lambda 1 .. i-1; for the mother the
+			' rLambdaA_Product(i) is the product of lambda 1 .. i-1; for the mother the
 			' empty product stays 1.
-			rLambdaA_Sum(i) = 1
+			rLambdaA_Product(i) = 1
 			For j = 1 To i - 1
-				rLambdaA_Sum(i) = rLambdaA_Sum(i) * rLambdaA(j)
+				rLambdaA_Product(i) = rLambdaA_Product(i) * rLambdaA(j)
 			Next
 			For j = 1 To i
 				' Denominator of each term is the product over k <> j of (lambda k - lambda j).
 				' Two members with the same half-life make a factor zero, so the division in step
 				' 3 gives an infinite or undefined value.
-				rLamdaAi_Lamdaj(i, j) = 1
+				rLambdaAi_Lambdaj(i, j) = 1
 				For k = 1 To i
 					If Not (k = j) Then
-						rLamdaAi_Lamdaj(i, j) = rLamdaAi_Lamdaj(i, j) * (rLambdaA(k) - rLambdaA(j))
+						rLambdaAi_Lambdaj(i, j) = rLambdaAi_Lambdaj(i, j) * (rLambdaA(k) - rLambdaA(j))
 					End If
 				Next
 			Next
@@ -201,9 +201,9 @@ Partial Public Class frmZerfall
 				' Bateman solution for one mother atom at t = 0 (rEn(0) = 1). For i = 1 this
 				' reduces to exp(-lambda1 * t); for i = 2 it is lambda1 * (exp(-lambda1 t) /
 				' (lambda2 - lambda1) + exp(-lambda2 t) / (lambda1 - lambda2)).
-				rEn(i) = rEn(i) + Math.Exp(-rLambdaA(j) * rDays) / rLamdaAi_Lamdaj(i, j)
+				rEn(i) = rEn(i) + Math.Exp(-rLambdaA(j) * rDays) / rLambdaAi_Lambdaj(i, j)
 			Next
-			lstNucs.Item(i - 1).Atoms = rLambdaA_Sum(i) * rEn(0) * rEn(i)
+			lstNucs.Item(i - 1).Atoms = rLambdaA_Product(i) * rEn(0) * rEn(i)
 			' Scales from one atom to the real start: the mother holds rAct / lambda1 atoms, so
 			' A_i = N_i * lambda_i * rAct / lambda1. For the mother this gives rAct * exp(-lambda1
 			' * t). Atoms stays per initial mother atom.

@@ -473,7 +473,7 @@ Partial Public Class frmZerfall
 
     End Sub
 
-    Private Sub lstNuklide_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lsvNuklide.SelectedIndexChanged
+    Private Sub lsvNuklide_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lsvNuklide.SelectedIndexChanged
         TableFillData()
     End Sub
 
