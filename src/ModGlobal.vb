@@ -110,10 +110,6 @@ Module ModGlobal
         End Property
 
         Public Sub New()
-            Activity = m_Activity
-            Atoms = m_Atoms
-            HWZ = m_HWZ
-            Name = m_Name
         End Sub
     End Class
 

@@ -175,7 +175,6 @@ Public Class frmAbschirmrechner
         If IsNothing(drv) = True Then Exit Sub
         Dim bCalcMy As Boolean
         Dim sTxt As String = ""
-        Dim sSource As String = ""
         'Hole die Dichte des Stoffes
         sTxt = drv("Name").ToString
         lStoff = CInt(drv("Nr"))
@@ -287,7 +286,6 @@ Public Class frmAbschirmrechner
         Me.rMyD = 0
         If Me.rEnergie = 0 Or dtKoeff.Rows.Count < 1 Then Exit Sub
         For i = 0 To dtKoeff.Rows.Count - 1
-            Dim sTxt As String = dtKoeff.Rows(i)("E").ToString
             If CDbl(dtKoeff.Rows(i)("E")) = Me.rEnergie Then
                 drRow = dtKoeff.Rows(i)
                 Exit For
@@ -481,7 +479,6 @@ Public Class frmAbschirmrechner
     ''' </summary>
     Private Sub ScrollUpDown(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs)
         Dim rSetPoint As Double = 0
-        Dim sInput As String = ""
         Dim sFormat As String = ""
         Dim txt As UltraWinEditors.UltraTextEditor = Nothing
         Select Case LCase(sender.name)
@@ -511,7 +508,6 @@ Public Class frmAbschirmrechner
                 ElseIf e.Type = ScrollEventType.SmallDecrement Then ' Down
                     rSetPoint = rSetPoint + ExponentZehntel(rSetPoint)
                 End If
-                sInput = FormatSci(rSetPoint, sFormat, "")
                 '------------------------------------------------------------------------------
             Case "scrdicke"
                 If e.Type = ScrollEventType.SmallIncrement Then ' Up
@@ -666,7 +662,6 @@ Public Class frmAbschirmrechner
         Me.StartPosition = FormStartPosition.CenterParent
         Dim i As Integer
         Dim drv As DataRowView
-        Dim rWert As Double
         With My.Settings
             ' A stored 0 means nothing was saved yet. The defaults are 1E+09 Bq, 0.1 m and 1 cm.
             If .rShieldActivity = 0 Then .rShieldActivity = 1.0E+09
@@ -676,9 +671,9 @@ Public Class frmAbschirmrechner
             Me.txtAbstand.Text = .rShieldDistance.ToString
             Me.txtAkt.Text = FormatSci(.rShieldActivity, "0.0E+00", "")
         End With
-        rWert = CTextBoxToDouble(Me.txtDicke)
-        rWert = CTextBoxToDouble(Me.txtAbstand)
-        rWert = CTextBoxToDouble(Me.txtAkt)
+        CTextBoxToDouble(Me.txtDicke)
+        CTextBoxToDouble(Me.txtAbstand)
+        CTextBoxToDouble(Me.txtAkt)
 
         AddHandler scrAbstand.Scroll, AddressOf ScrollUpDown
         AddHandler scrAkt.Scroll, AddressOf ScrollUpDown

@@ -134,7 +134,6 @@ Public Class frmAbschirmrechner2
         Dim r3 As Double
         Dim rDickeTemp As Double
         Dim rDickeTemp2 As Double
-        Dim rSFaktor As Double
         Dim rSFaktor2 As Double
 
         If dsSF.Tables.Count = 0 Then Return 0                  'Leerer DS. Was tun???
@@ -210,8 +209,6 @@ Public Class frmAbschirmrechner2
 
     End Function
     Private Sub CalcDL()
-        Dim sDl As String = ""
-        Dim sDLex As String = ""
 
         If Not txtDicke.Enabled Then Exit Sub    'Kein Material nötig
 
@@ -244,7 +241,6 @@ Public Class frmAbschirmrechner2
 
 
         'GK und DL holen
-        sDl = drSelected2("DL").ToString
 
         'z.A.: DL angegeben, GK ~=~ DL und Umrechnung von Dosis rückwärts
         rGK = CDbl(drSelected2("DL"))
@@ -308,11 +304,9 @@ Public Class frmAbschirmrechner2
     Private Sub ReadTables()
 
 
-        Dim lP As Integer = 0
         Dim dr As DataRow
         Dim dtTemp As New DataTable
         Dim sStoff As String = ""
-        Dim sTemp As String = ""
         Dim sSQL As String = ""
 
         'Lese die Materialtabelle(n)
@@ -412,7 +406,6 @@ Public Class frmAbschirmrechner2
         ShowGridSF()
     End Sub
     Private Sub ReCalcDLOhne()
-        Dim sTemp As String
 
         Try
             rDLMit = CTextBoxToDouble(txtDLMit)
@@ -433,7 +426,6 @@ Public Class frmAbschirmrechner2
         CalcDL()
     End Sub
     Private Sub ReCalcDLMit()
-        Dim sTemp As String
 
         Try
             rDLOhne = CTextBoxToDouble(txtDLOhne)
@@ -450,7 +442,6 @@ Public Class frmAbschirmrechner2
     End Sub
     Private Sub ScrollUpDown(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs)
         Dim d As Double = 0
-        Dim sTemp As String = ""
         Dim sFormat As String = ""
         Dim txtBox As Infragistics.Win.UltraWinEditors.UltraTextEditor = Nothing
 
@@ -491,7 +482,6 @@ Public Class frmAbschirmrechner2
                 ElseIf e.Type = ScrollEventType.SmallDecrement Then
                     d = d + ExponentZehntel(d)
                 End If
-                sTemp = FormatSci(d, sFormat)
             Case "scrdicke"
                 If e.Type = ScrollEventType.SmallIncrement Then
                     If d <= 0.1 Then Return
@@ -550,8 +540,6 @@ Public Class frmAbschirmrechner2
         Return False
     End Function
     Private Sub ShowData()
-        Dim sD As String = ""
-        Dim sF As String = ""
 
         'sichtbar: GK, DR, t02, DL, SFaktor, Dosis
         Me.lblDichte.Text = rDichte.ToString
@@ -645,7 +633,6 @@ Public Class frmAbschirmrechner2
 
         Dim lP As Integer
         Dim drTemp As DataRowView
-        Dim rTemp As Double
 
         With My.Settings
             ' A zero means nothing was saved, so the defaults apply: 1E9 Bq, 2000 h, 0.1 m, 1 cm.
@@ -661,8 +648,8 @@ Public Class frmAbschirmrechner2
         End With
 
         'Werte normieren
-        rTemp = CTextBoxToDouble(txtDicke)
-        rTemp = CTextBoxToDouble(txtAkt)
+        CTextBoxToDouble(txtDicke)
+        CTextBoxToDouble(txtAkt)
 
         AddHandler Me.scrAbstand.Scroll, AddressOf ScrollUpDown
         AddHandler Me.scrAkt.Scroll, AddressOf ScrollUpDown

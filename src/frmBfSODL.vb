@@ -223,7 +223,7 @@ Public Class frmBfSODL
         ' unchanged.
         If sOrt = "" Then Exit Sub
 
-        Dim bOk As Boolean = DGVSelectRow2String(dgvData, 1, sOrt, True)
+        DGVSelectRow2String(dgvData, 1, sOrt, True)
     End Sub
 
     Private Sub frmBfSODL_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load

@@ -245,7 +245,6 @@ Partial Public Class frmMain
         Dim AppVersion As String = lVersionMajor.ToString() + "." + lVersionMinor.ToString() + "." + oAssName.Version.Build.ToString
         Dim sArguments = System.Environment.GetCommandLineArgs
         Dim sMsg As String = ""
-        Dim oScreen As Screen = Nothing
 
         TsmiNuklidvektor.Visible = False
         TsmiAutoUpdate.Visible = False
@@ -534,7 +533,6 @@ Partial Public Class frmMain
         Dim strStations As String = ""
         Dim sFile As String = ""
         Dim URL As String = ""
-        Dim bfsTmp As New TextBox
         sFile = AddBackslash(Setting.AppData) & "BfSODLData.txt"
         ' This is a WFS GetFeature request for the latest hourly dose-rate readings as JSON.
         URL = My.Settings.sBfSODLURL & "?service=WFS&version=1.1.0&request=GetFeature&typeName=opendata:odlinfo_odl_1h_latest&outputFormat=application/json"

@@ -123,7 +123,6 @@ Partial Public Class frmMain
         'Distribution noch mit MDB-Format
         '25.03.2018: bei ACCDB leere Dateien löschen
         'wenn keine ACCDB existiert, nichts tun
-        Dim lCounter As Integer
         Dim lID As Integer
         Dim sName As String
         Dim sFilename As String
@@ -137,7 +136,6 @@ Partial Public Class frmMain
         Dim oConn2 As OleDbConnection
         Dim oRowMDB As DataRow
 
-        lCounter = 0
         lID = 0
         sFilename = Setting.AppData & "SISyVektor.mdb"
         sFilename2 = Setting.AppData & "SISyVektor.accdb"
@@ -547,7 +545,6 @@ Partial Public Class frmMain
         dtFavs.Rows.Add(oRow)
     End Sub
     Private Sub FavComboInitialize()
-        Dim sGruppe As String = ""
         Dim sTemp As String = ""
         Dim oColumn As DataColumn
         Dim ex As Exception

@@ -126,7 +126,6 @@ Partial Public Class frmMain
 #Region "   Registrierung"
 
     Private Sub Registrieren(Optional bClearOldKey As Boolean = False)
-        Dim sMsg As String = ""
 
         ' The licence file is re-read even after a failed registration, so the state matches the
         ' file.
@@ -153,7 +152,6 @@ Partial Public Class frmMain
         Dim nRow As Integer = 0
         Dim sName As String = ""
         Dim sMass As String = ""
-        Dim sLike As String = ""
         Dim bFound As Boolean = False
 
         sName = Trim(LCase(sSearch))
@@ -212,7 +210,6 @@ Partial Public Class frmMain
         Dim sFmt As String = ""
         Dim sArt As String = ""
         Dim sNuklid As String = ""
-        Dim oRow As DataRow
 
         Dim findNuklid() As DataRow
         Dim oRowUltra As UltraGridRow = Nothing

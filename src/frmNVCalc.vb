@@ -27,7 +27,6 @@ Public Class frmNVCalc
         Dim dAktStart As Double = 0.0
         Dim dAktBez As Double = 0.0
         Dim dAktTest As Double = 0.0
-        Dim sNuc As String = ""
         Dim sLeit As String = ""
         Dim NuklDate As DateTime
         Dim MeaDate As DateTime
@@ -125,7 +124,6 @@ Public Class frmNVCalc
             ' vector share times its decay factor from vector to measurement date, then that
             ' product divided by the sum of all products (the measurement share).
             For Each dr As DataRow In dtInventar.Rows
-                sNuc = Trim(CStr(dr(0)))
                 dHWZ = CDbl(dr(8))
                 dr(3) = dr(1) * CalcZerfallsfaktor(NuklDate, MeaDate, dHWZ, 0.0)
                 dAnteil = dAnteil + dr(3)
@@ -233,8 +231,6 @@ Public Class frmNVCalc
     End Function
 
     Private Sub Initialize()
-        Dim dniToday As Integer = 0
-        Dim sLeat As String = ""
 
         Me.dteMessung.Value = Now
         Me.dteZiel.Value = Now
@@ -319,7 +315,6 @@ Public Class frmNVCalc
     End Sub
 
     Private Sub ReadVektor()
-        Dim dVal As Double = 0.0
         Dim iRow As Integer = 0
         Dim iVekNr As Integer = 0
         Dim sLeit As String = ""

@@ -387,7 +387,6 @@ Public Class frmNVInit
     ''' </summary>
     Private Sub btnNormalize_Click(sender As System.Object, e As System.EventArgs) Handles btnNormalize.Click
 
-        Dim r As Double = 0
         Dim bNaN As Boolean = False
         Dim dr As DataRow
         Dim rTot As Double = 0

@@ -68,7 +68,6 @@ Public Class frmSearch
 
         Dim rFrom As Double = 0
         Dim rUntil As Double = 0
-        Dim rMax As Double = 0
         Dim sW As String = ""
         Dim sE As String = ""
         Dim sH As String = ""
@@ -244,7 +243,6 @@ Public Class frmSearch
 
         Dim sMsg As String = ""
         Dim oDlg As SaveFileDialog
-        Dim oUEEX As UltraWinGrid.ExcelExport.UltraGridExcelExporter
 
         If dtShow Is Nothing Then Exit Sub
         If dtShow.Rows.Count < 1 Then Exit Sub
@@ -263,7 +261,6 @@ Public Class frmSearch
 
         If oDlg.ShowDialog = Windows.Forms.DialogResult.OK Then
             Cursor = Cursors.WaitCursor
-            oUEEX = New UltraWinGrid.ExcelExport.UltraGridExcelExporter
             ' FilterIndex is 1-based and follows the order of the two entries in Filter.
             Select Case oDlg.FilterIndex
                 Case 1 : oEE.Export(grdResults, oDlg.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel97To2003)
@@ -312,7 +309,6 @@ Public Class frmSearch
     End Sub
     Private Sub grdResults_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles grdResults.InitializeLayout
 
-        Dim i As Integer = 0
 
         grdResults.DisplayLayout.AutoFitStyle = Infragistics.Win.UltraWinGrid.AutoFitStyle.ExtendLastColumn
 

@@ -284,7 +284,6 @@ Public Class frmTransportrechner
         End If
     End Sub
     Private Sub RowRemove()
-        Dim sAnfrage As String = ""
         Dim oListItem As Infragistics.Win.ValueListItem
         Dim oDRV As System.Data.DataRowView
         Dim aRow As Integer
@@ -359,7 +358,7 @@ Public Class frmTransportrechner
         End If
     End Function
     Private Sub ScrollUpDown(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs)
-        Dim Zahl As Double = 0, sAnfrage As String = "", sFormat As String = "", oTextBox As Infragistics.Win.UltraWinEditors.UltraTextEditor = Nothing
+        Dim Zahl As Double = 0, sFormat As String = "", oTextBox As Infragistics.Win.UltraWinEditors.UltraTextEditor = Nothing
 
         Select Case LCase(sender.name)
             Case "scrakt"
@@ -380,7 +379,6 @@ Public Class frmTransportrechner
                 ElseIf e.Type = ScrollEventType.SmallDecrement Then
                     Zahl = Zahl + JALSANIXUtil.Basics.ExponentZehntel(Zahl)
                 End If
-                sAnfrage = JALSANIXUtil.Basics.FormatSci(Zahl, sFormat, "")
             Case Else
         End Select
         oTextBox.Text = Format(Zahl, sFormat)
@@ -411,10 +409,10 @@ Public Class frmTransportrechner
     End Sub
     Private Sub cmdCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCalc.Click
         ' The result is not used; CalcTotal reports through the labels and message boxes.
-        Dim bTest As Boolean = Me.CalcTotal
+        Me.CalcTotal()
     End Sub
     Private Sub cmbNuklid_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbNuklid.SelectionChanged
-        Dim aRow As Integer = Me.RowSelectGrid
+        Me.RowSelectGrid()
     End Sub
     Private Sub dteAktivitaet_AfterExitEditMode(ByVal sender As Object, _
                                           ByVal e As EventArgs) Handles dteAktivitaet.AfterExitEditMode
@@ -445,7 +443,7 @@ Public Class frmTransportrechner
         Me.ReadTables()
     End Sub
     Private Sub grdTransport_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdTransport.AfterRowActivate
-        Dim aRow As Integer = Me.RowSelectCombo
+        Me.RowSelectCombo()
     End Sub
     Private Sub grdTransport_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles grdTransport.InitializeLayout
         Dim l As Infragistics.Win.UltraWinGrid.UltraGridLayout = Me.grdTransport.DisplayLayout

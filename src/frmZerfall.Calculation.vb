@@ -562,7 +562,6 @@ Partial Public Class frmZerfall
 		Dim lIndex As Integer = 0
 		Dim lIntervall As Integer = 0
 		Dim sFieldY As String = ""
-		Dim sName As String = ""
 
 		' Grafik initialisieren
 		Call InitChart()
@@ -673,7 +672,6 @@ Partial Public Class frmZerfall
 
 				'Initialisierung
 				For i As Integer = 0 To lstDecay.GetUpperBound(0)
-					sName = lstDecay(i, lIndex).Name
 					Dim row As System.Data.DataRow = dtAtoms.NewRow
 					row("X") = i     'X -Wert
 					row(sFieldY) = lstDecay(i, lIndex).Atoms   'X 2 Y3 darstellung

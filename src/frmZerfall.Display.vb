@@ -14,13 +14,11 @@ Partial Public Class frmZerfall
     ''' </summary>
     Private Sub PaintDecay()
         Dim rAct0 As Double = 0
-        Dim rAktMax As Double = 0
         Dim rTime As Double = 0
         Dim i As Integer = 0
         Dim j As Integer = 0
         Dim k As Integer = 0
         Dim lStabil As Integer = 0
-        Dim sFormat As String = ""
 
         If IsNothing(oNuc) Then
             Beep()
@@ -103,9 +101,7 @@ Partial Public Class frmZerfall
                 lstDecay(i, j).Name = lstNuclide(j - 1).Name
                 lstDecay(i, j).Activity = lstNuclide(j - 1).Activity
                 lstDecay(i, j).Atoms = lstNuclide(j - 1).Atoms
-                If lstNuclide(j - 1).Activity > rAktMax Then rAktMax = lstNuclide(j - 1).Activity
                 lstDecay(i, 0).Activity += lstNuclide(j - 1).Activity
-                If lstDecay(i, 0).Activity > rAktMax Then rAktMax = lstDecay(i, 0).Activity
             Next j
         Next i
 
@@ -404,7 +400,7 @@ Partial Public Class frmZerfall
 
         txtAktBeginn.Text = Format(1000000.0, sFmt)
         txtAktEnde.Text = ""
-        Dim rN As Double = Basics.CTextBoxToDouble(txtAktBeginn)
+        Basics.CTextBoxToDouble(txtAktBeginn)
 
         TableInitialize()
 
