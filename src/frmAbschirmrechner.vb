@@ -44,12 +44,12 @@ Public Class frmAbschirmrechner
         If IsNumeric(sInput) = False Then Exit Sub
         rInput = CDbl(Format(sInput, "0.00")) * 100
         If rInput < 1 Then
-            Me.txtAbstand.Text = Format(0.1, "0,00").ToString
+            Me.txtAbstand.Text = Format(0.1, "0,00")
         Else
             If rDicke > rInput Then
-                Me.txtAbstand.Text = Format(rDicke / 100, "0.00").ToString
+                Me.txtAbstand.Text = Format(rDicke / 100, "0.00")
             Else
-                Me.txtAbstand.Text = Format(rInput / 100, "0.00").ToString
+                Me.txtAbstand.Text = Format(rInput / 100, "0.00")
             End If
         End If
     End Sub
@@ -196,13 +196,13 @@ Public Class frmAbschirmrechner
         ' shield: d = 15 cm with r = 0.1 m raises r to 0.15 m.
         If Me.rAbstand * 100 < Me.rDicke Then
             Me.rAbstand = Me.rDicke / 100
-            Me.txtAbstand.Text = Format(Me.rAbstand, "0.00").ToString
+            Me.txtAbstand.Text = Format(Me.rAbstand, "0.00")
         End If
         'Prüfe die Gamma-Energien
         If IsNothing(Me.cmbNuklid.SelectedItem) = True Then Exit Sub
         If Me.cmbEnergie.Items.Count < 1 Then Exit Sub
         If Me.cmbEnergie.SelectedIndex < 0 Or Me.cmbEnergie.SelectedIndex > Me.cmbEnergie.Items.Count - 1 Then Exit Sub
-        Me.sEnergy = CStr(Me.cmbEnergie.SelectedItem.ToString)
+        Me.sEnergy = Me.cmbEnergie.SelectedItem.ToString
         ' Every entry built by FindGammas has the energy before " (", so only the number is kept.
         Me.sEnergy = Trim(Microsoft.VisualBasic.Left(Me.sEnergy, InStr(sEnergy, "(") - 1))
 
@@ -210,7 +210,7 @@ Public Class frmAbschirmrechner
         Me.lGamma = Me.cmbEnergie.Value
         ' Key 0 marks the effective-energy entry. It uses the nuclide's total constant rGKSum; the
         ' other entries use the per-line GKSvBq.
-        Me.bCalcEff = CBool(Me.lGamma = 0)
+        Me.bCalcEff = (Me.lGamma = 0)
         Me.rGKEnergy = 0
         If Me.bCalcEff = False Then
             For Each drRow In dtGamma.Rows
@@ -222,7 +222,7 @@ Public Class frmAbschirmrechner
         End If
         Me.rAkt = 0
         Me.rAkt = CTextBoxToDouble(Me.txtAkt)
-        bCalcMy = CBool(Me.optBreit.Checked)
+        bCalcMy = Me.optBreit.Checked
         'Berechene den my-Wert
         CalcMy()
         'interpoliere den Aufbaufaktor
@@ -363,13 +363,13 @@ Public Class frmAbschirmrechner
         End If
         FindGammas = True
         Me.rGKSum = CNull2Double(drRows(0).Item("GK"))
-        Me.lblGK.Text = Format(Me.rGKSum, "0.000E+00").ToString
+        Me.lblGK.Text = Format(Me.rGKSum, "0.000E+00")
         ' The effective-energy entry, key 0, is offered at this point only when the nuclide has a
         ' total constant.
         If Me.rGKSum <> 0 Then
             rEmission = CalcEnergy()
             If rEmission > 0 Then
-                sTxt = Format(rEmission, "0.000").ToString & " (effektiv)"
+                sTxt = Format(rEmission, "0.000") & " (effektiv)"
                 Me.cmbEnergie.Items.Add(0, sTxt)
             End If
         End If
@@ -386,7 +386,7 @@ Public Class frmAbschirmrechner
             If Me.cmbEnergie.Items.Count = 0 Then
                 rEmission = CalcEnergy()
                 If rEmission > 0 Then
-                    sTxt = Format(rEmission, "0.000").ToString & " (effektiv)"
+                    sTxt = Format(rEmission, "0.000") & " (effektiv)"
                     Me.cmbEnergie.Items.Add(0, sTxt)
                 End If
             End If
@@ -395,7 +395,7 @@ Public Class frmAbschirmrechner
             For i = 0 To dtGamma.Rows.Count - 1
                 drRow = dtGamma.Rows(i)
                 rEmission = CDbl(drRow("Emission")) * 100
-                sTxt = Microsoft.VisualBasic.Format(drRow("Energie"), "0.000").ToString & " (" & Format(rEmission, "0.00") & "%)"
+                sTxt = Microsoft.VisualBasic.Format(drRow("Energie"), "0.000") & " (" & Format(rEmission, "0.00") & "%)"
                 ' The key is the Gamma row number, which CalcDL looks up in dtGamma to get GKSvBq.
                 Me.cmbEnergie.Items.Add(CInt(drRow("Nr")), sTxt)
             Next i
@@ -555,25 +555,25 @@ Public Class frmAbschirmrechner
         ' μ below 0.001 is shown in E notation, and μ above 99 without decimals.
         If Me.rMy < 0.001 Then sFormat = "0.00E+00"
         If Me.rMy > 99 Then sFormat = "0"
-        If Me.rMy <> 0 Then Me.lblMy.Text = Format(Me.rMy, sFormat).ToString
+        If Me.rMy <> 0 Then Me.lblMy.Text = Format(Me.rMy, sFormat)
         Me.lblMyD.Text = ""
         sFormat = "0.000"
         If Me.rMyD > 0 Then
             If Me.rMyD < 0.001 Then sFormat = "0.00E+00"
             If Me.rMyD > 99 Then sFormat = "0"
         End If
-        If Me.rMyD <> 0 Then Me.lblMyD.Text = Format(Me.rMyD, sFormat).ToString
+        If Me.rMyD <> 0 Then Me.lblMyD.Text = Format(Me.rMyD, sFormat)
         Me.lblB.Text = ""
-        If Me.rAufbau <> 0 Then Me.lblB.Text = Microsoft.VisualBasic.Format(Me.rAufbau, "0.00").ToString
+        If Me.rAufbau <> 0 Then Me.lblB.Text = Microsoft.VisualBasic.Format(Me.rAufbau, "0.00")
         Me.lblE.Text = ""
         Me.lblGKE.Text = ""
         Me.lblGK.Text = ""
         If Me.bCalcEff = True Then
-            If Me.rGKSum <> 0 Then Me.lblGK.Text = Format(Me.rGKSum, "0.000E+00").ToString
+            If Me.rGKSum <> 0 Then Me.lblGK.Text = Format(Me.rGKSum, "0.000E+00")
         Else
             If Me.rGKEnergy <> 0 Then
-                Me.lblE.Text = Format(Me.rEnergie, "0.000").ToString
-                Me.lblGKE.Text = Format(Me.rGKEnergy, "0.000E+00").ToString
+                Me.lblE.Text = Format(Me.rEnergie, "0.000")
+                Me.lblGKE.Text = Format(Me.rGKEnergy, "0.000E+00")
             End If
         End If
         Me.lblNuklid.Text = Me.sNuklid
@@ -593,7 +593,7 @@ Public Class frmAbschirmrechner
             sFormattiert = "0"
             If rDL < 50 Then sFormattiert = "0.0"
             If rDL < 10 Then sFormattiert = "0.00"
-            Me.lblHWert.Text = Microsoft.VisualBasic.Format(rDL, sFormattiert).ToString
+            Me.lblHWert.Text = Microsoft.VisualBasic.Format(rDL, sFormattiert)
         Catch ex As Exception
 
         End Try
@@ -604,7 +604,7 @@ Public Class frmAbschirmrechner
             sFormattiert = "0"
             If rDL < 50 Then sFormattiert = "0.0"
             If rDL < 10 Then sFormattiert = "0.00"
-            Me.lblZWert.Text = Microsoft.VisualBasic.Format(rDL, sFormattiert).ToString
+            Me.lblZWert.Text = Microsoft.VisualBasic.Format(rDL, sFormattiert)
         Catch ex As Exception
 
         End Try
@@ -618,7 +618,7 @@ Public Class frmAbschirmrechner
                 rDL = Exp(Me.rMyD) / Me.rAufbau
                 sFormattiert = "0.0"
                 If rDL < 1 Or rDL >= 100 Then sFormattiert = "0.0E+00"
-                Me.lblSFaktor.Text = Microsoft.VisualBasic.Format(rDL, sFormattiert).ToString
+                Me.lblSFaktor.Text = Microsoft.VisualBasic.Format(rDL, sFormattiert)
             Catch ex As Exception
 
             End Try

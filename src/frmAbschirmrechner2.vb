@@ -544,8 +544,8 @@ Public Class frmAbschirmrechner2
         'sichtbar: GK, DR, t02, DL, SFaktor, Dosis
         Me.lblDichte.Text = rDichte.ToString
         ' Areal density in g/cm². For example, 2 cm at 2.3 g/cm³ shows 4.60.
-        Me.lblDR.Text = Format(rDicke * rDichte, "0.00").ToString
-        Me.lblGK.Text = Format(rGK, "0.000E+00").ToString
+        Me.lblDR.Text = Format(rDicke * rDichte, "0.00")
+        Me.lblGK.Text = Format(rGK, "0.000E+00")
         ' A zero activity leaves the typed text in place.
         If rAkt <> 0 Then 'Aktivität ist immer gefüllt, ansonsten in rGK leeren!!!!!
             Me.txtAkt.Text = FormatSci(rAkt, "0.0E+00")
@@ -566,7 +566,7 @@ Public Class frmAbschirmrechner2
         ' From 1000 up, F switches to scientific notation.
         If rSF < 1000 Then
 
-            Me.lblSFaktor.Text = CStr(Format(rSF, "0.00"))
+            Me.lblSFaktor.Text = Format(rSF, "0.00")
 
         Else
             Me.lblSFaktor.Text = FormatSci(rSF, "0.00")

@@ -677,7 +677,7 @@ Partial Public Class frmMain
         ' Only the first matching title is used, and "" means no match.
         If oResult.HasRows = True Then
             oResult.Read()
-            sResult = oResult.GetString(0).ToString
+            sResult = oResult.GetString(0)
         End If
         oResult.Close()
         oCmd.Dispose()

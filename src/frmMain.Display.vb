@@ -282,7 +282,7 @@ Partial Public Class frmMain
                         ' Half-lives above 100000 switch to scientific notation, e.g. 4468000000
                         ' gives "4.47E+09". A zero leaves the cell empty.
                         If dVal > 100000 Then
-                            dr(3) = Format(dVal, "0.00E+00").ToString
+                            dr(3) = Format(dVal, "0.00E+00")
                         ElseIf dVal <> 0 Then
                             dr(3) = dVal.ToString
                         End If
@@ -291,7 +291,7 @@ Partial Public Class frmMain
                     Case 105
                         dVal = CNull2Double(findNuklid(0)("SpezAkt"))
                         If dVal <> 0 Then
-                            dr(3) = Format(dVal, "0.0E+00").ToString
+                            dr(3) = Format(dVal, "0.0E+00")
                         End If
                     Case 106
                         bSpaltbar = CNull2Boolean(findNuklid(0)("Spaltbar"))
@@ -368,7 +368,7 @@ Partial Public Class frmMain
                         dVal = CNull2Double(findNuklid(0)("Sigma"))
                         If dVal <> 0 Then
                             ' Up to five decimals are shown, e.g. 0.000123456 gives "0.00012".
-                            dr(3) = Format(dVal, "0.0####").ToString
+                            dr(3) = Format(dVal, "0.0####")
                         End If
                     Case 301 : dr(4) = findNuklid(0)("NName").ToString
                     Case 302 : dr(4) = findNuklid(0)("EName").ToString
@@ -393,16 +393,16 @@ Partial Public Class frmMain
                         ' value in the unit, e.g. "°C (1811.0 K)". A zero leaves only "°C".
                         dVal = CNull2Double(findNuklid(0)("MPkt"))
                         If dVal <> 0 Then
-                            dr(3) = Format(CKelvin2Celsius(dVal), "0.00").ToString
-                            dr(4) = "°C (" & Format(dVal, "0.0").ToString & " K)"
+                            dr(3) = Format(CKelvin2Celsius(dVal), "0.00")
+                            dr(4) = "°C (" & Format(dVal, "0.0") & " K)"
                         End If
                     Case 307
                         dr(4) = "°C"
                         ' The boiling point follows the same rule as the melting point.
                         dVal = CNull2Double(findNuklid(0)("BPkt"))
                         If dVal <> 0 Then
-                            dr(3) = Format(CKelvin2Celsius(dVal), "0.00").ToString
-                            dr(4) = "°C (" & Format(dVal, "0.0").ToString & " K)"
+                            dr(3) = Format(CKelvin2Celsius(dVal), "0.00")
+                            dr(4) = "°C (" & Format(dVal, "0.0") & " K)"
                         End If
                 End Select
             Next

@@ -44,9 +44,9 @@ Public Class frmNVCalc
         If Not IsDate(dteZiel.Value) Then Exit Sub
 
         With grdInventar.DisplayLayout.Bands(0)
-            .Columns(1).Header.Caption = Format(dteBezug.Value, "dd.MM.yyyy").ToString & vbCrLf & "Anteil"
-            .Columns(3).Header.Caption = Format(dteMessung.Value, "dd.MM.yyyy").ToString & vbCrLf & "Anteil"
-            .Columns(5).Header.Caption = Format(dteZiel.Value, "dd.MM.yyyy").ToString & vbCrLf & "Anteil"
+            .Columns(1).Header.Caption = Format(dteBezug.Value, "dd.MM.yyyy") & vbCrLf & "Anteil"
+            .Columns(3).Header.Caption = Format(dteMessung.Value, "dd.MM.yyyy") & vbCrLf & "Anteil"
+            .Columns(5).Header.Caption = Format(dteZiel.Value, "dd.MM.yyyy") & vbCrLf & "Anteil"
         End With
 
         For Each dr As DataRow In dtInventar.Rows
@@ -352,9 +352,9 @@ Public Class frmNVCalc
 
         'Spaltenüberschrift mit Datum
         With grdInventar.DisplayLayout.Bands(0)
-            .Columns(1).Header.Caption = Format(dteBezug.Value, "dd.MM.yyyy").ToString & "Anteil"
-            .Columns(3).Header.Caption = Format(dteMessung.Value, "dd.MM.yyyy").ToString & "Anteil"
-            .Columns(5).Header.Caption = Format(dteZiel.Value, "dd.MM.yyyy").ToString & "Anteil"
+            .Columns(1).Header.Caption = Format(dteBezug.Value, "dd.MM.yyyy") & "Anteil"
+            .Columns(3).Header.Caption = Format(dteMessung.Value, "dd.MM.yyyy") & "Anteil"
+            .Columns(5).Header.Caption = Format(dteZiel.Value, "dd.MM.yyyy") & "Anteil"
         End With
 
         'Inventar lesen
@@ -538,7 +538,7 @@ Public Class frmNVCalc
     Private Sub dteZiel_AfterExitEditMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles dteZiel.AfterExitEditMode
 
         Me.grdInventar.DisplayLayout.Bands(0).Columns(5). _
-             Header.Caption = "Anteil " & Format(Me.dteZiel.Value, "dd.MM.yyyy").ToString
+             Header.Caption = "Anteil " & Format(Me.dteZiel.Value, "dd.MM.yyyy")
 
     End Sub
 

@@ -173,7 +173,7 @@ Public Class frmSearch
                     Call RowAdd(oRow)
                 Next oRow
 
-                lblFound.Text = "gefunden: " & CStr(Format(dtResult.Rows.Count, "0"))
+                lblFound.Text = "gefunden: " & Format(dtResult.Rows.Count, "0")
 
                 With grdResults
                     ' Rows(0) exists only because the row count was checked above.

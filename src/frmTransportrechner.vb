@@ -245,7 +245,7 @@ Public Class frmTransportrechner
             If bActEdit = True Then
                 grdTransport.Rows(iPos).Cells("D1").Value = GetTextBoxValue(txtAkt)
             Else
-                txtAkt.Text = Format(grdTransport.Rows(iPos).Cells("D1").Value, "0.00E+00").ToString
+                txtAkt.Text = Format(grdTransport.Rows(iPos).Cells("D1").Value, "0.00E+00")
             End If
             bActEdit = False
         Else
@@ -301,7 +301,7 @@ Public Class frmTransportrechner
         Dim sNew As String, sAkt As String, iLoop As Integer, oDRV As System.Data.DataRowView
 
         sNew = grdTransport.ActiveRow.Cells("Nuklid").Value.ToString
-        sAkt = Format(grdTransport.ActiveRow.Cells("D1").Value, "0.00E+00").ToString
+        sAkt = Format(grdTransport.ActiveRow.Cells("D1").Value, "0.00E+00")
 
         ' Returning early when the combo already shows this nuclide stops a loop. Changing
         ' SelectedIndex raises SelectionChanged, which calls RowSelectGrid, which may activate a
@@ -349,7 +349,7 @@ Public Class frmTransportrechner
             If bActEdit = True Then
                 grdTransport.Rows(iRow).Cells("D1").Value = GetTextBoxValue(txtAkt)
             Else
-                txtAkt.Text = Format(grdTransport.Rows(iRow).Cells("D1").Value, "0.00E+00").ToString
+                txtAkt.Text = Format(grdTransport.Rows(iRow).Cells("D1").Value, "0.00E+00")
             End If
             bActEdit = False
             Return iRow
@@ -418,12 +418,12 @@ Public Class frmTransportrechner
                                           ByVal e As EventArgs) Handles dteAktivitaet.AfterExitEditMode
         ' A changed date makes the shown results stale, so they are cleared.
         Me.CalcClear()
-        Me.grdTransport.DisplayLayout.Bands(0).Columns(1).Header.Caption = "Akt.[Bq]" & vbCrLf & Format(dteAktivitaet.Value, "dd.MM.yy").ToString
+        Me.grdTransport.DisplayLayout.Bands(0).Columns(1).Header.Caption = "Akt.[Bq]" & vbCrLf & Format(dteAktivitaet.Value, "dd.MM.yy")
     End Sub
     Private Sub dteTransport_AfterExitEditMode(ByVal sender As Object, _
                                     ByVal e As EventArgs) Handles dteTransport.AfterExitEditMode
         Me.CalcClear()
-        Me.grdTransport.DisplayLayout.Bands(0).Columns(2).Header.Caption = "Akt.[Bq]" & vbCrLf & Format(dteTransport.Value, "dd.MM.yy").ToString
+        Me.grdTransport.DisplayLayout.Bands(0).Columns(2).Header.Caption = "Akt.[Bq]" & vbCrLf & Format(dteTransport.Value, "dd.MM.yy")
     End Sub
     Private Sub frmTransportrechner_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         RemoveHandler scrAkt.Scroll, AddressOf ScrollUpDown
@@ -472,9 +472,9 @@ Public Class frmTransportrechner
             ' lblB and lblBS.
             .Columns(0).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Left
             .Columns(0).Header.Caption = "Nuklid"
-            .Columns(1).Header.Caption = "Akt.[Bq]" & vbCrLf & Format(dteAktivitaet.Value, "dd.MM.yy").ToString
+            .Columns(1).Header.Caption = "Akt.[Bq]" & vbCrLf & Format(dteAktivitaet.Value, "dd.MM.yy")
             .Columns(1).Format = "0.00E+00"
-            .Columns(2).Header.Caption = "Akt.[Bq]" & vbCrLf & Format(dteTransport.Value, "dd.MM.yy").ToString
+            .Columns(2).Header.Caption = "Akt.[Bq]" & vbCrLf & Format(dteTransport.Value, "dd.MM.yy")
             .Columns(2).Format = "0.00E+00"
             .Columns(3).Header.Caption = "Freigrenze" & vbCrLf & "[Bq]"
             .Columns(3).Format = "0E+00"

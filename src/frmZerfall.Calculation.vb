@@ -137,7 +137,7 @@ Partial Public Class frmZerfall
 				cmbZIntervall.SelectedIndex = cmbZIntervall.FindString("s")
 				' Seconds are used only when hours and minutes are both zero.
 				If uDTDiff.Minutes > 0 Or uDTDiff.Hours > 0 Then
-					rTimeDiff = uDTDiff.Hours + CType((uDTDiff.Minutes / 60), Double) + CType((uDTDiff.Seconds / 3600), Double)
+					rTimeDiff = uDTDiff.Hours + uDTDiff.Minutes / 60 + uDTDiff.Seconds / 3600
 					cmbZIntervall.SelectedIndex = cmbZIntervall.FindString("h")
 				End If
 			End If
@@ -360,7 +360,7 @@ Partial Public Class frmZerfall
 	Private Sub GetValues()
 
 		Dim sVal As String
-		bForward = Convert.ToBoolean(optDirection.CheckedIndex = 0)
+		bForward = (optDirection.CheckedIndex = 0)
 		rActStart = CTextBoxToDouble(txtAktBeginn)
 		rActEnd = CTextBoxToDouble(txtAktEnde)
 		lIntervalle = CType(lngAnzahl.Value, Integer)
@@ -504,7 +504,7 @@ Partial Public Class frmZerfall
 			End With   ' End with
 
 			'Serie in den Chart einfügen
-			chtAktivitaet.Series.Add(CType(XYSeries, Infragistics.UltraChart.Data.Series.ISeries))
+			chtAktivitaet.Series.Add(XYSeries)
 
 			'Initialisierung für X-Werte
 			Dim nMaxX As Integer = CType(chtAktivitaet.Axis.X.RangeMax, Integer)                            'immer so
@@ -538,7 +538,7 @@ Partial Public Class frmZerfall
 			End With   ' End with
 
 			'Serie in den Chart einfügen
-			chtAtome.Series.Add(CType(XYSeries2, Infragistics.UltraChart.Data.Series.ISeries))
+			chtAtome.Series.Add(XYSeries2)
 
 			'Initialisierung für X-Werte
 			Dim lngMaxX As Integer = CType(chtAtome.Axis.X.RangeMax, Integer)                            'immer so
@@ -633,7 +633,7 @@ Partial Public Class frmZerfall
 				End With   ' End with
 
 				'Serie in den Chart einfügen
-				chtAktivitaet.Series.Add(CType(XYSeries, Infragistics.UltraChart.Data.Series.ISeries))
+				chtAktivitaet.Series.Add(XYSeries)
 
 				'Initialisierung
 				For i As Integer = 0 To lstDecay.GetUpperBound(0)
@@ -668,7 +668,7 @@ Partial Public Class frmZerfall
 				End With   ' End with
 
 				'Serie in den Chart einfügen
-				chtAtome.Series.Add(CType(XYSeries1, Infragistics.UltraChart.Data.Series.ISeries))
+				chtAtome.Series.Add(XYSeries1)
 
 				'Initialisierung
 				For i As Integer = 0 To lstDecay.GetUpperBound(0)
