@@ -430,7 +430,7 @@ Partial Public Class frmMain
 
 
         With grdData.DisplayLayout
-            .BorderStyle = CType(11, UIElementBorderStyle)
+            .BorderStyle = UIElementBorderStyle.Rounded1
             .Override.CellClickAction = CellClickAction.RowSelect
             .Override.SelectTypeCell = SelectType.Single
             .Override.SelectTypeRow = SelectType.Single
@@ -477,15 +477,15 @@ Partial Public Class frmMain
             With LayoutRow.Current
                 If .IsGroupByRow Then
                     Select Case .Description
-                        Case "Physik"
+                        Case cDataPhysik
                             .Expanded = My.Settings.bExpandPhysik
-                        Case "Grenzwerte Deutschland"
+                        Case cDataDeutsch
                             .Expanded = My.Settings.bExpandDeutschland
-                        Case "Grenzwerte Schweiz"
+                        Case cDataSchweiz
                             .Expanded = My.Settings.bExpandSchweiz
-                        Case "Grenzwerte Transport"
+                        Case cDataTransport
                             .Expanded = My.Settings.bExpandTransport
-                        Case "Chemie"
+                        Case cDataChemie
                             .Expanded = My.Settings.bExpandChemie
                         ' Groups without a stored setting always open expanded.
                         Case Else
@@ -581,7 +581,7 @@ Partial Public Class frmMain
 
 
         With cmbFavoriten
-            .DropDownStyle = CType(1, Infragistics.Win.DropDownStyle)
+            .DropDownStyle = Infragistics.Win.DropDownStyle.DropDown
             .SortStyle = ValueListSortStyle.Ascending
             .DataSource = dtFavs
         End With
@@ -648,15 +648,15 @@ Partial Public Class frmMain
         'nur DoubleClick gibt expanded zurück
 
         Select Case e.Row.Description
-            Case "Physik"
+            Case cDataPhysik
                 My.Settings.bExpandPhysik = e.Row.Expanded
-            Case "Grenzwerte Deutschland"
+            Case cDataDeutsch
                 My.Settings.bExpandDeutschland = e.Row.Expanded
-            Case "Grenzwerte Schweiz"
+            Case cDataSchweiz
                 My.Settings.bExpandSchweiz = e.Row.Expanded
-            Case "Grenzwerte Transport"
+            Case cDataTransport
                 My.Settings.bExpandTransport = e.Row.Expanded
-            Case "Chemie"
+            Case cDataChemie
                 My.Settings.bExpandChemie = e.Row.Expanded
         End Select
     End Sub

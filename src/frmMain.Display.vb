@@ -323,7 +323,7 @@ Partial Public Class frmMain
         If Not dtNucDeutsch Is Nothing Then
             If dtNucDeutsch.Rows.Count > 0 Then
                 '--- LADEN ALLER KOMBINATIONEN DER GEWÄHLTEN KATEGORIE
-                Me.ShowDataNucSpecific("Grenzwerte Deutschland", dtNucDeutsch.Rows(0).Item("Art").ToString)
+                Me.ShowDataNucSpecific(cDataDeutsch, dtNucDeutsch.Rows(0).Item("Art").ToString)
             End If
         End If
 
@@ -338,7 +338,7 @@ Partial Public Class frmMain
         If Not dtNucSchweiz Is Nothing Then
             If dtNucSchweiz.Rows.Count > 0 Then
                 '--- LADEN ALLER KOMBINATIONEN DER GEWÄHLTEN KATEGORIE
-                Me.ShowDataNucSpecific("Grenzwerte Schweiz", dtNucSchweiz.Rows(0).Item("Art").ToString)
+                Me.ShowDataNucSpecific(cDataSchweiz, dtNucSchweiz.Rows(0).Item("Art").ToString)
             End If
         End If
 
@@ -354,7 +354,7 @@ Partial Public Class frmMain
         If Not dtNucTransport Is Nothing Then
             If dtNucTransport.Rows.Count > 0 Then
                 '--- LADEN ALLER KOMBINATIONEN DER GEWÄHLTEN KATEGORIE
-                Me.ShowDataNucSpecific("Grenzwerte Transport", dtNucTransport.Rows(0).Item("Art").ToString)
+                Me.ShowDataNucSpecific(cDataTransport, dtNucTransport.Rows(0).Item("Art").ToString)
             End If
         End If
 
