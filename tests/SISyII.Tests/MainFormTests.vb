@@ -4,7 +4,7 @@ Imports Infragistics.Win.UltraWinGrid
 Imports JALSANIXUtil
 
 ''' <summary>
-''' The main window's jobs, driven through its own controls on the shipped data.
+''' The main window, driven through its own controls on the shipped data.
 ''' </summary>
 Public Class MainFormTests
 
@@ -152,7 +152,7 @@ Public Class MainFormTests
         End Try
     End Sub
 
-    ''' <summary>J15, J28, J29: help, the coming-soon item and the test label answer with their messages.</summary>
+    ''' <summary>Help, the coming-soon item and the test label answer with their messages.</summary>
     <Fact>
     Public Sub HelpComingSoonAndTestLabelShowTheirMessages()
         lstMessages.Clear()

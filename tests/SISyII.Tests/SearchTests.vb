@@ -93,7 +93,7 @@ Public Class SearchTests
         Next
     End Sub
 
-    ''' <summary>J8: a right click on the main window's gamma grid exports its lines.</summary>
+    ''' <summary>A right click on the main window's gamma grid exports its lines.</summary>
     <Fact>
     Public Sub MainGridRightClickExportsLines()
         Dim sFile As String = Path.Combine(Path.GetTempPath, "SISyGamma.xls")

@@ -43,7 +43,7 @@ Public Class VectorTests
         Return oGrid.Rows.Cast(Of UltraGridRow).First(Function(r) r.Cells("Nuklid").Value.ToString = sNuclide)
     End Function
 
-    ''' <summary>J23: add, share, remove, normalise, save (refused without key), reopen.</summary>
+    ''' <summary>Add, share, remove, normalise, save (refused without key), reopen.</summary>
     <Fact>
     Public Sub EditorChangesAreSavedAndReread()
         OnVectorCopy(Sub()
@@ -100,7 +100,7 @@ Public Class VectorTests
         End Using
     End Function
 
-    ''' <summary>J24: "Neu" refuses a name that exists and copies another vector with its shares.</summary>
+    ''' <summary>"Neu" refuses a name that exists and copies another vector with its shares.</summary>
     <Fact>
     Public Sub NewVectorRefusesExistingNameAndCopies()
         OnVectorCopy(Sub()

@@ -55,7 +55,7 @@ Public Class ZerfallTests
                           End Sub)
     End Sub
 
-    ''' <summary>Backwards in time mode the start activity is the larger one (PLAN §7 slip).</summary>
+    ''' <summary>Backwards in time mode the start activity is the larger one.</summary>
     <Fact>
     Public Sub TimeBackwardsGivesStartTwoHalfLivesEarlier()
         lstMessages.Clear()
