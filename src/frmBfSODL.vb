@@ -80,37 +80,37 @@ Public Class frmBfSODL
             sOrt = Format(oJSON.timestamp, "dd.MM.yy HH:mm")
             lblStand.Text = "Stand: " & sOrt
 
-            For Each l As clsBFSJSONFeature In oJSON.features
+            For Each oFeature As clsBFSJSONFeature In oJSON.features
                 Dim oRow As DataRow = oTblData.NewRow
-                oRow("PLZ") = l.properties.plz.ToString
-                oRow("Ort") = l.properties.name.ToString
-                oRow("Status") = l.properties.site_status_text.ToString
-                sOrt = Format(l.properties.start_measure, "dd.MM.yy HH:mm")
+                oRow("PLZ") = oFeature.properties.plz.ToString
+                oRow("Ort") = oFeature.properties.name.ToString
+                oRow("Status") = oFeature.properties.site_status_text.ToString
+                sOrt = Format(oFeature.properties.start_measure, "dd.MM.yy HH:mm")
                 oRow("Messstart") = sOrt
-                sOrt = Format(l.properties.end_measure, "dd.MM.yy HH:mm")
+                sOrt = Format(oFeature.properties.end_measure, "dd.MM.yy HH:mm")
                 oRow("Messende") = sOrt
-                sOrt = l.properties.value.ToString
+                sOrt = oFeature.properties.value.ToString
                 ' The unit is appended only when the value text is non-empty, so an empty value
                 ' stays blank instead of showing just the unit.
                 If Len(sOrt) > 0 Then
-                    sOrt = sOrt & " " & l.properties.unit.ToString
+                    sOrt = sOrt & " " & oFeature.properties.unit.ToString
                 End If
                 oRow("Messwert") = sOrt
-                oRow("..terrestrisch") = l.properties.value_terrestrial.ToString
-                oRow("..kosmisch") = l.properties.value_cosmic.ToString
+                oRow("..terrestrisch") = oFeature.properties.value_terrestrial.ToString
+                oRow("..kosmisch") = oFeature.properties.value_cosmic.ToString
 
                 ' Only a validated value of exactly 1 gets an "X"; any other value leaves the cell
                 ' empty.
-                If l.properties.validated = 1 Then
+                If oFeature.properties.validated = 1 Then
                     ' DataRow lookup by name falls back to a case-insensitive match, so "Geprüft"
                     ' finds the column added as "geprüft"; two columns differing only in case
                     ' would make it ambiguous.
                     oRow("Geprüft") = "X"
                 End If
-                oRow("Breite/Länge") = l.geometry.coordinates(1).ToString & " / " & l.geometry.coordinates(0).ToString
-                oRow("Höhe ü. NN") = l.properties.height_above_sea.ToString
-                oRow("Messgröße") = l.properties.nuclide.ToString
-                oRow("Messdauer") = l.properties.duration.ToString
+                oRow("Breite/Länge") = oFeature.geometry.coordinates(1).ToString & " / " & oFeature.geometry.coordinates(0).ToString
+                oRow("Höhe ü. NN") = oFeature.properties.height_above_sea.ToString
+                oRow("Messgröße") = oFeature.properties.nuclide.ToString
+                oRow("Messdauer") = oFeature.properties.duration.ToString
 
                 oTblData.Rows.Add(oRow)
             Next

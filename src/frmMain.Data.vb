@@ -547,7 +547,6 @@ Partial Public Class frmMain
     Private Sub FavComboInitialize()
         Dim sTemp As String = ""
         Dim oColumn As DataColumn
-        Dim ex As Exception
 
         oColumn = New DataColumn
         oColumn.DataType = System.Type.GetType("System.String")
@@ -565,7 +564,7 @@ Partial Public Class frmMain
                 dtFavs.WriteXml(sFavXML)
             End If
             dtFavs.ReadXml(sFavXML)
-        Catch ex
+        Catch ex As Exception
         End Try
         If System.IO.File.Exists(sFavXML) = False Then
             sTemp = "Die Favoritendatei " & sFavXML & " konnte nicht erstellt werden." & vbCrLf & _
@@ -622,7 +621,6 @@ Partial Public Class frmMain
         Dim oAdapter As OleDbDataAdapter
         Dim oDS As DataSet
         Dim oConn As OleDbConnection = cn
-        Dim ex As Exception
 
         FillDataTable = Nothing
         If oConn Is Nothing Then
@@ -637,7 +635,7 @@ Partial Public Class frmMain
             FillDataTable = oDS.Tables(0)
             oAdapter.Dispose()
             oDS.Dispose()
-        Catch ex
+        Catch ex As Exception
         End Try
 
         Return FillDataTable

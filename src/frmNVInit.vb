@@ -91,7 +91,7 @@ Public Class frmNVInit
         ' the grid band setup below.
         dtVektor.Rows.Clear()
         dtVektor.Columns.Clear()
-        Dim dc As New DataColumn
+        Dim dc As DataColumn
         dc = New DataColumn
         dc.DataType = Type.GetType("System.String")
         dc.ColumnName = "Nuklid"

@@ -446,22 +446,22 @@ Public Class frmTransportrechner
         Me.RowSelectCombo()
     End Sub
     Private Sub grdTransport_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles grdTransport.InitializeLayout
-        Dim l As Infragistics.Win.UltraWinGrid.UltraGridLayout = Me.grdTransport.DisplayLayout
+        Dim oLayout As Infragistics.Win.UltraWinGrid.UltraGridLayout = Me.grdTransport.DisplayLayout
         Dim oCol As Infragistics.Win.UltraWinGrid.UltraGridColumn
 
-        l.Bands(0).ColHeaderLines = 2
-        l.Override.WrapHeaderText = Infragistics.Win.DefaultableBoolean.True
-        l.Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.RowSelect
-        l.Override.SelectTypeCell = Infragistics.Win.UltraWinGrid.SelectType.Single
-        l.Override.SelectTypeRow = Infragistics.Win.UltraWinGrid.SelectType.Single
-        l.Override.HeaderClickAction = Infragistics.Win.UltraWinGrid.HeaderClickAction.SortSingle
-        l.Override.SelectTypeCol = Infragistics.Win.UltraWinGrid.SelectType.None
+        oLayout.Bands(0).ColHeaderLines = 2
+        oLayout.Override.WrapHeaderText = Infragistics.Win.DefaultableBoolean.True
+        oLayout.Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.RowSelect
+        oLayout.Override.SelectTypeCell = Infragistics.Win.UltraWinGrid.SelectType.Single
+        oLayout.Override.SelectTypeRow = Infragistics.Win.UltraWinGrid.SelectType.Single
+        oLayout.Override.HeaderClickAction = Infragistics.Win.UltraWinGrid.HeaderClickAction.SortSingle
+        oLayout.Override.SelectTypeCol = Infragistics.Win.UltraWinGrid.SelectType.None
 
-        For Each oCol In l.Bands(0).Columns
+        For Each oCol In oLayout.Bands(0).Columns
             oCol.SortIndicator = Infragistics.Win.UltraWinGrid.SortIndicator.None
             oCol.Width = 75
         Next
-        l = Nothing
+        oLayout = Nothing
 
         With Me.grdTransport.DisplayLayout.Bands(0)
             .SortedColumns.Clear() : .SortedColumns.Add("Nuklid", False, True)
